@@ -1,0 +1,66 @@
+Partial Class FrmListDepoBakiye
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents colDepoPARTINOT15 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colDepoPARTINOT16 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colDepoPARTINOT17 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colDepoPARTINOT18 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colDepoPARTINOT19 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colDepoPARTINOT20 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colDepoPARTINOT21 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colDepoPARTINOT22 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colDepoPARTINOT23 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colDepoPARTINOT24 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colDepoPARTINOT25 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colDepoPARTINOT26 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colDepoPARTINOT27 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colDepoPARTINOT28 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colDepoPARTINOT29 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colDepoPARTINOT30 As DevExpress.XtraGrid.Columns.GridColumn
+    Public WithEvents GridControl1 As DevExpress.XtraGrid.GridControl
+    Public WithEvents GridViewListDepoBakiye As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridColumn1 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn2 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn3 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn4 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colSTKOZKOD1 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colSTKOZKOD2 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colSTKOZKOD3 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colSTKOZKOD4 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colSTKOZKOD5 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colDEPSTKBAKIYE As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colSTKACIK1 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colSTKACIK2 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colSTKACIK3 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colSTKACIK4 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colSTKACIK5 As DevExpress.XtraGrid.Columns.GridColumn
+    Public WithEvents txtAra As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents colSTKKRITIKSEVIYE As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colSTKOPTIMALSEVIYE As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn18 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn19 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn20 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents BarManager1 As DevExpress.XtraBars.BarManager
+    Friend WithEvents Bar1 As DevExpress.XtraBars.Bar
+    Friend WithEvents BarButtonItem1 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem2 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem3 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents GridColumn21 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colSTKBIRIM As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colSTKBIRIM2 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colSTKBIRIM3 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colSTKBIRIM4 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colSTKBIRIM5 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents btnTransferEt As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnYazdir As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnPartiYazdir As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents GridColumn10 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colDEPSTKBAKIYE2 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn5 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn6 As DevExpress.XtraGrid.Columns.GridColumn
+
+End Class

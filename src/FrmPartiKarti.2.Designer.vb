@@ -1,0 +1,55 @@
+Partial Class FrmPartiKarti
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtpartiaciklama As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtpartibaslama As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtpartibitis As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents txtmodul As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents LabelControl5 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtkartkodu As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents lbl3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblozkod1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtozkod1 As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents lblozkod2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtozkod2 As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents lblozkod3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblozkod4 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtozkod3 As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents txtozkod4 As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents lblozkod5 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtozkod5 As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents GroupControl1 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents GroupControl2 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents GroupControl3 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents LabelControl12 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtagirlik As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txthacim As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtyukseklik As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtboy As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txten As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl13 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl14 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl15 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl16 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents BarManager1 As DevExpress.XtraBars.BarManager
+    Friend WithEvents Bar1 As DevExpress.XtraBars.Bar
+    Friend WithEvents btnKaydet As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnKaydetYeni As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSil As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnPartiListesi As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnKapat As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents btnOnceki As DevExpress.XtraBars.BarLargeButtonItem
+    Friend WithEvents btnSonraki As DevExpress.XtraBars.BarLargeButtonItem
+    Friend WithEvents btnYeni As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents GroupControl4 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lblaciklama5 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblaciklama4 As DevExpress.XtraEditors.LabelControl
+End Class

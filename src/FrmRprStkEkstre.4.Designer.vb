@@ -1,0 +1,4 @@
+Partial Class FrmRprStkEkstre
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class FrmStkFis
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class
