@@ -15,7 +15,7 @@ Public Module Baslangic
         Islemler.ApplicationName = "LannoTra"
         Dim baglanti As New SqlConnection(New SqlConnectionStringBuilder With {
             .DataSource = ayar("SqlSunucu") & "," & ayar("SqlPort"), .InitialCatalog = Islemler.SirketName,
-            .UserID = "sa", .Password = "sa", .Pooling = False}.ConnectionString)
+            .UserID = "sa", .Password = "sa", .PersistSecurityInfo = True, .Pooling = False}.ConnectionString)
         baglanti.Open()
         Islemler.Command = New SqlCommand("", baglanti)
         Islemler.LayoutPath = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, ayar("LayoutKlasoru")) & IO.Path.DirectorySeparatorChar

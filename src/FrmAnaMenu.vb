@@ -4,22 +4,30 @@
 Public Class FrmAnaMenu
     Inherits Form
 
-    Private ReadOnly Menu As New MenuStrip
+    Private ReadOnly AnaMenu As New MenuStrip
 
     Public Sub New()
         Text = "LannoTra - Stok"
         Size = New Size(900, 600)
         IsMdiContainer = False
-        Controls.Add(Menu)
-        MainMenuStrip = Menu
+        Controls.Add(AnaMenu)
+        MainMenuStrip = AnaMenu
+        ' Stok kartları
+        ' Tanımlar
+        ' Kategoriler ve listeler
+        ' Stok fişleri
+        ' Partiler
+        ' Depo talepleri
+        ' Depo bakiyeleri
+        ' Raporlar
     End Sub
 
     ''' <summary>Adds a menu item that creates and shows a screen.</summary>
     Private Sub Ekle(grup As String, baslik As String, olustur As Func(Of Form))
-        Dim ust = Menu.Items.OfType(Of ToolStripMenuItem)().FirstOrDefault(Function(m) m.Text = grup)
+        Dim ust = AnaMenu.Items.OfType(Of ToolStripMenuItem)().FirstOrDefault(Function(m) m.Text = grup)
         If ust Is Nothing Then
             ust = New ToolStripMenuItem(grup)
-            Menu.Items.Add(ust)
+            AnaMenu.Items.Add(ust)
         End If
         ust.DropDownItems.Add(baslik, Nothing, Sub() olustur().Show())
     End Sub
