@@ -216,14 +216,15 @@ Friend Class Emitter
             schema = Nothing
             Return Q(tn.Name)
         End If
-        If tn.Name.StartsWith("#") OrElse tn.Name.StartsWith("@") Then
-            schema = "temp"
+        Dim name = tn.Name
+        If name.StartsWith("#") OrElse name.StartsWith("@") Then
+            schema = "temp" : name = Ses.TempName(name)
         Else
             schema = Ses.SchemaOf(tn.Db)
         End If
-        Dim ti = Ses.Table(schema, tn.Name)
+        Dim ti = Ses.Table(schema, name)
         cols = If(ti Is Nothing, Nothing, ti.Cols)
-        Return Q(schema) & "." & Q(tn.Name)
+        Return Q(schema) & "." & Q(name)
     End Function
 
     Private Function Source(s As Src, sc As Scope) As String
@@ -509,7 +510,11 @@ Friend Class Emitter
                 Dim da = ta IsNot Nothing AndAlso ta.IsDate, db = tb IsNot Nothing AndAlso tb.IsDate
                 If da AndAlso Not db Then b = Coerce(b, tb, ta)
                 If db AndAlso Not da Then a = Coerce(a, ta, tb)
-                If da OrElse db OrElse (ta IsNot Nothing AndAlso ta.IsNumber) OrElse (tb IsNot Nothing AndAlso tb.IsNumber) Then
+                ' a number compared with text: SQL Server converts the text (SQLite does it only next to a column)
+                Dim na = ta IsNot Nothing AndAlso ta.IsNumber, nb = tb IsNot Nothing AndAlso tb.IsNumber
+                If na AndAlso Not nb AndAlso e.A.K <> EK.Col AndAlso tb IsNot Nothing AndAlso tb.IsString Then b = Coerce(b, tb, ta)
+                If nb AndAlso Not na AndAlso e.B.K <> EK.Col AndAlso ta IsNot Nothing AndAlso ta.IsString Then a = Coerce(a, ta, tb)
+                If da OrElse db OrElse na OrElse nb Then
                     Return "(" & a & " " & e.S & " " & b & ")"
                 End If
                 ' text comparison: case-insensitive, trailing spaces ignored (the column collation of SQL Server)
@@ -677,9 +682,13 @@ Friend Class Emitter
 #End Region
 
 #Region "Data changes"
+    Private Function SqlName(tn As TableName) As String
+        Return If(tn.Name.StartsWith("#") OrElse tn.Name.StartsWith("@"), Ses.TempName(tn.Name), tn.Name)
+    End Function
+
     Private Function TargetTable(tn As TableName, ByRef schema As String) As TableInfo
         If tn.Name.StartsWith("#") OrElse tn.Name.StartsWith("@") Then schema = "temp" Else schema = Ses.SchemaOf(tn.Db)
-        Dim ti = Ses.Table(schema, tn.Name)
+        Dim ti = Ses.Table(schema, SqlName(tn))
         If ti Is Nothing Then Throw New SqlServerError(208, $"Invalid object name '{tn}'.")
         Return ti
     End Function
@@ -715,9 +724,12 @@ Friend Class Emitter
         Dim t = ti
         Dim targets = If(st.Cols Is Nothing, ti.Cols.Where(Function(c) Not c.Name.Equals(t.Identity, StringComparison.OrdinalIgnoreCase)).ToList(),
                          st.Cols.Select(Function(n) FindCol(t, n)).ToList())
-        Dim sb As New StringBuilder("INSERT INTO " & Q(schema) & "." & Q(st.Target.Name))
+        Dim sb As New StringBuilder("INSERT INTO " & Q(schema) & "." & Q(SqlName(st.Target)))
         Dim sc As New Scope
-        If st.Ctes IsNot Nothing Then Throw New SqlServerError(102, "WITH before INSERT is not supported by this server.")
+        If st.Ctes IsNot Nothing Then
+            If st.Q Is Nothing Then Throw New SqlServerError(102, "WITH before INSERT ... VALUES is not supported by this server.")
+            st.Q.Ctes = st.Ctes
+        End If
         If st.Rows IsNot Nothing Then
             If st.Rows.Count = 1 AndAlso st.Rows(0).Count = 0 Then
                 sb.Append(" DEFAULT VALUES")
@@ -771,11 +783,11 @@ Friend Class Emitter
 
     Public Function Update(st As Stmt, ByRef cols As List(Of ColInfo)) As String
         If st.Ctes IsNot Nothing Then Throw New SqlServerError(102, "WITH before UPDATE is not supported by this server.")
-        Dim fsrc = If(st.From Is Nothing OrElse st.Target.Db IsNot Nothing, Nothing, FindTarget(st.From, st.Target.Name))
+        Dim fsrc = If(st.From Is Nothing, Nothing, FindTarget(st.From, st.Target.Name))
         Dim tn = If(fsrc IsNot Nothing, fsrc.Tbl, st.Target)
         Dim schema As String = Nothing
         Dim ti = TargetTable(tn, schema)
-        Dim tableSql = Q(schema) & "." & Q(tn.Name)
+        Dim tableSql = Q(schema) & "." & Q(SqlName(tn))
         Dim sc As New Scope
         Dim fromSql As String = Nothing
         Dim al = tn.Name
@@ -815,11 +827,11 @@ Friend Class Emitter
 
     Public Function Delete(st As Stmt, ByRef cols As List(Of ColInfo)) As String
         If st.Ctes IsNot Nothing Then Throw New SqlServerError(102, "WITH before DELETE is not supported by this server.")
-        Dim fsrc = If(st.From Is Nothing OrElse st.Target.Db IsNot Nothing, Nothing, FindTarget(st.From, st.Target.Name))
+        Dim fsrc = If(st.From Is Nothing, Nothing, FindTarget(st.From, st.Target.Name))
         Dim tn = If(fsrc IsNot Nothing, fsrc.Tbl, st.Target)
         Dim schema As String = Nothing
         Dim ti = TargetTable(tn, schema)
-        Dim tableSql = Q(schema) & "." & Q(tn.Name)
+        Dim tableSql = Q(schema) & "." & Q(SqlName(tn))
         Dim sc As New Scope
         Dim sb As New StringBuilder("DELETE FROM " & tableSql)
         If st.From Is Nothing Then
@@ -883,25 +895,25 @@ Friend Class Emitter
         For Each u In def.Uniques
             parts.Add("UNIQUE (" & String.Join(", ", u.Select(AddressOf Q)) & ")")
         Next
-        Return "CREATE " & If(temp, "TEMP ", "") & "TABLE " & If(temp, "", Q(schema) & ".") & Q(tn.Name) & " (" & String.Join(", ", parts) & ")"
+        Return "CREATE " & If(temp, "TEMP ", "") & "TABLE " & If(temp, "", Q(schema) & ".") & Q(SqlName(tn)) & " (" & String.Join(", ", parts) & ")"
     End Function
 
     Public Function AlterAdd(tn As TableName, def As TableDef) As List(Of String)
         Dim schema As String = Nothing
         TargetTable(tn, schema)
-        Return def.Cols.Select(Function(c) "ALTER TABLE " & Q(schema) & "." & Q(tn.Name) & " ADD COLUMN " & ColumnSql(c, False)).ToList()
+        Return def.Cols.Select(Function(c) "ALTER TABLE " & Q(schema) & "." & Q(SqlName(tn)) & " ADD COLUMN " & ColumnSql(c, False)).ToList()
     End Function
 
     Public Function TableRef(tn As TableName) As String
         Dim schema As String = Nothing
         TargetTable(tn, schema)
-        Return Q(schema) & "." & Q(tn.Name)
+        Return Q(schema) & "." & Q(SqlName(tn))
     End Function
 
     Public Function CreateIndex(st As Stmt) As String
         Dim schema As String = Nothing
         TargetTable(st.Target, schema)
-        Return "CREATE " & If(st.Unique, "UNIQUE ", "") & "INDEX IF NOT EXISTS " & Q(schema) & "." & Q(st.Target.Name & "_" & st.Name) & " ON " & Q(st.Target.Name) &
+        Return "CREATE " & If(st.Unique, "UNIQUE ", "") & "INDEX IF NOT EXISTS " & Q(schema) & "." & Q(SqlName(st.Target) & "_" & st.Name) & " ON " & Q(SqlName(st.Target)) &
             " (" & String.Join(", ", st.Cols.Select(AddressOf Q)) & ")"
     End Function
 #End Region

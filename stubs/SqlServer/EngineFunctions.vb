@@ -213,7 +213,10 @@ Friend Module Conv
                     If Double.IsNaN(x) OrElse Double.IsInfinity(x) OrElse Math.Abs(x) > 7.9E+27 Then Throw New SqlServerError(8115, "Arithmetic overflow error converting float to data type numeric.")
                     d = CDec(x)
                 End If
-                Return Math.Round(d, Math.Min(28, t.Scale), MidpointRounding.AwayFromZero)
+                Dim sc = Math.Min(28, t.Scale)
+                d = Math.Round(d, sc, MidpointRounding.AwayFromZero)
+                ' keep the column's scale (2 with scale 8 is 2.00000000, as SqlClient gives it)
+                Return d + New Decimal(0, 0, 0, False, CByte(sc))
             Case "float" : Return ToDouble(v)
             Case "real" : Return CSng(ToDouble(v))
             Case "datetime", "smalldatetime", "date", "datetime2", "datetimeoffset" : Return ToDate(v)
@@ -230,14 +233,22 @@ End Module
 Friend Module TsqlFunctions
     Private ReadOnly LikeCache As New Concurrent.ConcurrentDictionary(Of String, Regex)
 
+    ''' <summary>
+    ''' Turkish, case-insensitive, trailing spaces ignored, as the company databases compare text; the dotted and
+    ''' dotless i count as one letter, so a search for "kirmizi" also finds "KIRMIZI".
+    ''' </summary>
     Friend Function CompareText(a As String, b As String) As Integer
-        Return Tr.CompareInfo.Compare(a.TrimEnd(" "c), b.TrimEnd(" "c), CompareOptions.IgnoreCase)
+        Return Tr.CompareInfo.Compare(FoldI(a.TrimEnd(" "c)), FoldI(b.TrimEnd(" "c)), CompareOptions.IgnoreCase)
+    End Function
+
+    Friend Function FoldI(s As String) As String
+        Return s.Replace("I"c, "i"c).Replace("ı"c, "i"c).Replace("İ"c, "i"c)
     End Function
 
     ''' <summary>A T-SQL LIKE pattern (%, _, [set], [^set], ESCAPE) as a regex over lower-cased text.</summary>
     Friend Function LikeRegex(pattern As String, esc As String) As Regex
         Return LikeCache.GetOrAdd(pattern & ChrW(0) & esc, Function(k)
-                                                             Dim p = pattern.ToLower(Tr)
+                                                             Dim p = FoldI(pattern.ToLower(Tr))
                                                              Dim sb As New StringBuilder("^")
                                                              Dim i = 0
                                                              While i < p.Length
@@ -268,7 +279,7 @@ Friend Module TsqlFunctions
     Private Function SqlLike(pattern As Object, value As Object, esc As Object) As Object
         If IsNull(pattern) OrElse IsNull(value) Then Return DBNull.Value
         Dim rx = LikeRegex(NumStr(pattern), If(IsNull(esc), "", NumStr(esc)))
-        Return If(rx.IsMatch(NumStr(value).ToLower(Tr)), 1L, 0L)
+        Return If(rx.IsMatch(FoldI(NumStr(value).ToLower(Tr))), 1L, 0L)
     End Function
 
     Private Function Add(a As Object, b As Object) As Object
@@ -449,7 +460,7 @@ Friend Module TsqlFunctions
                                           End Function, deterministic)
     End Sub
 
-    Friend Sub Register(c As SqliteConnection, s As Session)
+    Friend Sub Register(c As SqliteConnection, owner As SharedDb)
         c.CreateCollation("TSQL", AddressOf CompareText)
         c.CreateFunction(Of Object, Object, Object)("like", Function(p, v) SqlLike(p, v, Nothing), True)
         c.CreateFunction(Of Object, Object, Object, Object)("like", Function(p, v, e) SqlLike(p, v, e), True)
@@ -470,11 +481,11 @@ Friend Module TsqlFunctions
                                     Dim f = NumStr(a(0)), t = NumStr(a(1))
                                     Dim start = If(a.Length > 2 AndAlso Not IsNull(a(2)), Math.Max(1, CInt(ToDouble(a(2)))), 1)
                                     If f = "" OrElse start > t.Length Then Return 0L
-                                    Return CLng(Tr.CompareInfo.IndexOf(t, f, start - 1, CompareOptions.IgnoreCase) + 1)
+                                    Return CLng(Tr.CompareInfo.IndexOf(FoldI(t), FoldI(f), start - 1, CompareOptions.IgnoreCase) + 1)
                                 End Function)
         Fn(c, "tsql_patindex", Function(a)
                                    If IsNull(a(0)) OrElse IsNull(a(1)) Then Return DBNull.Value
-                                   Dim t = NumStr(a(1)).ToLower(Tr)
+                                   Dim t = FoldI(NumStr(a(1)).ToLower(Tr))
                                    Dim rx = LikeRegex(NumStr(a(0)).TrimStart("%"c).TrimEnd("%"c), "")
                                    For i = 0 To t.Length - 1
                                        For j = t.Length To i + 1 Step -1
@@ -524,7 +535,7 @@ Friend Module TsqlFunctions
         Fn(c, "tsql_str", AddressOf Str)
         Fn(c, "tsql_xmlvalue", Function(a) XmlValue(a(0), a(1)))
         Fn(c, "tsql_xmlexist", Function(a) If(IsNull(a(0)), DBNull.Value, CObj(If(XElement.Parse(NumStr(a(0))).XPathSelectElements(NumStr(a(1))).Any(), 1L, 0L))))
-        Fn(c, "tsql_object_id", Function(a) If(IsNull(a(0)), DBNull.Value, s.ObjectId(NumStr(a(0)))), False)
-        Fn(c, "tsql_col_length", Function(a) If(IsNull(a(0)) OrElse IsNull(a(1)), DBNull.Value, s.ColLength(NumStr(a(0)), NumStr(a(1)))), False)
+        Fn(c, "tsql_object_id", Function(a) If(IsNull(a(0)), DBNull.Value, owner.Current.ObjectId(NumStr(a(0)))), False)
+        Fn(c, "tsql_col_length", Function(a) If(IsNull(a(0)) OrElse IsNull(a(1)), DBNull.Value, owner.Current.ColLength(NumStr(a(0)), NumStr(a(1)))), False)
     End Sub
 End Module

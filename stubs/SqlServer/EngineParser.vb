@@ -32,6 +32,11 @@ Friend Class Parser
         "NULL", "LIKE", "IN", "BETWEEN", "EXISTS", "APPLY", "TOP", "DISTINCT", "ALL", "BY", "ASC", "DESC", "GO", "MERGE", "PIVOT",
         "UNPIVOT", "ESCAPE", "COLLATE", "OVER", "SAVE", "DEFAULT", "GOTO", "WAITFOR"}
 
+    ' Words that can never start an expression.
+    Private Shared ReadOnly ClauseWords As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase) From {
+        "SELECT", "FROM", "WHERE", "GROUP", "ORDER", "HAVING", "UNION", "EXCEPT", "INTERSECT", "JOIN", "ON", "AND", "OR", "SET", "INTO",
+        "VALUES", "THEN", "WHEN", "ELSE", "END", "AS", "BY", "INSERT", "UPDATE", "DELETE", "DECLARE", "BEGIN"}
+
     Public Sub New(sql As String)
         Tokenize(sql)
     End Sub
@@ -153,6 +158,7 @@ Friend Class Parser
     Friend Function Fail() As SqlServerError
         Dim t = Cur()
         If t.Kind = TK.EOF Then Return New SqlServerError(102, "Incorrect syntax near the end of the batch.")
+        If t.Kind = TK.Word AndAlso Reserved.Contains(t.Text) Then Return New SqlServerError(156, "Incorrect syntax near the keyword '" & t.Text & "'.")
         Return New SqlServerError(102, "Incorrect syntax near '" & t.Text & "'.")
     End Function
     Private Function IsName(t As Tok) As Boolean
@@ -492,7 +498,7 @@ Friend Class Parser
         ' SET NOCOUNT ON, SET TRANSACTION ISOLATION LEVEL ..., SET XACT_ABORT ON, SET DATEFORMAT dmy ...: ignored
         Do
             P += 1
-        Loop While Not AtEnd() AndAlso (Cur().Kind = TK.Word OrElse Cur().Kind = TK.Num OrElse Cur().Kind = TK.QName OrElse IsW(",")) AndAlso Not IsStatementStart()
+        Loop While Not AtEnd() AndAlso (Cur().Kind = TK.Word OrElse Cur().Kind = TK.Num OrElse Cur().Kind = TK.QName OrElse IsW(",", ".")) AndAlso Not IsStatementStart()
         Return New Stmt With {.K = StK.Noop}
     End Function
 
@@ -1083,6 +1089,7 @@ Friend Class Parser
             End Select
         End If
         ' name, multi-part name, or function call
+        If t.Kind = TK.Word AndAlso Not IsWAt(1, "(") AndAlso ClauseWords.Contains(t.Text) Then Throw Fail()
         Dim parts As New List(Of String) From {Name()}
         While IsW(".")
             If IsWAt(1, "value", "query", "exist", "nodes") AndAlso IsWAt(2, "(") Then Exit While

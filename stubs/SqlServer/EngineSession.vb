@@ -15,6 +15,38 @@ Friend Class VarSlot
     Public Type As TypeSpec
 End Class
 
+Friend Class SharedDb
+    ' All sessions of a data folder share one SQLite connection (one batch at a time), so a transaction of one
+    ' session never blocks the writes of another: the program writes through several connections at once.
+    ' The connection stays open for the process (a pooled client reconnects often).
+    Public ReadOnly Folder As String
+    Public ReadOnly Conn As SqliteConnection
+    Public ReadOnly Attached As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
+    Public ReadOnly Tables As New Dictionary(Of String, TableInfo)(StringComparer.OrdinalIgnoreCase)
+    Public Current As Session
+    Private Shared ReadOnly Open As New Dictionary(Of String, SharedDb)(StringComparer.Ordinal)
+
+    Private Sub New(folder As String)
+        Me.Folder = folder
+        Conn = New SqliteConnection(New SqliteConnectionStringBuilder With {.DataSource = ":memory:", .Pooling = False, .DefaultTimeout = 30}.ToString())
+        Conn.Open()
+        TsqlFunctions.Register(Conn, Me)
+        Using c = Conn.CreateCommand()
+            c.CommandText = "PRAGMA busy_timeout = 20000"
+            c.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    Public Shared Function Acquire(folder As String) As SharedDb
+        Dim key = Path.GetFullPath(folder)
+        SyncLock Open
+            Dim d As SharedDb = Nothing
+            If Not Open.TryGetValue(key, d) Then d = New SharedDb(key) : Open(key) = d
+            Return d
+        End SyncLock
+    End Function
+End Class
+
 Public Class Session
     Private Enum Flow
         Normal
@@ -29,11 +61,14 @@ Public Class Session
         Public Rows As New List(Of Object())
     End Class
 
+    Private Shared Ids As Integer
+    Private ReadOnly _id As Integer = Threading.Interlocked.Increment(Ids)
+    Private ReadOnly _shared As SharedDb
     Private ReadOnly _folder As String
     Private ReadOnly _conn As SqliteConnection
-    Private ReadOnly _attached As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
+    Private ReadOnly _attached As HashSet(Of String)
+    Private ReadOnly _tables As Dictionary(Of String, TableInfo)
     Private ReadOnly _vars As New Dictionary(Of String, VarSlot)(StringComparer.OrdinalIgnoreCase)
-    Private ReadOnly _tables As New Dictionary(Of String, TableInfo)(StringComparer.OrdinalIgnoreCase)
     Private ReadOnly _tableVars As New List(Of String)
     Private _tranCount As Integer
     Private _identity As Object = DBNull.Value
@@ -41,17 +76,34 @@ Public Class Session
     Private _err As SqlServerError
     Private _db As String
 
-    Public Sub New(dataFolder As String, database As String)
-        _folder = dataFolder
+    Friend Sub New(dataFolder As String, database As String, create As Boolean)
         Directory.CreateDirectory(dataFolder)
-        _conn = New SqliteConnection(New SqliteConnectionStringBuilder With {.DataSource = ":memory:", .Pooling = False, .DefaultTimeout = 30}.ToString())
-        _conn.Open()
-        TsqlFunctions.Register(_conn, Me)
-        Exec("PRAGMA busy_timeout = 20000")
-        AttachAll()
-        If Not _attached.Contains(database) Then Attach(database)
+        _shared = SharedDb.Acquire(dataFolder)
+        _folder = _shared.Folder
+        _conn = _shared.Conn
+        _attached = _shared.Attached
+        _tables = _shared.Tables
+        SyncLock _shared
+            AttachAll()
+            If Not _attached.Contains(database) Then
+                ' only master (which SQL Server always has) and RunScript create a database here
+                If Not create AndAlso Not database.Equals("master", StringComparison.OrdinalIgnoreCase) Then
+                    Throw New SqlServerError(4060, $"Cannot open database ""{database}"" requested by the login. The login failed.")
+                End If
+                Attach(database)
+            End If
+        End SyncLock
         _db = database
     End Sub
+
+    Public Sub New(dataFolder As String, database As String)
+        Me.New(dataFolder, database, False)
+    End Sub
+
+    ''' <summary>The SQLite name of a temp table or table variable of this session.</summary>
+    Friend Function TempName(name As String) As String
+        Return name & "~" & _id
+    End Function
 
     ''' <summary>The current database; USE changes it.</summary>
     Public Property Database As String
@@ -59,7 +111,9 @@ Public Class Session
             Return _db
         End Get
         Set(value As String)
-            SchemaOf(value)
+            SyncLock _shared
+                SchemaOf(value)
+            End SyncLock
             _db = value
         End Set
     End Property
@@ -70,30 +124,54 @@ Public Class Session
         End Get
     End Property
 
+    ' A transaction is a savepoint on the shared connection.
     Public Sub BeginTransaction()
-        If _tranCount = 0 Then Exec("BEGIN IMMEDIATE")
-        _tranCount += 1
+        SyncLock _shared
+            If _tranCount = 0 Then Exec("SAVEPOINT [tx" & _id & "]")
+            _tranCount += 1
+        End SyncLock
     End Sub
 
     Public Sub Commit()
-        If _tranCount = 0 Then Throw New SqlServerError(3902, "The COMMIT TRANSACTION request has no corresponding BEGIN TRANSACTION.")
-        _tranCount -= 1
-        If _tranCount = 0 Then Exec("COMMIT")
+        SyncLock _shared
+            If _tranCount = 0 Then Throw New SqlServerError(3902, "The COMMIT TRANSACTION request has no corresponding BEGIN TRANSACTION.")
+            _tranCount -= 1
+            If _tranCount = 0 Then TryExec("RELEASE [tx" & _id & "]")
+        End SyncLock
     End Sub
 
     Public Sub Rollback()
-        If _tranCount = 0 Then Return
-        _tranCount = 0
+        SyncLock _shared
+            If _tranCount = 0 Then Return
+            _tranCount = 0
+            TryExec("ROLLBACK TO [tx" & _id & "]")
+            TryExec("RELEASE [tx" & _id & "]")
+        End SyncLock
+    End Sub
+
+    Private Sub TryExec(sql As String)
         Try
-            Exec("ROLLBACK")
+            Exec(sql)
         Catch ex As SqliteException
-            ' SQLite already rolled back after the error
+            ' the savepoint already ended with an enclosing one of another session
         End Try
     End Sub
 
     Public Sub Close()
         Rollback()
-        _conn.Dispose()
+        SyncLock _shared
+            For Each t In _tables.Keys.Where(Function(k) k.EndsWith("~" & _id)).ToList()
+                _tables.Remove(t)
+            Next
+            Dim names As New List(Of String)
+            Using c = _conn.CreateCommand()
+                c.CommandText = "SELECT name FROM temp.sqlite_master WHERE type = 'table' AND name LIKE '%~" & _id & "'"
+                Using rd = c.ExecuteReader()
+                    While rd.Read() : names.Add(rd.GetString(0)) : End While
+                End Using
+            End Using
+            For Each n In names : TryExec("DROP TABLE temp.[" & n & "]") : Next
+        End SyncLock
     End Sub
 
 #Region "Databases and tables"
@@ -104,8 +182,12 @@ Public Class Session
         Next
     End Sub
 
+    Private Function InSqliteTransaction() As Boolean
+        Return SQLitePCL.raw.sqlite3_get_autocommit(_conn.Handle) = 0
+    End Function
+
     Private Sub Attach(name As String)
-        If InTransaction Then Throw New SqlServerError(911, $"Database '{name}' cannot be opened inside a transaction.")
+        If InSqliteTransaction() Then Throw New SqlServerError(911, $"Database '{name}' cannot be opened inside a transaction.")
         Dim n = name.ToUpperInvariant()
         Using c = _conn.CreateCommand()
             c.CommandText = "ATTACH DATABASE @f AS [" & n & "]"
@@ -165,6 +247,7 @@ Public Class Session
         Dim db = If(parts.Length >= 3, parts(parts.Length - 3), "")
         If tbl.StartsWith("#") OrElse db.Equals("tempdb", StringComparison.OrdinalIgnoreCase) Then
             schema = "temp"
+            tbl = TempName(tbl)
         Else
             If db = "" Then db = _db
             schema = If(_attached.Contains(db), db.ToUpperInvariant(), Nothing)
@@ -225,26 +308,35 @@ Public Class Session
 #Region "Running a batch"
     ''' <summary>Runs a batch; one SqlResult per SELECT/INSERT/UPDATE/DELETE statement that ran.</summary>
     Public Function Execute(sql As String, params As IList(Of SqlParam)) As List(Of SqlResult)
+        SyncLock _shared
+            _shared.Current = Me
+            Return ExecuteLocked(sql, params)
+        End SyncLock
+    End Function
+
+    Private Function ExecuteLocked(sql As String, params As IList(Of SqlParam)) As List(Of SqlResult)
         Dim results As New List(Of SqlResult)
         _vars.Clear()
         If params IsNot Nothing Then
             For Each p In params
                 Dim n = If(p.Name.StartsWith("@"), p.Name, "@" & p.Name)
-                _vars(n) = New VarSlot With {.Type = TypeSpec.Parse(p.TypeName), .Value = FromNet(p.Value)}
+                Dim t = TypeSpec.Parse(p.TypeName)
+                If t IsNot Nothing AndAlso t.IsString AndAlso t.Length > 0 AndAlso Not p.TypeName.Contains("(") Then t.Length = If(t.Name.StartsWith("n"), 4000, 8000)
+                _vars(n) = New VarSlot With {.Type = t, .Value = FromNet(p.Value)}
             Next
         End If
         Try
-            If Not InTransaction Then AttachAll()
+            If Not InSqliteTransaction() Then AttachAll()
             RunList(New Parser(sql).ParseBatch(), results)
         Catch ex As SqliteException
             Throw MapError(ex)
         Finally
             For Each t In _tableVars
                 Try
-                    Exec("DROP TABLE IF EXISTS temp.[" & t & "]")
+                    Exec("DROP TABLE IF EXISTS temp.[" & TempName(t) & "]")
                 Catch ex As SqliteException
                 End Try
-                _tables.Remove("temp." & t)
+                _tables.Remove("temp." & TempName(t))
             Next
             _tableVars.Clear()
         End Try
@@ -332,12 +424,14 @@ Public Class Session
                 _tables.Clear()
             Case StK.DropTable
                 For Each tn In st.Names
-                    Dim schema = If(tn.Name.StartsWith("#"), "temp", SchemaOf(tn.Db))
-                    If Table(schema, tn.Name) Is Nothing Then
+                    Dim temp = tn.Name.StartsWith("#")
+                    Dim schema = If(temp, "temp", SchemaOf(tn.Db))
+                    Dim nm = If(temp, TempName(tn.Name), tn.Name)
+                    If Table(schema, nm) Is Nothing Then
                         If st.IfExists Then Continue For
                         Throw New SqlServerError(3701, $"Cannot drop the table '{tn}', because it does not exist or you do not have permission.")
                     End If
-                    Exec("DROP " & If(st.Name = "VIEW", "VIEW", "TABLE") & " [" & schema & "].[" & tn.Name & "]")
+                    Exec("DROP " & If(st.Name = "VIEW", "VIEW", "TABLE") & " [" & schema & "].[" & nm & "]")
                 Next
                 _tables.Clear()
             Case StK.CreateIndex : Exec(New Emitter(Me).CreateIndex(st))
@@ -405,16 +499,17 @@ Public Class Session
             Dim sql = em.Query(q, Nothing, cols)
             Dim temp = target.Name.StartsWith("#")
             Dim name = If(temp, "temp", SchemaOf(target.Db))
-            If Table(name, target.Name) IsNot Nothing Then Throw New SqlServerError(2714, $"There is already an object named '{target.Name}' in the database.")
+            Dim tname = If(temp, TempName(target.Name), target.Name)
+            If Table(name, tname) IsNot Nothing Then Throw New SqlServerError(2714, $"There is already an object named '{target.Name}' in the database.")
             Dim n As Integer
             If cols IsNot Nothing AndAlso cols.All(Function(c) c.Type IsNot Nothing AndAlso c.Name <> "") AndAlso
                cols.Select(Function(c) c.Name.ToUpperInvariant()).Distinct().Count() = cols.Count Then
                 Dim def As New TableDef
                 For Each c In cols : def.Cols.Add(New ColDef With {.Name = c.Name, .Type = c.Type}) : Next
                 Exec(em.CreateTable(target, def))
-                n = NonQuery("INSERT INTO [" & name & "].[" & target.Name & "] SELECT * FROM (" & sql & ")", em)
+                n = NonQuery("INSERT INTO [" & name & "].[" & tname & "] SELECT * FROM (" & sql & ")", em)
             Else
-                n = NonQuery("CREATE " & If(temp, "TEMP TABLE [", "TABLE [" & name & "].[") & target.Name & "] AS " & sql, em)
+                n = NonQuery("CREATE " & If(temp, "TEMP TABLE [", "TABLE [" & name & "].[") & tname & "] AS " & sql, em)
             End If
             _tables.Clear()
             _rowcount = n
@@ -532,7 +627,13 @@ Public Class Session
         For i = 0 To n - 1
             Dim t = If(cols IsNot Nothing, cols(i).Type, Nothing)
             Dim d = raw.Decl(i)
-            If t Is Nothing AndAlso d <> "" AndAlso d <> "INTEGER" AndAlso d <> "REAL" AndAlso d <> "TEXT" AndAlso d <> "BLOB" Then t = TypeSpec.Parse(d)
+            If t Is Nothing AndAlso d <> "" AndAlso d <> "INTEGER" AndAlso d <> "REAL" AndAlso d <> "TEXT" AndAlso d <> "BLOB" Then
+                ' the declared type without its size (SQLite strips it): a decimal keeps the scale of its values
+                t = TypeSpec.Parse(d)
+                Dim k = i
+                If t.IsExact Then t = TypeSpec.Make("decimal", 0, 38, Math.Min(10, raw.Rows.Select(Function(r) If(TypeOf r(k) Is Double, CInt((Decimal.GetBits(CDec(CDbl(r(k))))(3) >> 16) And &HFF), 0)).DefaultIfEmpty(0).Max()))
+                If t.IsString Then t.Length = -1
+            End If
             If t Is Nothing Then t = FromValues(raw.Rows, i)
             types(i) = t
             Dim tn = t.Name
@@ -544,15 +645,38 @@ Public Class Session
             res.Columns.Add(New SqlColumn With {.Name = If(cols IsNot Nothing, cols(i).Name, raw.Names(i)), .TypeName = tn, .Length = t.Length,
                             .Precision = t.Precision, .Scale = If(tn = "datetime2", 3, t.Scale)})
         Next
+        Dim conv = types.Select(AddressOf Converter).ToArray()
         For Each row In raw.Rows
             Dim o(n - 1) As Object
             For i = 0 To n - 1
-                o(i) = ToNet(row(i), types(i))
+                Dim v = row(i)
+                o(i) = If(TypeOf v Is DBNull, v, conv(i)(v))
             Next
             res.Rows.Add(o)
         Next
         res.RowsAffected = raw.Rows.Count
         Return res
+    End Function
+
+    ''' <summary>Fast paths of ToNet for the common storage classes.</summary>
+    Private Shared Function Converter(t As TypeSpec) As Func(Of Object, Object)
+        Select Case t.Name
+            Case "int" : Return Function(v) If(TypeOf v Is Long AndAlso CLng(v) <= Integer.MaxValue AndAlso CLng(v) >= Integer.MinValue, CObj(CInt(CLng(v))), ToNet(v, t))
+            Case "decimal", "money", "smallmoney"
+                Dim sc = Math.Min(28, t.Scale)
+                Dim zero = New Decimal(0, 0, 0, False, CByte(sc))
+                Return Function(v)
+                           If TypeOf v Is Long Then Return New Decimal(CLng(v)) + zero
+                           If TypeOf v Is Double AndAlso Math.Abs(CDbl(v)) < 1.0E+15 Then
+                               Dim d = CDbl(v)
+                               If d = Math.Truncate(d) Then Return New Decimal(CLng(d)) + zero
+                               Return Math.Round(CDec(d), sc, MidpointRounding.AwayFromZero) + zero
+                           End If
+                           Return ToNet(v, t)
+                       End Function
+        End Select
+        If t.IsString Then Return Function(v) If(TypeOf v Is String, v, ToNet(v, t))
+        Return Function(v) ToNet(v, t)
     End Function
 
     Private Shared Function FromValues(rows As List(Of Object()), i As Integer) As TypeSpec
@@ -592,7 +716,7 @@ Public Class Session
         End If
         g = Regex.Match(m, "^NOT NULL constraint failed: ([^.]+)\.(.*)$")
         If g.Success Then Return New SqlServerError(515, $"Cannot insert the value NULL into column '{g.Groups(2).Value}', table '{_db}.dbo.{g.Groups(1).Value}'; column does not allow nulls. INSERT fails.")
-        g = Regex.Match(m, "^no such table: (?:.*\.)?(.+)$")
+        g = Regex.Match(m, "^no such table: (?:.*\.)?(.+?)(~\d+)?$")
         If g.Success Then Return New SqlServerError(208, $"Invalid object name '{g.Groups(1).Value}'.")
         g = Regex.Match(m, "^no such column: (?:.*\.)?(.+)$")
         If g.Success Then Return New SqlServerError(207, $"Invalid column name '{g.Groups(1).Value}'.")

@@ -32,7 +32,7 @@ Public Class SqlServerError
 End Class
 
 Public Module Databases
-    Public Function FilePath(dataFolder As String, database As String) As String
+    Friend Function FilePath(dataFolder As String, database As String) As String
         Return Path.Combine(dataFolder, database.ToUpperInvariant() & ".db")
     End Function
 
@@ -43,17 +43,24 @@ Public Module Databases
 
     ''' <summary>Creates the database file and runs the GO-separated batches of a T-SQL script.</summary>
     Public Sub RunScript(dataFolder As String, database As String, scriptPath As String)
-        Dim s As New Session(dataFolder, database)
+        Dim s As New Session(dataFolder, database, True)
+        Dim n = 0
         Try
             For Each batch In SplitGo(File.ReadAllText(scriptPath))
-                If batch.Trim() <> "" Then s.Execute(batch, Nothing)
+                n += 1
+                If batch.Trim() = "" Then Continue For
+                Try
+                    s.Execute(batch, Nothing)
+                Catch ex As SqlServerError
+                    Throw New SqlServerError(ex.Number, $"{Path.GetFileName(scriptPath)}, batch {n} ({batch.Trim().Split(ChrW(10))(0).Trim()}): {ex.Message}")
+                End Try
             Next
         Finally
             s.Close()
         End Try
     End Sub
 
-    Public Function SplitGo(script As String) As List(Of String)
+    Friend Function SplitGo(script As String) As List(Of String)
         Dim res As New List(Of String), cur As New Text.StringBuilder
         For Each line In script.Replace(vbCrLf, vbLf).Split(vbLf)
             If line.Trim().Equals("GO", StringComparison.OrdinalIgnoreCase) Then

@@ -108,9 +108,9 @@ Friend Class TdsConnection
         Dim db = Text.Encoding.Unicode.GetString(d, BitConverter.ToUInt16(d, 68), BitConverter.ToUInt16(d, 70) * 2)
         If db = "" Then db = "master"
         Try
-            session = New Session(dataFolder, db)
+            session = New Session(dataFolder, db, True)   ' an unknown database is created empty
         Catch ex As Exception
-            w.Message(4060, 1, 14, "Cannot open database """ & db & """ requested by the login. " & ex.Message)
+            w.Message(4060, 1, 14, ex.Message)
             w.Done(&HFD, 2, 0, 0)
             Return 0
         End Try
