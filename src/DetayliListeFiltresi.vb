@@ -52,8 +52,8 @@ Public Class DetayliListeFiltresi
         Dim durum As New Filtreler.ListeFiltreDurumu With {.Kodlar = Filtreler.ListeFiltreDurumu.KodlariAyikla(txtKodlar.Text), .Depolar = Secimler(cmbDepolar), .Turler = Secimler(cmbTurler), .Kategoriler = Secimler(cmbKategoriler), .Birimler = Secimler(cmbBirimler), .Eslesme = cmbEslesme.SelectedIndex, .HaricTut = cmbIslem.SelectedIndex = 1, .BakiyeDurumu = cmbBakiye.SelectedIndex, .Arama = txtArama.Text.Trim, .GelismisKosul = If(kosullar.FilterCriteria Is Nothing, "", kosullar.FilterCriteria.ToString)}
 
         ' Both Nothing and DBNull mean no date; only the date part is kept.
-        If tarihBaslangic.EditValue IsNot Nothing AndAlso Not Convert.IsDBNull(tarihBaslangic.EditValue) Then durum.Baslangic = tarihBaslangic.DateTime.Date
-        If tarihBitis.EditValue IsNot Nothing AndAlso Not Convert.IsDBNull(tarihBitis.EditValue) Then durum.Bitis = tarihBitis.DateTime.Date
+        If tarihBaslangic.EditValue IsNot Nothing AndAlso Not System.Convert.IsDBNull(tarihBaslangic.EditValue) Then durum.Baslangic = tarihBaslangic.DateTime.Date
+        If tarihBitis.EditValue IsNot Nothing AndAlso Not System.Convert.IsDBNull(tarihBitis.EditValue) Then durum.Bitis = tarihBitis.DateTime.Date
 
         durum.Dogrula()
         Return durum

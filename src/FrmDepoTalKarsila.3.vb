@@ -167,7 +167,7 @@ Partial Public Class FrmDepoTalKarsila
                 End If
 
                 ' The stock and slip-type managers get the command that carries transaction t.
-                Dim mng = New Obredex.Data.Eta.Manage.ManageStok(cmdr, Islemler.MasterName, Islemler.KulKod)
+                Dim mng = New YObredex.Data.Eta.Manage.ManageStok(cmdr, Islemler.MasterName, Islemler.KulKod)
                 Dim lstFis = New List(Of Obredex.Data.Eta.Models.ModelStokGrup.STKFIS)
                 Dim lstkalem As New List(Of Obredex.Data.Eta.Models.ModelStokGrup.STKHAR)
                 Dim mngFis = New Obredex.Data.Eta.Manage.ManageFisTip(cmdr, FisNo, Obredex.Enums.Moduller.Stok, Islemler.MasterName)
@@ -211,7 +211,7 @@ Partial Public Class FrmDepoTalKarsila
                    .STKFISISYKOD = Islemler.Ozellikler.IsyeriKodu,
                                     .STKFISMASMER = Islemler.Ozellikler.MasrafMerkezi})
 
-                Dim Sonuc = New List(Of Obredex.Data.Eta.Manage.ManageStok.IResultStk)
+                Dim Sonuc = New List(Of YObredex.Data.Eta.Manage.ManageStok.IResultStk)
                 Sonuc = mng.InsertStokFis(Islemler.SirketName, lstFis)
                 ''************************ STOK FIS KAYIT ************************
 

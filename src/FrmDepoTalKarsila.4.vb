@@ -227,6 +227,8 @@ Partial Public Class FrmDepoTalKarsila
                         If VarmiStkKod = StkKod Then StkCount = i : Exit For
                     Next
                     If StkCount = -1 Then Msg.Mesaj("Belirtmiş Olduğunuz Stok Kodu / Barkod Bulunamadı ...", True) : Exit Sub
+                    ' The matched pending line is focused, so UrunGetir reads all its fields from that line.
+                    DepoBekleyenKalemGridView1.FocusedRowHandle = StkCount
                     UrunGetir(StkKod, StkBrKod, StkCount)
 
                 End If

@@ -75,7 +75,7 @@ Partial Public Class FrmDepoTalKarsila
     ''' These are Private, unlike the Friend controls, so other forms in the assembly cannot read or
     ''' set them.
     ''' </summary>
-    Private TipGenel As Obredex.Data.Zendaria.Models.MdlFisTip.StokGenel
-    Private TipFis As Obredex.Data.Zendaria.Models.MdlFisTip.Stok
+    Private TipGenel As Obredex.Data.Eta.Models.MdlFisTip.StokGenel
+    Private TipFis As Obredex.Data.Eta.Models.MdlFisTip.Stok
 
 End Class

@@ -219,6 +219,8 @@ Partial Public Class FrmDepoTalep
             txtCarKod.Text = ""
             txtCarUnvan.Text = ""
             txtEvrNo.ReadOnly = True
+            txtEvrNo.Enabled = True
+            txtNot.Text = ""
             txtTar.EditValue = Now
 
             txtEvrNo.Text = ""
@@ -391,6 +393,7 @@ Partial Public Class FrmDepoTalep
                 ' An empty stored value is shown as 0.
                 txtSevNo.Text = If(reader("TALFISSEVNO").ToString.Trim = "", 0, reader("TALFISSEVNO").ToString.Trim)
                 txtDepo.Text = reader("TALFISDEPO").ToString.Trim
+                txtNot.Text = reader("TALFISNOT").ToString.Trim
 
                 txtEvrNo.Enabled = False
 

@@ -241,9 +241,6 @@ VALUES (@TAR,@EVRNO,@CARKOD,@CARUNVAN,
                     Komut.Parameters.AddWithValue("@DEPO", txtDepo.Text)
                     Komut.Parameters.AddWithValue("@NOT", txtNot.Text.Trim)
                     RID = Komut.ExecuteScalar
-                    ' Writing the new id back means a second save on this form updates this
-                    ' request instead of inserting another.
-                    txtId.Text = RID.ToString
 
                     Komut.Parameters.Clear()
                     Komut.CommandText = "UPDATE EVRAKNO SET EVRNO='" & SERVFL & "' WHERE EVRNOMODUL=1 "
@@ -326,6 +323,7 @@ WHERE TALFISID=@ID"
                     If KRSLANANMIK > 0 AndAlso CDec(STKMIK) < KRSLANANMIK Then
                         Msg.Mesaj("Talep Edilen Miktar Karşılanan Miktardan Büyük Olamaz!", True)
                         GridViewDepoTalep.FocusedRowHandle = i
+                        Tran.Rollback()
                         Exit Sub
                     End If
 
@@ -342,6 +340,7 @@ WHERE TALFISID=@ID"
                         If CInt(Komut.ExecuteScalar) = 0 Then
                             Msg.Mesaj("Belirtmiş Olduğunuz Depo Kodu Tabloda Bulunamadı ...", True)
                             GridViewDepoTalep.FocusedRowHandle = i
+                            Tran.Rollback()
                             Exit Sub
                         End If
                     End If
@@ -358,6 +357,7 @@ WHERE TALFISID=@ID"
                         Oku.Close()
                         Msg.Mesaj("Stok Tabloda Bulunamadı ...", True)
                         GridViewDepoTalep.FocusedRowHandle = i
+                        Tran.Rollback()
                         Exit Sub
                     End If
 
@@ -371,6 +371,7 @@ WHERE TALFISID=@ID"
                         If CInt(Komut.ExecuteScalar) = 0 Then
                             Msg.Mesaj("Belirtmiş Olduğunuz Depo Kodu Tabloda Bulunamadı ...", True)
                             GridViewDepoTalep.FocusedRowHandle = i
+                            Tran.Rollback()
                             Exit Sub
                         End If
                     End If
@@ -408,6 +409,9 @@ WHERE TALFISID=@ID"
                 General.SetSirketLog(Moduller.DepoTalepleri, KulKod, RID, "", SirlogKytTipi.Add, SirlogKonu.KartBilgileri)
 
                 Tran.Commit()
+                ' Writing the new id back means a second save on this form updates this
+                ' request instead of inserting another.
+                txtId.Text = RID.ToString
                 Baglan.Close()
 
                 Msg.Mesaj(Msg.Saved, False)

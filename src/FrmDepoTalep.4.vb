@@ -77,9 +77,9 @@ Partial Public Class FrmDepoTalep
             Try
                 ' Negative handles, such as the new-item row, are skipped.
                 If GridViewDepoTalep.FocusedRowHandle >= 0 Then
-                    ' Lines with a fulfilled quantity above zero cannot be deleted. A DBNull value
-                    ' fails CDec and ends in Msg.Hata.
-                    Dim KarsilananMiktar = CDec(GridViewDepoTalep.GetFocusedRowCellValue("KARSILANANMIKTAR"))
+                    ' Lines with a fulfilled quantity above zero cannot be deleted. A line not saved yet
+                    ' has no fulfilled quantity (DBNull) and counts as 0.
+                    Dim KarsilananMiktar = CDec(If(IsDBNull(GridViewDepoTalep.GetFocusedRowCellValue("KARSILANANMIKTAR")), 0, GridViewDepoTalep.GetFocusedRowCellValue("KARSILANANMIKTAR")))
                     If KarsilananMiktar > 0 Then
                         Msg.Mesaj("Karşılanmış Bir Talep Silinemez!", True)
                         Return
@@ -468,7 +468,7 @@ Partial Public Class FrmDepoTalep
     End Sub
     Private Sub btnDisardanAl_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnDisardanAl.ItemClick
         Try
-            Dim dpl As New ObredexForms.FrmImports(GridViewDepoTalep, Obredex.Enums.Moduller.DepoTalep)
+            Dim dpl As New FrmImports(GridViewDepoTalep, Obredex.Enums.Moduller.DepoTalep)
             ' The import form opens without blocking and writes into this grid while the form
             ' stays usable.
             dpl.Show()

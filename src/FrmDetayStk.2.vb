@@ -226,8 +226,8 @@ Partial Public Class FrmDetayStk
 
     Private Sub SimpleButton1_Click(sender As Object, e As EventArgs) Handles SimpleButton1.Click
         Try
-            Dim FrmStkKart As New FrmStkKart
-            FrmStkKart.Eski_stok(stkkod)
+            Dim FrmStkKart As New FrmStkKart2
+            FrmStkKart.Eski(stkkod)
             FrmStkKart.ShowDialog()
         Catch ex As Exception
             Msg.Hata(ex)

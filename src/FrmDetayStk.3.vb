@@ -8,9 +8,9 @@ Partial Public Class FrmDetayStk
 #Region "Menu"
     Private Sub btnUrunKarti_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnUrunKarti.ItemClick
         Try
-            Dim Form As New FrmStkKart
+            Dim Form As New FrmStkKart2
             ' Loads the card for this stock code before showing it modally.
-            Form.Eski_stok(stkkod)
+            Form.Eski(stkkod)
             Form.ShowDialog()
         Catch ex As Exception
             Msg.Hata(ex)

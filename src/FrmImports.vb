@@ -1,4 +1,5 @@
 Imports ObredexCommon
+Imports Convert = System.Convert
 Imports DevExpress.Spreadsheet
 Imports DevExpress.XtraEditors.Controls
 Imports DevExpress.XtraEditors.Repository

@@ -99,10 +99,9 @@ Public Class FrmKategoriEkle
                 comt.Parameters.AddWithValue("@STKGRPACIK5", txtAciklama5.Text.Trim)
                 comt.Parameters.AddWithValue("@STKGRPBIRIM", txtbirim1.Text.Trim)
                 comt.Parameters.AddWithValue("@STKGRPMUHKOD", txtMuhKod.Text.Trim)
-                ' CInt converts the masked text with the current culture and rounds to an integer,
-                ' e.g. "2,50" becomes 2 under banker's rounding; empty text throws and the save
-                ' stops in the Catch.
-                comt.Parameters.AddWithValue("@STKGRPTEDARIKSURE", CInt(txtTedarik.Text.Trim))
+                ' The masked text is read with the current culture and rounded to an integer; empty
+                ' text gives 0.
+                comt.Parameters.AddWithValue("@STKGRPTEDARIKSURE", con.StringToInteger(txtTedarik.Text.Trim))
                 comt.Parameters.AddWithValue("@STKGRPMINTEDMIKTAR", con.DecimalToSting(CStr(txtMinAlisMik.EditValue)))
                 ' With no quality-control group chosen, 0 is stored.
                 comt.Parameters.AddWithValue("@STKGRPKALKONT", If(lkKaliteKontrol.EditValue Is Nothing, 0, lkKaliteKontrol.EditValue))
@@ -133,7 +132,7 @@ Public Class FrmKategoriEkle
                 comt.Parameters.AddWithValue("@STKGRPUSTKOD", txtUstGrupKodu.Text.Trim)
                 comt.Parameters.AddWithValue("@STKGRPBIRIM", txtbirim1.Text.Trim)
                 comt.Parameters.AddWithValue("@STKGRPMUHKOD", txtMuhKod.Text.Trim)
-                comt.Parameters.AddWithValue("@STKGRPTEDARIKSURE", CInt(txtTedarik.Text.Trim))
+                comt.Parameters.AddWithValue("@STKGRPTEDARIKSURE", con.StringToInteger(txtTedarik.Text.Trim))
                 comt.Parameters.AddWithValue("@STKGRPMINTEDMIKTAR", con.DecimalToSting(txtMinAlisMik.Text.Trim))
                 comt.Parameters.AddWithValue("@STKGRPKALKONT", If(lkKaliteKontrol.EditValue Is Nothing, 0, lkKaliteKontrol.EditValue))
                 comt.Parameters.AddWithValue("@STKGRPSATINALMALIMIT", con.DecimalToSting(txtSatinalmaLimit.Text.Trim))

@@ -309,11 +309,11 @@ Partial Public Class FrmListDepoBakiye
 
 
                     'Kartı aç
-                    Dim _stkkart As New FrmStkKart
-                    _stkkart.Eski_stok(_StkKod)
-                    _stkkart.tabStkkart.SelectedTabPage = _stkkart.TabHareket
-                    _stkkart.HareketListele()
+                    Dim _stkkart As New FrmStkKart2
+                    _stkkart.Eski(_StkKod)
                     _stkkart.Show()
+                    ' FrmStkKart2 has no movements tab: the stock's movements open beside it.
+                    Call New FrmDetayStk(_StkKod).Show()
 
                 End If
 

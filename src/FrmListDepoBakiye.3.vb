@@ -54,7 +54,8 @@ Partial Public Class FrmListDepoBakiye
                     FrStk.GridViewsStokFisKalem.SetRowCellValue(i, "STKHARANADEPO", GridViewListDepoBakiye.GetRowCellValue(row, "DEPSTKDEPOKOD"))
                     FrStk.txtstkfisanadepo.Text = ""
                     FrStk.txtstkfiskardepo.Text = ""
-                    FrStk.kolonbekle = True
+                    ' The line is filled: the slip computes its lines again on the user's edits.
+                    FrStk.kolonbekle = False
                 Next
                 FrStk.Show()
             End If
@@ -161,7 +162,7 @@ Partial Public Class FrmListDepoBakiye
                 If stokSatiri.Table.Columns.Contains("STKRAFKODU") Then
                     Dim rafKodu = row("STKRAFKODU")
 
-                    If String.IsNullOrWhiteSpace(Convert.ToString(rafKodu)) Then
+                    If String.IsNullOrWhiteSpace(System.Convert.ToString(rafKodu)) Then
                         row("STKRAFKODU") = stokSatiri("STKRAFKODU")
                     End If
                 End If

@@ -253,7 +253,8 @@ Public Class FrmListKategori
     ''' </summary>
     Private Function NodeKullanimKontrol(ByVal node As TreeListNode) As Boolean
         Try
-            Dim kategori As TSTKGRUP = TryCast(TreeListKategori.GetDataRecordByNode(node), TSTKGRUP)
+            ' The tree is bound to a DataTable, so the category is read from the node itself.
+            Dim kategori As New TSTKGRUP With {.STKGRPKOD = node.GetValue("STKGRPKOD").ToString}
             If kategori IsNot Nothing Then
                 ' Kategorinin kullanıldığı stok kartlarını kontrol et
                 If Baglan.State = ConnectionState.Open Then Baglan.Close()

@@ -119,7 +119,7 @@ Public Class FrmListParti
     ''' </summary>
     Sub Liste()
         Try
-            If Yetki.Parti(Yetki.Parti.Gorebilir, True) = True Then
+            If Yetki.Parti(ObredexCommon.Obredex.Yetki.Parti.Gorebilir, True) = True Then
             Else
                 Return
             End If
@@ -250,7 +250,7 @@ ORDER BY PARTIKOD"
 
     Private Sub GridControl1_DoubleClick(sender As Object, e As EventArgs) Handles GridControl1.DoubleClick
         Try
-            If Yetki.Parti(Yetki.Parti.DetayGor, True) = True Then
+            If Yetki.Parti(ObredexCommon.Obredex.Yetki.Parti.DetayGor, True) = True Then
             Else
                 Return
             End If
@@ -349,7 +349,7 @@ ORDER BY PARTIKOD"
     Private Sub btnYeni_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYeni.ItemClick
         Try
             ' Opening a new batch card needs entry permission.
-            If Yetki.Parti(Yetki.Parti.KayitGirebilir, True) = True Then
+            If Yetki.Parti(ObredexCommon.Obredex.Yetki.Parti.KayitGirebilir, True) = True Then
             Else
                 Return
             End If

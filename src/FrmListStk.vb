@@ -338,8 +338,8 @@ LEFT JOIN KategoriPivot KAT ON T1.STKGRUPKOD = KAT.BaslangicKod
                     ' Setting DialogResult on a form shown with ShowDialog closes it.
                     Me.DialogResult = DialogResult.OK
                 Else
-                    Dim Frm As New FrmStkKart
-                    Frm.Eski_stok(stkKod)
+                    Dim Frm As New FrmStkKart2
+                    Frm.Eski(stkKod)
                     Frm.ShowDialog()
                 End If
 
@@ -435,8 +435,8 @@ LEFT JOIN KategoriPivot KAT ON T1.STKGRUPKOD = KAT.BaslangicKod
     End Sub
     Private Sub btnYeni_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYeni.ItemClick
         Try
-            Dim Frm As New FrmStkKart
-            Frm.Yeni_stok()
+            Dim Frm As New FrmStkKart2
+            Frm.Yeni()
             Frm.Show()
         Catch ex As Exception
             Msg.Hata(ex)

@@ -123,8 +123,8 @@ Public Class FrmListStkBarkod
                     Result.Add(New IResult With {.StkKod = tStkKod, .FiyTip = CStr(row.Item("STKBARFIYTIP")), .KatSayi = CDec(row.Item("STKBARKATSAYI")), .BarkodKod = barkod})
                     Me.DialogResult = DialogResult.OK
                 Else
-                    Dim Frm As New FrmStkKart
-                    Frm.Eski_stok(tStkKod)
+                    Dim Frm As New FrmStkKart2
+                    Frm.Eski(tStkKod)
                     Frm.ShowDialog()
                 End If
             End If

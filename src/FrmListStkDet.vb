@@ -97,9 +97,9 @@ Public Class FrmListStkDet
                     Result.Add(rlt)
                     DialogResult = DialogResult.OK
                 Else
-                    Dim Frm As New FrmStkKart
+                    Dim Frm As New FrmStkKart2
                     ' This opens the card of the related detail code, not the listed stock code.
-                    Frm.Eski_stok(DetayKod)
+                    Frm.Eski(DetayKod)
                     Frm.ShowDialog()
                 End If
             End If

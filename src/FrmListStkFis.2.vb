@@ -10,7 +10,7 @@ Partial Public Class FrmListStkFis
     Dim FormDialog As Boolean = False
     Dim Baglan As New SqlClient.SqlConnection(Command.Connection.ConnectionString)
     Dim Msg As New Obredex.Editors.Messages(ApplicationName)
-    Dim Result As New List(Of IResult)
+    Public Result As New List(Of IResult)
     Dim Yetki As New Obredex.Yetki.Controls(KulInfo.KULYETKIKOD, Command)
     Dim con As New Obredex.Convert
 

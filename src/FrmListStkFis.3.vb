@@ -174,8 +174,8 @@ where STKHARREFNO='" & RefNo & "'"
             KalemStokKod = GridViewUrunFisKalemListesi.GetFocusedRowCellValue("STKHARSTKKOD").ToString.Trim
             If e.Item.Name.ToString.Trim = BarButtonItem3.Name Then
                 If KalemStokKod <> "" Then
-                    Dim FisKart As New FrmStkKart
-                    FisKart.Eski_stok(KalemStokKod)
+                    Dim FisKart As New FrmStkKart2
+                    FisKart.Eski(KalemStokKod)
                     FisKart.ShowDialog()
                 End If
                 Return
@@ -201,11 +201,11 @@ where STKHARREFNO='" & RefNo & "'"
         End Try
     End Sub
 
-    Private Sub GridView2_PopupMenuShowing(sender As Object, e As DevExpress.XtraGrid.Views.Grid.PopupMenuShowingEventArgs)
+    Private Sub GridView2_PopupMenuShowing(sender As Object, e As DevExpress.XtraGrid.Views.Grid.PopupMenuShowingEventArgs) Handles GridViewUrunFisKalemListesi.PopupMenuShowing
         Try
             ' A right-click on a data row replaces the grid's own menu with PopupMenu1. Other
             ' areas keep the default menu.
-            If e.HitInfo.HitTest = DevExpress.XtraGrid.Views.Grid.ViewInfo.GridHitTest.Row Then
+            If e.HitInfo.InRow Then ' HitTest Row alone is only the space beside the cells
                 e.Allow = False
                 PopupMenu1.ShowPopup(GridControl2.PointToScreen(e.Point))
             End If
@@ -242,8 +242,8 @@ where STKHARREFNO='" & RefNo & "'"
 
     Private Sub btnYeniUrunKarti_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYeniUrunKarti.ItemClick
         Try
-            Dim FisKart As New FrmStkKart
-            FisKart.Yeni_stok()
+            Dim FisKart As New FrmStkKart2
+            FisKart.Yeni()
             FisKart.Show()
         Catch ex As Exception
             Msg.Hata(ex)

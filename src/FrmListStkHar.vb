@@ -61,6 +61,9 @@ Public Class FrmListStkHar
             Me.secGCFlag.DataSource = con.EnumToDatatable(GetType(Obredex.Enums.Eta.Gcflag))
             Me.secGCFlag.ValueMember = "ID"
             Me.secGCFlag.DisplayMember = "NAME"
+            Me.secKaynak.DataSource = con.EnumToDatatable(GetType(Obredex.Enums.Eta.Kaynak))
+            Me.secKaynak.ValueMember = "ID"
+            Me.secKaynak.DisplayMember = "NAME"
             Dim GRD As New Obredex.Views.Grid(Me.GridViewUrunFisKalemListesi, Me.BarManager1) : GRD.ListeAyar(50, True)
             List()
             Me.GridViewUrunFisKalemListesi.Focus()
@@ -228,7 +231,7 @@ where 1=1 " & ModulKisiti & refnokod & depotur
     End Sub
     Private Sub btnYeniUrunFisi_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnYeniUrunFisi.ItemClick
         Try
-            Dim _Depo As Integer = Me.GridViewUrunFisKalemListesi.GetFocusedRowCellValue("STKHARDEPOBIT")
+            Dim _Depo As Integer = Me.GridViewUrunFisKalemListesi.GetFocusedRowCellValue("STKFISDEPOBIT")
             ' When the value is zero, all slip types are listed; otherwise the list is built with
             ' (0, 0, 1). In both cases, the first chosen type starts the new slip.
             If _Depo = 0 Then
@@ -253,8 +256,8 @@ where 1=1 " & ModulKisiti & refnokod & depotur
     End Sub
     Private Sub btnYeniUrunKarti_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnYeniUrunKarti.ItemClick
         Try
-            Dim _Form As New FrmStkKart
-            _Form.Yeni_stok()
+            Dim _Form As New FrmStkKart2
+            _Form.Yeni()
             _Form.ShowDialog()
         Catch ex As Exception
 

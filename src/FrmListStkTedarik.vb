@@ -147,8 +147,8 @@ Public Class FrmListStkTedarik
                     DialogResult = DialogResult.OK
                 Else
 
-                    Dim FrmStkKart As New FrmStkKart
-                    FrmStkKart.Eski_stok(StkKod)
+                    Dim FrmStkKart As New FrmStkKart2
+                    FrmStkKart.Eski(StkKod)
                     FrmStkKart.ShowDialog()
 
                 End If

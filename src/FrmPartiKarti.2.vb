@@ -49,6 +49,8 @@ Partial Public Class FrmPartiKarti
             txtcalflag.Properties.DataSource = dt
 
             BaslikGetir()
+            ' A card opened empty starts with the defaults of a new card (source -1, permission 1).
+            If txtdurum.Text = "Yeni Kart" Then yeni()
 
         Catch ex As Exception
             Msg.Hata(ex)

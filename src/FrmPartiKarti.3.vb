@@ -128,7 +128,7 @@ VALUES(@PARTIKOD,@PARTIACIKLAMA,@PARTIBASTAR,
                 cmd.Parameters.AddWithValue("@PARTIBASTAR", If(txtpartibaslama.EditValue Is Nothing Or txtpartibaslama.Text = "", "", CDate(txtpartibaslama.EditValue).ToString("yyyyMMdd")))
                 cmd.Parameters.AddWithValue("@PARTIBITTAR", If(txtpartibitis.EditValue Is Nothing Or txtpartibitis.Text = "", "", CDate(txtpartibitis.EditValue).ToString("yyyyMMdd")))
                 ' The source choice is stored as the text of its value, for example "1".
-                cmd.Parameters.AddWithValue("@PARTIKAYPROG", Convert.ToString(txtmodul.EditValue))
+                cmd.Parameters.AddWithValue("@PARTIKAYPROG", System.Convert.ToString(txtmodul.EditValue))
                 cmd.Parameters.AddWithValue("@PARTIKAYKOD", txtkartkodu.Text.Trim)
                 cmd.Parameters.AddWithValue("@PARTIACIKLAMA1", txtaciklama1.Text.Trim)
                 cmd.Parameters.AddWithValue("@PARTIACIKLAMA2", txtaciklama2.Text.Trim)
@@ -140,15 +140,15 @@ VALUES(@PARTIKOD,@PARTIACIKLAMA,@PARTIBASTAR,
                 cmd.Parameters.AddWithValue("@PARTIOZKOD3", txtozkod3.Text.Trim)
                 cmd.Parameters.AddWithValue("@PARTIOZKOD4", txtozkod4.Text.Trim)
                 cmd.Parameters.AddWithValue("@PARTIOZKOD5", txtozkod5.Text.Trim)
-                cmd.Parameters.AddWithValue("@PARTICALFLAG", Convert.ToString(txtcalflag.EditValue))
+                cmd.Parameters.AddWithValue("@PARTICALFLAG", System.Convert.ToString(txtcalflag.EditValue))
                 ' The value goes through Single and the current culture's ToString, then any comma
                 ' becomes a dot, so a Turkish-culture 12,5 is sent as "12.5". Single keeps about
                 ' seven significant digits, so 123456.78 is sent as "123456.8".
-                cmd.Parameters.AddWithValue("@PARTIEBTEN", Replace(Convert.ToSingle(eni).ToString.Trim, ",", ".").ToString.Trim)
-                cmd.Parameters.AddWithValue("@PARTIEBTBOY", Replace(Convert.ToSingle(boyu).ToString.Trim, ",", ".").ToString.Trim)
-                cmd.Parameters.AddWithValue("@PARTIEBTYUK", Replace(Convert.ToSingle(yukseklik).ToString.Trim, ",", ".").ToString.Trim)
-                cmd.Parameters.AddWithValue("@PARTIEBTHCM", Replace(Convert.ToSingle(hacim).ToString.Trim, ",", "."))
-                cmd.Parameters.AddWithValue("@PARTIEBTAGR", Replace(Convert.ToSingle(agirlik).ToString.Trim, ",", "."))
+                cmd.Parameters.AddWithValue("@PARTIEBTEN", Replace(System.Convert.ToSingle(eni).ToString.Trim, ",", ".").ToString.Trim)
+                cmd.Parameters.AddWithValue("@PARTIEBTBOY", Replace(System.Convert.ToSingle(boyu).ToString.Trim, ",", ".").ToString.Trim)
+                cmd.Parameters.AddWithValue("@PARTIEBTYUK", Replace(System.Convert.ToSingle(yukseklik).ToString.Trim, ",", ".").ToString.Trim)
+                cmd.Parameters.AddWithValue("@PARTIEBTHCM", Replace(System.Convert.ToSingle(hacim).ToString.Trim, ",", "."))
+                cmd.Parameters.AddWithValue("@PARTIEBTAGR", Replace(System.Convert.ToSingle(agirlik).ToString.Trim, ",", "."))
                 cmd.ExecuteNonQuery()
                 Dim miktar As Integer = txtmodul.EditValue
                 trn.Commit()
@@ -160,6 +160,8 @@ VALUES(@PARTIKOD,@PARTIACIKLAMA,@PARTIBASTAR,
                 Dim FlPath As String = Islemler.Path.PartiPath & txtPartiKod.Text.Trim
                 UserDocument1.Getir(FlPath, True)
                 If Baglan.State = ConnectionState.Open Then Baglan.Close()
+                ' The card is saved; Save-and-New then clears it to a new card.
+                txtdurum.Text = "Eski Kart"
                 ' A failure while clearing the form is ignored, so the saved message still appears
                 ' after the commit.
                 Try
@@ -169,7 +171,6 @@ VALUES(@PARTIKOD,@PARTIACIKLAMA,@PARTIBASTAR,
                 Msg.Mesaj(Msg.Saved)
                 ' Clearing the flag stops the navigation buttons from asking about unsaved edits.
                 Bekle = False
-                txtdurum.Text = "Eski Kart"
             Catch hata As Exception
                 If Baglan.State = ConnectionState.Open Then Baglan.Close()
                 Msg.Hata(hata)

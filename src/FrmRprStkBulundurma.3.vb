@@ -37,10 +37,11 @@ FROM DEPO WITH(NOLOCK) ORDER BY DEPKOD"
             adp.Fill(dtb)
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
 
+            chkDepoList.Items.Clear()   ' drops the designer's sample item
             For Dongu = 0 To dtb.Rows.Count - 1
                 ' Value holds DEPKOD, which btnListe reads back as the depot code. The description
                 ' shows code and name.
-                Dim itm As New CheckedListBoxItem(New CheckedListBoxItem(dtb(Dongu).Item("DEPKOD").ToString, dtb(Dongu).Item("DEPADI").ToString))
+                Dim itm As New CheckedListBoxItem(dtb(Dongu).Item("DEPKOD").ToString, dtb(Dongu).Item("DEPADI").ToString)
                 chkDepoList.Items.Add(itm)
             Next
 
@@ -212,6 +213,7 @@ FROM STKHAR WITH(NOLOCK) WHERE STKHARSTKKOD=SS.STKKOD  " & If(chkGenelBakiye.Che
             GridControl1.DataSource = dt
 
             ' Pivot fields copy the caption and field name of every grid column.
+            Pivot.Fields.Clear()
             For Each Kolonlar As DevExpress.XtraGrid.Columns.GridColumn In BandedGridView1.Columns
                 Dim itm As New PivotGridField
                 itm.Caption = Kolonlar.Caption : itm.FieldName = Kolonlar.FieldName
@@ -257,19 +259,19 @@ FROM STKHAR WITH(NOLOCK) WHERE STKHARSTKKOD=SS.STKKOD  " & If(chkGenelBakiye.Che
                 ' purchase orders 3, sales 20 gives -2.
                 Dim ornek As Decimal = Bakiye + If(chkSatinalmaTalep.Checked = True, Talep, 0) + If(chkSatinalmaSiparis.Checked = True, SInaMik, 0)
                 ornek = ornek - If(chkSatisSiparis.Checked = True, SatisMik, 0)
-                ' Only a negative projection is carried forward. From it the optimal level is
-                ' subtracted, or the critical level when there is no optimal level. Example:
-                ' projection -2 with optimal 50 gives -52, so TALEPMIKTAR is 52. A projection of
-                ' 30 counts as 0 and gives -50. When no branch matches, for instance a negative
-                ' optimal with a positive critical level, sonuc stays 0.
+                ' From the projection the optimal level is subtracted, or the critical level when
+                ' there is no optimal level ("((A-F)+D+E)-C"). Example: projection -2 with optimal
+                ' 50 gives -52, so TALEPMIKTAR is 52; a projection of 80 gives 30 surplus. With no
+                ' level only a negative projection counts. When no branch matches, for instance a
+                ' negative optimal with a positive critical level, sonuc stays 0.
                 If Optimal <= 0 And Kritik <= 0 Then
                     sonuc = If(ornek < 0, ornek, 0)
                 ElseIf Optimal > 0 And Kritik <= 0 Then
-                    sonuc = If(ornek < 0, ornek, 0) - Optimal
+                    sonuc = ornek - Optimal
                 ElseIf Optimal = 0 And Kritik > 0 Then
-                    sonuc = If(ornek < 0, ornek, 0) - Kritik
+                    sonuc = ornek - Kritik
                 ElseIf Optimal > 0 And Kritik > 0 Then
-                    sonuc = If(ornek < 0, ornek, 0) - Optimal
+                    sonuc = ornek - Optimal
                 End If
                 ' A positive result is stored as surplus. Anything else is stored, sign flipped,
                 ' as the quantity to order.

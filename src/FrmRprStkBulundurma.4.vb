@@ -21,7 +21,7 @@ Partial Class FrmRprStkBulundurma
     Private Sub btnTemizle_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnTemizle.ItemClick
         Try
 
-            For Each con In GroupControl1.Controls
+            For Each con As Control In GroupControl1.Controls
                 ' The exact type is compared, so subclasses of these editors are not cleared.
                 ' ButtonEdit inherits TextEdit, so the cast is valid. The depot checklist is left
                 ' unchanged.
@@ -32,7 +32,7 @@ Partial Class FrmRprStkBulundurma
                     CType(con, TextEdit).Text = ""
                 End If
             Next
-            For Each con In GroupControl4.Controls
+            For Each con As Control In GroupControl4.Controls
                 If con.GetType = GetType(DevExpress.XtraEditors.ButtonEdit) Then
                     CType(con, TextEdit).Text = ""
                 End If

@@ -1006,7 +1006,7 @@ Partial Class FrmRprStkBulundurma
         'BandedGridColumn9
         '
         Me.BandedGridColumn9.Caption = "Açıklama"
-        Me.BandedGridColumn9.FieldName = "STKACIKLAMA1"
+        Me.BandedGridColumn9.FieldName = "STKACIK1"
         Me.BandedGridColumn9.Name = "BandedGridColumn9"
         Me.BandedGridColumn9.OptionsColumn.ReadOnly = True
         Me.BandedGridColumn9.Visible = True
@@ -1014,28 +1014,28 @@ Partial Class FrmRprStkBulundurma
         'BandedGridColumn12
         '
         Me.BandedGridColumn12.Caption = "Açıklama 2"
-        Me.BandedGridColumn12.FieldName = "STKACIKLAMA2"
+        Me.BandedGridColumn12.FieldName = "STKACIK2"
         Me.BandedGridColumn12.Name = "BandedGridColumn12"
         Me.BandedGridColumn12.OptionsColumn.ReadOnly = True
         '
         'BandedGridColumn13
         '
         Me.BandedGridColumn13.Caption = "Açıklama 3"
-        Me.BandedGridColumn13.FieldName = "STKACIKLAMA3"
+        Me.BandedGridColumn13.FieldName = "STKACIK3"
         Me.BandedGridColumn13.Name = "BandedGridColumn13"
         Me.BandedGridColumn13.OptionsColumn.ReadOnly = True
         '
         'BandedGridColumn14
         '
         Me.BandedGridColumn14.Caption = "Açıklama 4"
-        Me.BandedGridColumn14.FieldName = "STKACIKLAMA4"
+        Me.BandedGridColumn14.FieldName = "STKACIK4"
         Me.BandedGridColumn14.Name = "BandedGridColumn14"
         Me.BandedGridColumn14.OptionsColumn.ReadOnly = True
         '
         'BandedGridColumn15
         '
         Me.BandedGridColumn15.Caption = "Açıklama 5"
-        Me.BandedGridColumn15.FieldName = "STKACIKLAMA5"
+        Me.BandedGridColumn15.FieldName = "STKACIK5"
         Me.BandedGridColumn15.Name = "BandedGridColumn15"
         Me.BandedGridColumn15.OptionsColumn.ReadOnly = True
         '

@@ -188,7 +188,8 @@ STKFTNO from " & Islemler.SirketName & "..STKFISTIP WHERE 1=1 AND STKFTMODUL='" 
                 Msg.Mesaj("Yazdırılacak Veri Bulunamadı ...", True)
                 Exit Sub
             End If
-
+            Dim wizard As New ObredexForms.FrmListDizaynTip(Design.Moduller.Rapor_Stok_Ekstre, "", "", "", GridControl1)
+            wizard.Show()
         Catch ex As Exception
             Msg.Hata(ex)
         End Try

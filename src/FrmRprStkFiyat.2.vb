@@ -148,18 +148,19 @@ Partial Public Class FrmRprStkFiyat
 
 
             ' Each checked item adds a price and currency column pair plus its own aliased join.
-            ' Both the alias and the STKFIYNO filter use the item's position plus one. For
-            ' example, the third item gives FIY3 joined on STKFIYNO = 3. The grid columns built
-            ' below use the same i + 1, so the two loops must stay in step.
+            ' Both the alias and the STKFIYNO filter use the item's price type number (Value).
+            ' For example, type 3 gives FIY3 joined on STKFIYNO = 3. The grid columns built
+            ' below use the same number, so the two loops must stay in step.
             For i = 0 To Me.CheckedListBoxFiyTip.ItemCount - 1
+                Dim n = Me.CheckedListBoxFiyTip.Items(i).Value
                 If CheckedListBoxFiyTip.GetItemChecked(i) = True Then
                     ' A missing price row gives 0 and 'TL'. A row whose currency code is empty
                     ' also shows 'TL'.
-                    fiytip &= "ISNULL(FIY" & i + 1 & ".STKFIYTUTAR, 0) AS FIY" & i + 1 & "," &
-                              "ISNULL(IIF(FIY" & i + 1 & ".STKFIYDOVKOD = '', 'TL', FIY" & i + 1 & ".STKFIYDOVKOD), 'TL') AS FIY" & i + 1 & "DOVKOD,"
+                    fiytip &= "ISNULL(FIY" & n & ".STKFIYTUTAR, 0) AS FIY" & n & "," &
+                              "ISNULL(IIF(FIY" & n & ".STKFIYDOVKOD = '', 'TL', FIY" & n & ".STKFIYDOVKOD), 'TL') AS FIY" & n & "DOVKOD,"
 
-                    sql &= "LEFT JOIN " & ObredexCommon.Islemler.SirketName & "..STKFIYAT FIY" & i + 1 & " WITH(NOLOCK) ON " &
-                           "(FIY" & i + 1 & ".STKFIYSTKKOD = STKKART.STKKOD AND FIY" & i + 1 & ".STKFIYNO = " & i + 1 & ")"
+                    sql &= "LEFT JOIN " & ObredexCommon.Islemler.SirketName & "..STKFIYAT FIY" & n & " WITH(NOLOCK) ON " &
+                           "(FIY" & n & ".STKFIYSTKKOD = STKKART.STKKOD AND FIY" & n & ".STKFIYNO = " & n & ")"
 
                 End If
             Next
@@ -308,8 +309,9 @@ from STKKART
             For i = 0 To Me.CheckedListBoxFiyTip.ItemCount - 1
                 If Me.CheckedListBoxFiyTip.GetItemChecked(i) Then
                     ' The field names must match the aliases built in the query loop above.
+                    Dim n = Me.CheckedListBoxFiyTip.Items(i).Value
                     Dim column As New GridColumn
-                    column.FieldName = "FIY" & (i + 1)
+                    column.FieldName = "FIY" & n
                     column.Caption = Me.CheckedListBoxFiyTip.Items(i).Description
                     column.DisplayFormat.FormatString = "n2"
                     column.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
@@ -317,7 +319,7 @@ from STKKART
                     GridViewDetay.Columns.Add(column)
 
                     Dim column2 As New GridColumn
-                    column2.FieldName = "FIY" & (i + 1) & "DOVKOD"
+                    column2.FieldName = "FIY" & n & "DOVKOD"
                     column2.Caption = Me.CheckedListBoxFiyTip.Items(i).Description & " Döviz Kodu"
                     column2.Visible = True
                     GridViewDetay.Columns.Add(column2)

@@ -219,10 +219,10 @@ Partial Public Class FrmRprStkFiyat
 
     Private Sub GridControl1_DoubleClick(sender As Object, e As EventArgs) Handles GridControl1.DoubleClick
         Try
-            Dim frm As New FrmStkKart
+            Dim frm As New FrmStkKart2
             ' The card opens for the focused row's STKKOD. With no focused row the value is
             ' Nothing, ToString throws, and the error goes to Msg.Hata.
-            frm.Eski_stok(GridViewDetay.GetFocusedRowCellValue("STKKOD").ToString.Trim)
+            frm.Eski(GridViewDetay.GetFocusedRowCellValue("STKKOD").ToString.Trim)
             frm.Show()
         Catch ex As Exception
             Msg.Hata(ex)

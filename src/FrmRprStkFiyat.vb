@@ -14,12 +14,11 @@ Partial Public Class FrmRprStkFiyat
 
     ''' <summary>
     ''' These fields are not WithEvents, so no Handles clause can bind to their events. They are
-    ''' also not created in this declaration, so each one is Nothing until it is assigned. Code that
-    ''' uses the connection, the command or Msg before then gets a NullReferenceException.
+    ''' created here, as the sibling reports create theirs.
     ''' </summary>
-    Private Baglan As SqlConnection
-    Private komut As SqlCommand
-    Private Msg As ObredexCommon.Obredex.Editors.Messages
+    Private Baglan As New SqlConnection(ObredexCommon.Islemler.Command.Connection.ConnectionString)
+    Private komut As New SqlCommand
+    Private Msg As New ObredexCommon.Obredex.Editors.Messages(ObredexCommon.Islemler.ApplicationName)
 
     ''' <summary>
     ''' Bekle is Public, so code outside the form can read or set it. It starts as False until

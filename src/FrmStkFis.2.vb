@@ -48,7 +48,7 @@ Partial Public Class FrmStkFis
             txtstkfisrefno2.Text = ""
             txtstkfistrntar.Text = "" 'Tranfer Tarih
             txtstkfistrnrefno.Text = "" 'Transfer RefNo
-            txtStkFisTipi.Text = "" 'Stok Fis Tipi
+            txtStkFisTipi.Text = FisTipNo 'Stok Fis Tipi (navigation after the first save pages within it)
             txtstkfistrntipi.Checked = False 'Transfer Tip
             txtstkfissevno.Text = ObredexCommon.Islemler.KulSevNo.ToString().Trim() 'Seviye Sayısı 
             ' New slips are always marked as coming from the stock slip module. GizleGoster reads
@@ -259,6 +259,7 @@ Partial Public Class FrmStkFis
                 End If
                 ' The stored type number selects the ManageFisTip settings below.
                 FisTipiNumarasi = dr("STKFISTIPI").ToString.Trim
+                _FisTipNo = FisTipiNumarasi ' Load shows the line customer columns by it, as for a new slip
                 ' The reader must be closed here because CariGetir, ManageFisTip and the line
                 ' query reuse the same command and connection. Only one open reader per connection
                 ' is allowed.
@@ -469,7 +470,7 @@ Partial Public Class FrmStkFis
     Private Sub Txtstkfispartikod_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles txtstkfispartikod.ButtonClick
         Try
             Dim frm As New FrmListParti(True)
-            frm.ShowDialog()
+            If frm.ShowDialog() = DialogResult.OK Then txtstkfispartikod.Text = frm.Result(0).PartiKod
 
         Catch ex As Exception
 

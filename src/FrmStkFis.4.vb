@@ -1,4 +1,5 @@
 Imports ObredexCommon.Islemler
+Imports Convert = System.Convert
 
 Partial Public Class FrmStkFis
     Inherits DevExpress.XtraEditors.XtraForm
@@ -123,7 +124,8 @@ Partial Public Class FrmStkFis
                         If cell.ToString.Trim <> "" Then Msg.Mesaj("Lütfen Stok Seçimi Yapınız ...", True)
                         Exit Select
                     End If
-                    If cell.ToString.Trim = "" Then Exit Select
+                    ' 0 is a card's "no automatic price type" (UrunGetir writes it), not a price number.
+                    If cell.ToString.Trim = "" Or cell.ToString.Trim = "0" Then Exit Select
                     If Baglan.State = ConnectionState.Closed Then Baglan.Open()
                     komut.Connection = Baglan
                     komut.Parameters.Clear()

@@ -443,16 +443,16 @@ Partial Public Class FrmStkFis
                     If x = 0 Then StokKodu = ""
                     If Baglan.State = ConnectionState.Open Then Baglan.Close()
                     If StokKodu = "" Then
-                        Dim frm As New FrmStkKart()
-                        frm.Yeni_stok()
+                        Dim frm As New FrmStkKart2()
+                        frm.Yeni()
                         frm.txtstkkod.Text = GridViewsStokFisKalem.GetFocusedRowCellValue("STKHARSTKKOD").ToString.Trim
                         frm.txtstkcinsi.Text = GridViewsStokFisKalem.GetFocusedRowCellValue("STKHARSTKCINS").ToString.Trim
-                        frm.txtstkbirim.Text = GridViewsStokFisKalem.GetFocusedRowCellValue("STKHARSTKBRM").ToString.Trim
+                        frm.txtbirim1.Text = GridViewsStokFisKalem.GetFocusedRowCellValue("STKHARSTKBRM").ToString.Trim
 
                         frm.Show()
                     Else
-                        Dim frm As New FrmStkKart()
-                        frm.Eski_stok(StokKodu)
+                        Dim frm As New FrmStkKart2()
+                        frm.Eski(StokKodu)
                         frm.Show()
                     End If
 

@@ -279,10 +279,10 @@ Partial Public Class FrmStkFis
             Try
                 ' Manage works through komut, so everything InsertStokFis writes is committed or
                 ' rolled back together with the header and lines.
-                Dim Manage As New Obredex.Data.Eta.Manage.ManageStok(komut, Islemler.MasterName, Islemler.KulKod)
+                Dim Manage As New YObredex.Data.Eta.Manage.ManageStok(komut, Islemler.MasterName, Islemler.KulKod)
                 Dim ListStkFis As New List(Of STKFIS)
                 Dim ListStkHar As New List(Of STKHAR)
-                Dim Result As List(Of ManageStok.IResultStk)
+                Dim Result As List(Of YObredex.Data.Eta.Manage.ManageStok.IResultStk)
                 ' Stok Hareket
                 For i As Integer = 0 To GridViewsStokFisKalem.DataRowCount - 1
                     ' This uses the same skip rule as validation: rows without a stock code are
@@ -403,7 +403,7 @@ Partial Public Class FrmStkFis
                                })
                 ' The header, with its lines attached through STKHARLIST, is passed as a
                 ' one-element list. Result(0) below therefore belongs to this voucher.
-                Result = New List(Of ManageStok.IResultStk)()
+                Result = New List(Of YObredex.Data.Eta.Manage.ManageStok.IResultStk)()
                 ' An empty reference number was sent as 0, an empty currency date as 1900-01-01,
                 ' and all total fields as 0. The values written are whatever InsertStokFis makes
                 ' of these.
@@ -421,7 +421,7 @@ Partial Public Class FrmStkFis
                 txtstkfisrefno2.Text = Result(0).KarRefNo
                 ' The title shows the voucher type code and the new reference number.
                 Me.Text = "Stok Fiş (" & TipFis.STKFTKOD.ToString & ")(" & txtstkfisrefno.Text.Trim & ")"
-                UserStokBakiye1.Getir((GridViewsStokFisKalem.GetFocusedRowCellValue("STKHARSTKKOD")).ToString.Trim)
+                UserStokBakiye1.Getir((GridViewsStokFisKalem.GetFocusedRowCellValue("STKHARSTKKOD") & "").Trim) ' no row is focused here
                 ' A blank level is filled with the current user's level number so that the CInt
                 ' level check on the next save has a value.
                 If txtstkfissevno.Text.Trim = "" Then : txtstkfissevno.Text = Islemler.KulSevNo : End If

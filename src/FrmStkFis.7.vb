@@ -121,8 +121,8 @@ Partial Public Class FrmStkFis
     ''' </summary>
     Private Sub BarButtonItem4_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem4.ItemClick
         Try
-            Dim form As New FrmStkKart
-            form.Yeni_stok()
+            Dim form As New FrmStkKart2
+            form.Yeni()
             form.ShowDialog()
         Catch ex As Exception
             Msg.Hata(ex)
@@ -386,11 +386,11 @@ Partial Public Class FrmStkFis
     Private Sub btnSeciliStokKarti_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSeciliStokKarti.ItemClick
         Try
             Dim StokKod As String = GridViewsStokFisKalem.GetFocusedRowCellValue("STKHARSTKKOD").ToString.Trim
-            Dim Frm As New FrmStkKart
+            Dim Frm As New FrmStkKart2
             If StokKod = "" Then
-                Frm.Yeni_stok()
+                Frm.Yeni()
                 Frm.txtstkcinsi.Text = GridViewsStokFisKalem.GetFocusedRowCellValue("STKHARSTKCINS").ToString.Trim
-                Frm.txtstkbirim.Text = GridViewsStokFisKalem.GetFocusedRowCellValue("STKHARSTKBRM").ToString.Trim
+                Frm.txtbirim1.Text = GridViewsStokFisKalem.GetFocusedRowCellValue("STKHARSTKBRM").ToString.Trim
             Else
                 If Baglan.State = ConnectionState.Open Then Baglan.Close()
                 Baglan.Open()
@@ -404,14 +404,14 @@ Partial Public Class FrmStkFis
                 If Dr.Read Then
                     Dr.Close()
                     If Baglan.State = ConnectionState.Open Then Baglan.Close()
-                    Frm.Eski_stok(StokKod)
+                    Frm.Eski(StokKod)
                 Else
                     Dr.Close()
                     If Baglan.State = ConnectionState.Open Then Baglan.Close()
-                    Frm.Yeni_stok()
+                    Frm.Yeni()
                     Frm.txtstkkod.Text = StokKod
                     Frm.txtstkcinsi.Text = GridViewsStokFisKalem.GetFocusedRowCellValue("STKHARSTKCINS").ToString.Trim
-                    Frm.txtstkbirim.Text = GridViewsStokFisKalem.GetFocusedRowCellValue("STKHARSTKBRM").ToString.Trim
+                    Frm.txtbirim1.Text = GridViewsStokFisKalem.GetFocusedRowCellValue("STKHARSTKBRM").ToString.Trim
                 End If
                 If Baglan.State = ConnectionState.Open Then Baglan.Close()
             End If
@@ -422,8 +422,8 @@ Partial Public Class FrmStkFis
 
     Private Sub btnYeniStkKart_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYeniStkKart.ItemClick
         Try
-            Dim YniFrm As New FrmStkKart
-            YniFrm.Yeni_stok()
+            Dim YniFrm As New FrmStkKart2
+            YniFrm.Yeni()
             YniFrm.ShowDialog()
         Catch ex As Exception
         End Try
@@ -447,6 +447,18 @@ Partial Public Class FrmStkFis
             Ekstre.TekCariGetir(txtstkfiscarkod.Text)
             Ekstre.ShowDialog()
         Catch ex As Exception
+        End Try
+    End Sub
+
+    ''' <summary>Last purchase prices of the focused line's stock (FrmStkSonFiyat); the picked price goes to the line.</summary>
+    Private Sub BtnSonFiyat_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem1.ItemClick
+        Try
+            Dim StokKod As String = (GridViewsStokFisKalem.GetFocusedRowCellValue("STKHARSTKKOD") & "").Trim
+            If StokKod = "" Then Msg.Mesaj("Lütfen Stok Seçimi Yapınız ...", True) : Exit Sub
+            Dim Frm As New FrmStkSonFiyat(Obredex.Enums.Eta.Gcflag.Giris, txtstkfiscarkod.Text.Trim, StokKod)
+            If Frm.ShowDialog() = DialogResult.OK Then GridViewsStokFisKalem.SetFocusedRowCellValue("STKHARFIYAT", Frm.IResult(0).STKHARFIYAT)
+        Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
 End Class

@@ -78,7 +78,7 @@ Partial Public Class FrmStkFis
                 ' SetLockTable is only reached when DeleteStokFis returns, and on failure the
                 ' rollback undoes everything run on MsCmd.
                 gen.GetLockTable(Moduller.Stok)
-                Dim fnk As Manage.ManageStok = New Manage.ManageStok(MsCmd, Islemler.MasterName, Islemler.KulKod)
+                Dim fnk As YObredex.Data.Eta.Manage.ManageStok = New YObredex.Data.Eta.Manage.ManageStok(MsCmd, Islemler.MasterName, Islemler.KulKod)
                 ' A reference number that is not numeric throws inside the transaction, so it is
                 ' rolled back.
                 fnk.DeleteStokFis(CInt(txtstkfisrefno.Text.Trim), Islemler.SirketName)

@@ -1,13 +1,14 @@
 Imports System.ComponentModel
+Imports Convert = System.Convert
 Imports System.Globalization
 Imports System.Linq.Enumerable
 Imports DevExpress.XtraEditors
 Imports DevExpress.XtraEditors.Controls
 Imports System.Data.SqlClient
-Imports TfonCommon.Islemler
-Imports TfonCommon.Islemler.Sorgular
-Imports TfonCommon.Tfon.Enums.Eta
-Imports TfonForms
+Imports ObredexCommon.Islemler
+Imports ObredexCommon.Islemler.Sorgular
+Imports ObredexCommon.Obredex.Enums.Eta
+Imports ObredexForms
 Friend NotInheritable Class FrmStkHizliTanim
     ' STOK PARAMETRESİ verilirse "stok türüne yeni değer" modu; verilmezse
     ' "yeni stok türü" modu açılır.
@@ -142,7 +143,7 @@ Friend NotInheritable Class FrmStkHizliTanim
     End Sub
     Private Sub OzKodSec(sender As Object, e As ButtonPressedEventArgs) Handles EditOzKod.ButtonClick
         Try
-            Using ozkodFormu As New FrmListOzkod(CInt(StokParametreAktarimi.OzKodKonusu(CInt(Parametre("OZKODHEDEF")))), TfonCommon.Tfon.Enums.Moduller.Stok)
+            Using ozkodFormu As New FrmListOzkod(CInt(StokParametreAktarimi.OzKodKonusu(CInt(Parametre("OZKODHEDEF")))), ObredexCommon.Obredex.Enums.Moduller.Stok)
                 If ozkodFormu.ShowDialog(Me) = DialogResult.OK Then OzKod.Text = ozkodFormu.Result(0).OzKod
             End Using
         Catch ex As Exception

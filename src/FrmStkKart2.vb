@@ -16,6 +16,8 @@ Public Class FrmStkKart2
 
         ' InitializeComponent() çağrısından sonra başlatma kodunu ekleyin.
         Dim f As New Obredex.Data.Eta.Repository.StkBirimCombo(Islemler.Command, txtbirim1)
+        ' Values set while the form is built are not edits.
+        Bekle = False
 
 
     End Sub
@@ -305,10 +307,10 @@ Public Class FrmStkKart2
             ' Dinamik kısmı oluştur ve sabit kısımlarla birleştir
             Dim randomPart As String = ""
             Dim ProductcCode As String = txtstkkod.Text.Trim
-            ' Codes shorter than five characters get random digits appended up to five, so two
+            ' Codes shorter than six characters get random digits appended up to six, so two
             ' clicks can give different barcodes.
-            If ProductcCode.Length < 5 Then
-                For i As Integer = ProductcCode.Length + 1 To 5
+            If ProductcCode.Length < 6 Then
+                For i As Integer = ProductcCode.Length + 1 To 6
                     ProductcCode += random.Next(0, 10).ToString()
                 Next
             End If
@@ -318,9 +320,8 @@ Public Class FrmStkKart2
 
             ' Barkod uzunluğunu kontrol et
             If barkod.Length <> 12 Then
-                ' The prefix is six digits and short codes are padded only to five, so only a
-                ' six-digit stock code reaches twelve digits; for example 123456 gives
-                ' 869173123456, and anything else ends up here.
+                ' The prefix is six digits and short codes are padded to six, so only a code
+                ' longer than six characters ends up here; 123456 gives 869173123456.
                 Throw New Exception("Barkod uzunluğu 12 haneli olmalıdır.")
             End If
 
@@ -488,6 +489,7 @@ VALUES(@StkKod,2,@ItemNo,@Tutar,@KdvNo,1)"
                 ' The log call comes before Commit, so a failure there rolls back the card, price
                 ' and barcode.
                 kmTrans.Commit()
+                Bekle = False
                 If Baglan.State = ConnectionState.Open Then Baglan.Close()
                 ' One handler serves both Save buttons; Save & New resets the form instead of
                 ' showing the saved message.
@@ -624,6 +626,11 @@ VALUES(@StkKod,2,@ItemNo,@Tutar,@KdvNo,1)"
 
     End Sub
 
+
+    Private Sub Degisti(sender As Object, e As EventArgs) Handles txtstkkod.EditValueChanged, txtstkcinsi.EditValueChanged, txtbirim1.EditValueChanged, stkkdvno.EditValueChanged, txtSatis.EditValueChanged, txtBarkod.EditValueChanged
+        ' An edit marks the card unsaved, so closing, a new card or a list pick asks first.
+        Bekle = True
+    End Sub
 
     Private Sub FrmStkKart2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 

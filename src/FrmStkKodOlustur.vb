@@ -1,4 +1,5 @@
 Imports DevExpress.XtraEditors
+Imports Convert = System.Convert
 Imports DevExpress.XtraEditors.Controls
 Imports ObredexCommon
 Imports System.Data.SqlClient

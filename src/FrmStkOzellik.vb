@@ -180,7 +180,7 @@ VALUES (@Baslik,@Deger,
             If Bekle = True Then
                 ' OK lets the form close and discards changes. Any other answer keeps the form
                 ' open.
-                If Msg.Sor(Msg.AskCloseSave, True) = DialogResult.OK Then e.Cancel = False Else : e.Cancel = True
+                If Msg.Sor(Msg.AskCloseSave, True) = DialogResult.OK Then e.Cancel = False Else e.Cancel = True
             Else
                 e.Cancel = False
             End If

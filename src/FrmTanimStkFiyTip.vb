@@ -73,6 +73,8 @@ Public Class FrmTanimStkFiyTip
 
 
             Next
+            ' Blanking the 1900 dates above is not a user edit.
+            Bekle = False
 
             ' The type column stores the ID from this enum table and shows its NAME.
             secFiyTip.DataSource = New ObredexCommon.Obredex.Convert().EnumToDatatable(GetType(Eta.Gcflag))
@@ -236,6 +238,7 @@ STKFTFIYTIPI,STKFTFIYDOVKOD,STKFTFIYDOVTUR,STKFTFIYISKYUZ1,STKFTFIYISKYUZ2,STKFT
                     ' Commits only after every row is inserted, so the table never holds a partial
                     ' list.
                     sqlTrans.Commit()
+                    Bekle = False
                     If Baglan.State = ConnectionState.Open Then Baglan.Close()
                     Msg.Mesaj(Msg.Saved, False)
                     GridViewFiyatTipTanim.FocusedRowHandle = 0

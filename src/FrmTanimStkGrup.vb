@@ -75,6 +75,10 @@ Public Class FrmTanimStkGrup
             Dim dataDT As New DataTable
             dadadaSDData.Fill(dataDT)
             GridControl1.DataSource = dataDT
+            ' The parent-code column chooses among the codes in the grid.
+            RepositoryItemLookUpEdit1.DataSource = New DataView(dataDT, "ISNULL(STKGRPKOD,'') <> ''", "STKGRPKOD", DataViewRowState.CurrentRows)
+            RepositoryItemLookUpEdit1.ValueMember = "STKGRPKOD"
+            RepositoryItemLookUpEdit1.DisplayMember = "STKGRPKOD"
             Baglan.Close()
 
             '---Bos satirlar olusturuluyor...
@@ -204,6 +208,7 @@ VALUES(@STKGRPKOD,@STKGRPADI,@STKGRPADI2,
                     End If
                 Next
                 Tran.Commit()
+                Bekle = False
 
                 If Baglan.State = ConnectionState.Open Then Baglan.Close()
                 Msg.Mesaj(Msg.Saved, False)

@@ -1,3 +1,4 @@
+Imports Convert = System.Convert
 Imports DevExpress.XtraBars
 Imports DevExpress.XtraGrid.Views.Base
 Imports DevExpress.XtraGrid.Views.Grid
@@ -316,6 +317,60 @@ Public Class FrmTanimStkKod
         ' Only the grid row is removed here; the database changes when the brand list is saved.
         If Msg.Sor("Seçili marka bu stok türünden çıkarılsın mı? Kaydet ile uygulanacaktır.", False) <> DialogResult.OK Then Return
         ViewStokTuruMarka.DeleteRow(ViewStokTuruMarka.FocusedRowHandle)
+    End Sub
+    ''' <summary>
+    ''' Seçili stok türünün markalarını transaction ile kaydeder ve yeniden yükler.
+    ''' </summary>
+    Private Sub StokTuruMarkaKaydet(sender As Object, e As ItemClickEventArgs)
+        Dim StokTuruID As Integer = SeciliStokTuruID
+        If StokTuruID <= 0 Then
+            BilgiGoster("Önce stok türünü kaydedip seçin.")
+            Return
+        End If
+
+        Try
+            ViewStokTuruMarka.PostEditor()
+            If Not ViewStokTuruMarka.UpdateCurrentRow() Then Return
+            Using Baglanti As New SqlConnection(Islemler.Command.Connection.ConnectionString)
+                Baglanti.Open()
+                Using Transaction As SqlTransaction = Baglanti.BeginTransaction()
+                    Try
+                        For Each Kayit As DataRow In StokTuruMarkalari.Rows
+                            If Kayit.RowState = DataRowState.Unchanged Then Continue For
+                            Using Komut As New SqlCommand()
+                                Komut.Connection = Baglanti
+                                Komut.Transaction = Transaction
+                                If Kayit.RowState = DataRowState.Deleted Then
+                                    Komut.CommandText = "DELETE FROM " & Islemler.SirketName & "..TSTKTURUMARKA WHERE ID=@ID AND STOKTURUID=@STOKTURUID"
+                                    Komut.Parameters.Add("@ID", SqlDbType.Int).Value = Kayit("ID", DataRowVersion.Original)
+                                Else
+                                    Dim Ad As String = Convert.ToString(Kayit("AD")).Trim()
+                                    If Ad = "" Then Throw New Exception("Marka adı boş bırakılamaz.")
+                                    If Kayit.RowState = DataRowState.Added Then
+                                        Komut.CommandText = "INSERT INTO " & Islemler.SirketName & "..TSTKTURUMARKA(STOKTURUID,AD,SIRA) VALUES(@STOKTURUID,@AD,@SIRA)"
+                                    Else
+                                        Komut.CommandText = "UPDATE " & Islemler.SirketName & "..TSTKTURUMARKA SET AD=@AD,SIRA=@SIRA WHERE ID=@ID AND STOKTURUID=@STOKTURUID"
+                                        Komut.Parameters.Add("@ID", SqlDbType.Int).Value = Kayit("ID")
+                                    End If
+                                    Komut.Parameters.Add("@AD", SqlDbType.NVarChar, 100).Value = Ad
+                                    Komut.Parameters.Add("@SIRA", SqlDbType.SmallInt).Value = Convert.ToInt32(Kayit("SIRA"))
+                                End If
+                                Komut.Parameters.Add("@STOKTURUID", SqlDbType.Int).Value = StokTuruID
+                                Komut.ExecuteNonQuery()
+                            End Using
+                        Next
+                        Transaction.Commit()
+                    Catch
+                        Transaction.Rollback()
+                        Throw
+                    End Try
+                End Using
+            End Using
+            StokTuruMarkalariniYukle(StokTuruID)
+            BilgiGoster("Seçili stok türünün markaları kaydedildi.")
+        Catch ex As Exception
+            HataGoster("Markalar kaydedilemedi.", ex)
+        End Try
     End Sub
     ''' <summary>
     ''' Stok türü tanımlarını kaydeder ve yeniden yükler.

@@ -412,6 +412,26 @@ Partial Public Class FrmTanimStkParametre
         ViewStokTuruMarka.DeleteRow(ViewStokTuruMarka.FocusedRowHandle)
     End Sub
 
+    Private Sub StokTuruMarkaKaydet(ByVal sender As Object, ByVal e As ItemClickEventArgs) Handles BtnStokTuruMarkaKaydet.ItemClick
+        ' Brands hang under a saved stock type, like the sub-headings.
+        Dim StokTuruID As Integer = SeciliStokTuruID
+        If StokTuruID <= 0 Then
+            BilgiGoster("Önce stok türünü kaydedip seçin.")
+            Return
+        End If
+
+        Try
+            ViewStokTuruMarka.PostEditor()
+            If Not ViewStokTuruMarka.UpdateCurrentRow() Then Return
+            StokTuruMarkalariniKaydet(StokTuruID)
+            ' The reload gives new rows their IDs and resets RowState.
+            StokTuruMarkalariniYukle(StokTuruID)
+            BilgiGoster("Seçili stok türünün markaları kaydedildi.")
+        Catch ex As Exception
+            HataGoster("Markalar kaydedilemedi.", ex)
+        End Try
+    End Sub
+
     Private Sub StokTuruKaydet(ByVal sender As Object, ByVal e As ItemClickEventArgs) Handles BtnStokTuruKaydet.ItemClick
         Try
             ' PostEditor and UpdateCurrentRow write the open cell edit into the DataTable first;

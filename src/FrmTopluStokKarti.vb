@@ -633,7 +633,7 @@ Public Class FrmTopluStokKarti
             trn = Baglan.BeginTransaction()
             cmd.Transaction = trn
             Try
-                Dim xx As New ManageStok(cmd, MasterName, KulKod)
+                Dim xx As New YObredex.Data.Eta.Manage.ManageStok(cmd, MasterName, KulKod)
                 xx.CreateStok(ListStk)
                 trn.Commit()
                 Msg.Mesaj("Kartlar Başarıyla Oluşturuldu ...", False)

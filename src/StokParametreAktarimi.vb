@@ -1,3 +1,4 @@
+Imports Convert = System.Convert
 Imports ObredexCommon
 
 ''' <summary>

@@ -1,3 +1,4 @@
+Imports Convert = System.Convert
 Imports System.Data.SqlClient
 Imports ObredexCommon
 Imports ObredexCommon.Obredex.Editors
@@ -217,6 +218,44 @@ Partial Public Class FrmTanimStkParametre
                                 x.Parameters.Add("@AKTIF", SqlDbType.Int).Value = Convert.ToBoolean(SatirY("AKTIF"))
                             End If
                             x.Parameters.Add("@PARAMETREID", SqlDbType.Int).Value = ParametreID
+                            x.ExecuteNonQuery()
+                        End Using
+                    Next
+                    islem.Commit()
+                Catch ex As Exception
+                    islem.Rollback()
+                    Throw
+                End Try
+            End Using
+        End Using
+    End Sub
+    Private Sub StokTuruMarkalariniKaydet(StokTuruID As Integer)
+        Using baglanti As New SqlConnection(Islemler.Command.Connection.ConnectionString)
+            baglanti.Open()
+            Using islem As SqlTransaction = baglanti.BeginTransaction
+                Try
+                    For Each SatirY As DataRow In StokTuruMarkalari.Rows
+                        If SatirY.RowState = DataRowState.Unchanged Then Continue For
+                        Using x As New SqlCommand
+                            x.Connection = baglanti
+                            x.Transaction = islem
+                            If SatirY.RowState = DataRowState.Deleted Then
+                                x.CommandText = "DELETE FROM " & SirketName & "..TSTKTURUMARKA WHERE ID=@ID AND STKTURUID=@STKTURUID"
+                                x.Parameters.Add("@ID", SqlDbType.Int).Value = SatirY("ID", DataRowVersion.Original)
+                            Else
+                                Dim AdText As String = Convert.ToString(SatirY("AD")).Trim
+                                If AdText = "" Then Throw New Exception("Marka adı boş bırakılamaz.")
+                                If SatirY.RowState = DataRowState.Added Then
+                                    x.CommandText = "INSERT INTO " & SirketName & "..TSTKTURUMARKA(STKTURUID,AD,SIRA) VALUES(@STKTURUID,@AD,@SIRA)"
+                                Else
+                                    x.CommandText = "UPDATE " & SirketName & "..TSTKTURUMARKA SET AD=@AD,SIRA=@SIRA WHERE ID=@ID AND STKTURUID=@STKTURUID"
+                                    x.Parameters.Add("@ID", SqlDbType.Int).Value = SatirY("ID")
+                                End If
+                                x.Parameters.Add("@AD", SqlDbType.VarChar, 100).Value = AdText
+                                x.Parameters.Add("@SIRA", SqlDbType.Int).Value = Convert.ToInt32(SatirY("SIRA"))
+                            End If
+                            ' New rows have no STKTURUID of their own; the argument gives it.
+                            x.Parameters.Add("@STKTURUID", SqlDbType.Int).Value = StokTuruID
                             x.ExecuteNonQuery()
                         End Using
                     Next

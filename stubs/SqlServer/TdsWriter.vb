@@ -80,7 +80,7 @@ Friend Class TdsWriter
         For i = 0 To r.Columns.Count - 1
             Dim c = Describe(r.Columns(i), r.Rows, i)
             cols.Add(c)
-            I32(0) : U16(&H5)   ' user type; flags nullable, updatable
+            I32(0) : U16(&H9)   ' user type; flags nullable, updatable "unknown" as SQL Server sends for table columns (0 would make DataTable.Load columns read-only)
             TypeInfo(c)
             BVarChar(If(r.Columns(i).Name, ""))
         Next

@@ -43,7 +43,13 @@ Public Module Ortam
                           bitti.Set()
                       End Try
                   End Sub)
-        bitti.Wait()
+        If Not bitti.Wait(TimeSpan.FromMinutes(2)) Then
+            ' An unanswered dialog holds the UI thread: close every open form so that the next tests can run.
+            Kurtar = True
+            bitti.Wait(TimeSpan.FromSeconds(30))
+            Kurtar = False
+            Throw New TimeoutException("The form did not finish (an unanswered dialog?)")
+        End If
         If hata IsNot Nothing Then Throw New Exception(hata.Message, hata)
     End Sub
 
@@ -112,7 +118,15 @@ Public Module Ortam
         Mesajlar.Clear() : Yanitlar.Clear() : Bekleyenler.Clear()
     End Sub
 
+    Private Kurtar As Boolean
+
     Private Sub Denetle(sender As Object, e As EventArgs)
+        If Kurtar Then
+            For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+                f.Close()
+            Next
+            Return
+        End If
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
                 Mesajlar.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))

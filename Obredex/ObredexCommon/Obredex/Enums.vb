@@ -74,6 +74,7 @@ Namespace ObredexCommon.Obredex.Enums.Design
         Irsaliye = 5
         DepoTalep = 6
         Rapor_Stok_Fiyat = 7
+        Rapor_Stok_Ekstre = 8
     End Enum
 End Namespace
 
@@ -127,7 +128,7 @@ Namespace ObredexCommon.Obredex.Enums.Eta
         StokKartı = 1
         Add = 1
         PartiKayit = 1
-        StokFisi = 2
+        StokFisi = 3    ' the slip list and the statement read SIRLOGKYTTIPI 3
     End Enum
 
     ''' <summary>STKDETAY.STKDETTIP: identical, similar or alternative codes of a stock.</summary>

@@ -42,6 +42,7 @@ Namespace ObredexForms
                 Gorunum.ExportToXlsx(yol)
                 Msg.Mesaj("Dışa verildi: " & yol)
                 DialogResult = DialogResult.OK
+                If Not Modal Then Close()   ' opened with Show
             Catch ex As Exception
                 Msg.Hata(ex)
             End Try

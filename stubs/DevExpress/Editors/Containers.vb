@@ -16,6 +16,15 @@ Namespace DevExpress.XtraEditors
 
         Public ReadOnly Property IconOptions As FormIconOptions
 
+        ' Control.DeviceDpi (.NET 4.7) is missing under Mono: the screen's DPI.
+        Public Shadows ReadOnly Property DeviceDpi As Integer
+            Get
+                Using g = CreateGraphics()
+                    Return CInt(g.DpiY)
+                End Using
+            End Get
+        End Property
+
         ' Bar item shortcuts come first, before the focused control sees the key.
         Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
             For Each m In BarManagers.ToArray()

@@ -16,6 +16,7 @@ Namespace DevExpress.XtraEditors
             fProperties = CreateProperties()
             fProperties.OwnerEdit = Me
             SetStyle(ControlStyles.Selectable, True)
+            SetStyle(ControlStyles.SupportsTransparentBackColor, True)
             TabStop = False
             Size = New Size(100, 20)
         End Sub

@@ -152,7 +152,6 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public ReadOnly Property OptionsNavigation As New GridOptionsNavigation
         Public ReadOnly Property OptionsPrint As New GridOptionsPrint
         Public ReadOnly Property OptionsDetail As New GridOptionsDetail
-        Public ReadOnly Property OptionsFind As New GridOptionsFind
 
         Public Event CellValueChanged As CellValueChangedEventHandler
         Public Event FocusedRowChanged As FocusedRowChangedEventHandler
@@ -194,6 +193,8 @@ Namespace DevExpress.XtraGrid.Views.Base
             fFocused = If(DataRowCount > 0, 0, GridControl.InvalidRowHandle)
             fFocusedKey = KeyOf(GetRow(fFocused))
             FocusedRowSet()
+            ' No list and no focus before or after (a view joined to its grid in the designer): nothing changed.
+            If fList Is Nothing AndAlso prev = fFocused Then Return
             RaiseEvent FocusedRowChanged(Me, New FocusedRowChangedEventArgs(prev, fFocused))
             RaiseEvent FocusedRowObjectChanged(Me, New FocusedRowObjectChangedEventArgs(fFocused, GetRow(fFocused)))
         End Sub
@@ -228,8 +229,6 @@ Namespace DevExpress.XtraGrid.Views.Base
         End Sub
         Friend Overridable Sub CellValueSet(rowHandle As Integer, fieldName As String, value As Object)
         End Sub
-        Friend Overridable Sub BestFitColumn(column As GridColumn)
-        End Sub
 
         Public Overrides Sub RefreshData()
             SummariesDirty = True
@@ -237,7 +236,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             CheckFocus()
         End Sub
 
-        Public Sub PopulateColumns()
+        Friend Sub PopulateColumns()
             Columns.Clear()
             If fList Is Nothing Then Return
             For Each p As PropertyDescriptor In ListBindingHelper.GetListItemProperties(fList)
@@ -278,10 +277,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             End Get
         End Property
 
-        Public Function IsValidRowHandle(rowHandle As Integer) As Boolean
-            Return GetRow(rowHandle) IsNot Nothing
-        End Function
-
         Public Function GetRow(rowHandle As Integer) As Object
             If rowHandle = GridControl.NewItemRowHandle AndAlso pendingNew IsNot Nothing Then Return pendingNew
             If fList Is Nothing OrElse rowHandle < 0 OrElse rowHandle >= fList.Count Then Return Nothing
@@ -290,10 +285,6 @@ Namespace DevExpress.XtraGrid.Views.Base
 
         Public Function GetDataRow(rowHandle As Integer) As DataRow
             Return RowOf(GetRow(rowHandle))
-        End Function
-
-        Public Function GetFocusedRow() As Object
-            Return GetRow(fFocused)
         End Function
 
         Public Function GetFocusedDataRow() As DataRow
@@ -404,6 +395,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             If column.DisplayFormat.FormatType <> DevExpress.Utils.FormatType.None AndAlso column.DisplayFormat.FormatString <> "" Then Return column.DisplayFormat.GetDisplayText(value)
             Dim edit = column.ColumnEdit
             If edit IsNot Nothing AndAlso edit.DisplayFormat.FormatType <> DevExpress.Utils.FormatType.None AndAlso edit.DisplayFormat.FormatString <> "" Then Return edit.DisplayFormat.GetDisplayText(value)
+            If TypeOf edit Is RepositoryItemImageComboBox Then Return edit.GetDisplayText(value)
             If TypeOf value Is DateTime Then Return DirectCast(value, DateTime).ToString("d")
             Return If(value Is Nothing OrElse IsDBNull(value), "", System.Convert.ToString(value))
         End Function
@@ -540,12 +532,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             SummariesDirty = True
             RaiseEvent RowDeleted(Me, New DevExpress.Data.RowDeletedEventArgs(rowHandle, item))
             CheckFocus()
-        End Sub
-
-        Public Sub DeleteSelectedRows()
-            For Each h In GetSelectedRows().OrderByDescending(Function(x) x)
-                DeleteRow(h)
-            Next
         End Sub
 
         ' ---- selection ----
@@ -689,33 +675,13 @@ Namespace DevExpress.XtraGrid.Views.Base
             SortInfo.Clear()
         End Sub
 
-        Public Property ActiveFilterString As String
-            Get
-                Return ActiveFilter.FilterString
-            End Get
-            Set(value As String)
-                ActiveFilter.FilterString = value
-            End Set
-        End Property
-
-        Public Property ActiveFilterCriteria As DevExpress.Data.Filtering.CriteriaOperator
-            Get
-                Return ActiveFilter.NonColumnFilterCriteria
-            End Get
-            Set(value As DevExpress.Data.Filtering.CriteriaOperator)
-                ActiveFilter.NonColumnFilterCriteria = value
-            End Set
-        End Property
-
         Public Sub ClearColumnsFilter()
             ActiveFilter.Clear()
         End Sub
 
+        ' No find panel is drawn, so there is no find text to clear.
         Public Sub ClearFindFilter()
-            FindFilterText = ""
         End Sub
-
-        Public Property FindFilterText As String = ""
 
         ' Applies a row filter to the bound DataView (the only kind of list that filters).
         Friend Sub SetRowFilter(filter As String)
@@ -770,39 +736,12 @@ Namespace DevExpress.XtraGrid.Views.Base
             ExportToXlsx(filePath)
         End Sub
 
-        Public Sub ExportToXls(filePath As String)
-            ExportToXlsx(filePath)
-        End Sub
-
-        Public Sub ExportToXls(filePath As String, options As DevExpress.XtraPrinting.XlsExportOptions)
-            ExportToXlsx(filePath)
-        End Sub
-
-        Public Sub ExportToCsv(filePath As String)
-            Dim headers As List(Of String) = Nothing
-            Dim rows = ExportData(headers)
-            DevExpress.XtraPrinting.SheetFile.WriteCsv(filePath, headers, rows)
-        End Sub
-
-        Public Sub ExportToCsv(filePath As String, options As DevExpress.XtraPrinting.CsvExportOptions)
-            ExportToCsv(filePath)
-        End Sub
-
         Public Sub SaveLayoutToXml(xmlFile As String)
             LayoutFile.Save(xmlFile, Columns.Cast(Of Object))
         End Sub
 
         Public Sub RestoreLayoutFromXml(xmlFile As String)
             LayoutFile.Restore(xmlFile, Columns.Cast(Of Object))
-            ColumnsChanged()
-        End Sub
-
-        Public Sub SaveLayoutToStream(stream As IO.Stream)
-            LayoutFile.Save(stream, Columns.Cast(Of Object))
-        End Sub
-
-        Public Sub RestoreLayoutFromStream(stream As IO.Stream)
-            LayoutFile.Restore(stream, Columns.Cast(Of Object))
             ColumnsChanged()
         End Sub
     End Class

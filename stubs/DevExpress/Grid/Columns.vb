@@ -138,12 +138,6 @@ Namespace DevExpress.XtraGrid.Columns
             End Set
         End Property
 
-        Public ReadOnly Property AbsoluteIndex As Integer
-            Get
-                Return If(fView Is Nothing, -1, fView.Columns.IndexOf(Me))
-            End Get
-        End Property
-
         ' Type of the bound field.
         Public ReadOnly Property ColumnType As Type
             Get
@@ -151,10 +145,6 @@ Namespace DevExpress.XtraGrid.Columns
                 Return fView.FieldType(fFieldName)
             End Get
         End Property
-
-        Public Sub BestFit()
-            If fView IsNot Nothing Then fView.BestFitColumn(Me)
-        End Sub
 
         Friend Sub Changed()
             If fView IsNot Nothing Then fView.ColumnsChanged()
@@ -184,32 +174,15 @@ Namespace DevExpress.XtraGrid.Columns
             Return Me.FirstOrDefault(Function(c) String.Equals(c.FieldName, fieldName, StringComparison.OrdinalIgnoreCase))
         End Function
 
-        Public Function ColumnByName(name As String) As GridColumn
-            Return Me.FirstOrDefault(Function(c) c.Name = name)
-        End Function
-
         Public Sub AddRange(columns As GridColumn())
             For Each c In columns
                 Add(c)
             Next
         End Sub
 
-        Public Overloads Function Add() As GridColumn
-            Dim c As New GridColumn
-            Add(c)
-            Return c
-        End Function
-
-        Public Function AddField(fieldName As String) As GridColumn
+        Friend Function AddField(fieldName As String) As GridColumn
             Dim c As New GridColumn With {.FieldName = fieldName, .Name = "col" & fieldName}
             Add(c)
-            Return c
-        End Function
-
-        Public Function AddVisible(fieldName As String, caption As String) As GridColumn
-            Dim c = AddField(fieldName)
-            c.Caption = caption
-            c.Visible = True
             Return c
         End Function
 

@@ -22,24 +22,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             End Set
         End Property
 
-        Public Property NonColumnFilter As String
-            Get
-                Return FilterString
-            End Get
-            Set(value As String)
-                FilterString = value
-            End Set
-        End Property
-
-        Friend Property FilterString As String
-            Get
-                Return If(fCriteria Is Nothing, "", fCriteria.ToString())
-            End Get
-            Set(value As String)
-                NonColumnFilterCriteria = CriteriaOperator.Parse(value)
-            End Set
-        End Property
-
         Public Sub Clear()
             NonColumnFilterCriteria = Nothing
         End Sub

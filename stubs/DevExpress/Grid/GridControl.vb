@@ -36,8 +36,6 @@ Namespace DevExpress.XtraGrid
         Public ReadOnly Property LevelTree As New GridLevelTree
         Public ReadOnly Property EmbeddedNavigator As New GridEmbeddedNavigator
         Public Property MenuManager As Object
-        Public Property UseEmbeddedNavigator As Boolean
-        Public Property DataMember As String = ""
 
         Public Property DataSource As Object
             Get
@@ -64,12 +62,6 @@ Namespace DevExpress.XtraGrid
                     value.Attach()
                 End If
             End Set
-        End Property
-
-        Public ReadOnly Property FocusedView As BaseView
-            Get
-                Return fMainView
-            End Get
         End Property
 
         Public Sub RefreshDataSource()
@@ -117,19 +109,14 @@ Namespace DevExpress.XtraGrid
         Friend Sub DoClick(e As EventArgs)
             OnClick(e)
         End Sub
-
-        Public Sub ExportToXlsx(filePath As String)
-            Dim v = TryCast(fMainView, ColumnView)
-            If v IsNot Nothing Then v.ExportToXlsx(filePath)
-        End Sub
     End Class
 
     ' The drawn grid inside a GridControl.
     Friend Class GridDataGrid
         Inherits DataGridView
 
-        ' Enter while a cell is being typed in: the view closes the editor (it does not move down a row).
-        Friend EnterInEditor As Func(Of Boolean)
+        ' Dialog keys (Enter, Escape) go to the view first while a cell editor is open.
+        Friend DialogKey As Func(Of Keys, Boolean)
         ' Keys go to the view first; a key it handles is not processed by the grid.
         Friend KeyHandler As Action(Of KeyEventArgs)
 
@@ -139,7 +126,7 @@ Namespace DevExpress.XtraGrid
         End Sub
 
         Protected Overrides Function ProcessDialogKey(keyData As Keys) As Boolean
-            If keyData = Keys.Enter AndAlso IsCurrentCellInEditMode AndAlso EnterInEditor IsNot Nothing AndAlso EnterInEditor() Then Return True
+            If DialogKey IsNot Nothing AndAlso DialogKey(keyData) Then Return True
             Return MyBase.ProcessDialogKey(keyData)
         End Function
 
@@ -177,8 +164,6 @@ Namespace DevExpress.XtraGrid
 
     Public Class GridLevelNode
         Public Property RelationName As String
-        Public Property LevelTemplate As BaseView
-        Public ReadOnly Property Nodes As New List(Of GridLevelNode)
     End Class
 
     Public Class GridLevelTree
@@ -189,7 +174,6 @@ Namespace DevExpress.XtraGrid
         Public Property Name As String
         Public Property Column As GridColumn
         Public Property ColumnApplyTo As GridColumn
-        Public Property ApplyToRow As Boolean
         Public Property Rule As DevExpress.XtraEditors.FormatConditionRuleBase
     End Class
 
@@ -207,12 +191,6 @@ Namespace DevExpress.XtraGrid
         Public Property FieldName As String = ""
         Public Property DisplayFormat As String = ""
         Public Property Tag As Object
-
-        Public ReadOnly Property SummaryValue As Object
-            Get
-                Return fValue
-            End Get
-        End Property
 
         ' Sum, count, average, min or max over the view's rows (as filtered).
         Friend Sub Compute(view As ColumnView, column As GridColumn)
@@ -280,9 +258,7 @@ Namespace DevExpress.XtraGrid
         End Sub
         Public Sub New(summaryType As DevExpress.Data.SummaryItemType, fieldName As String, showInGroupColumnFooter As GridColumn, displayFormat As String)
             MyBase.New(summaryType, fieldName, displayFormat)
-            Me.ShowInGroupColumnFooter = showInGroupColumnFooter
         End Sub
-        Public Property ShowInGroupColumnFooter As GridColumn
     End Class
 
     Public Class GridColumnSummaryItemCollection

@@ -15,7 +15,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         Private dgv As DataGridView
         Private syncPending, syncing As Boolean
-        Private activeEdit As BaseEdit, editColumn As GridColumn, editKey As Object
+        Private activeEdit As BaseEdit, editColumn As GridColumn, editKey As Object, typedChar As Char
         Private ruleRows As Dictionary(Of GridFormatRule, HashSet(Of Object))
         Private fIndicatorWidth As Integer = -1, fRowHeight As Integer = -1, fColumnPanelRowHeight As Integer = -1
 
@@ -72,9 +72,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Sub ExpandAllGroups()
         End Sub
 
-        Public Sub CollapseAllGroups()
-        End Sub
-
         Public Property TopRowIndex As Integer
             Get
                 Return If(Live(), Math.Max(0, dgv.FirstDisplayedScrollingRowIndex), 0)
@@ -107,9 +104,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
             AddHandler dgv.Scroll, AddressOf GridScroll
             AddHandler dgv.RowPostPaint, AddressOf GridRowPostPaint
             AddHandler dgv.GotFocus, AddressOf GridGotFocus
+            AddHandler dgv.KeyPress, AddressOf GridKeyPress
             AddHandler fGrid.Leave, AddressOf GridGotFocus
             AddHandler fGrid.Footer.Paint, AddressOf FooterPaint
-            fGrid.Grid.EnterInEditor = AddressOf EnterInEditor
+            fGrid.Grid.DialogKey = AddressOf DialogKey
             fGrid.Grid.KeyHandler = AddressOf GridKeyDown
             MyBase.Attach()
             ColumnsChanged()
@@ -132,14 +130,14 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 RemoveHandler dgv.EditingControlShowing, AddressOf GridEditingControlShowing
                 RemoveHandler dgv.DoubleClick, AddressOf GridDoubleClick
                 RemoveHandler dgv.Click, AddressOf GridClick
-                RemoveHandler dgv.MouseUp, AddressOf GridMouseUp
                 RemoveHandler dgv.ColumnWidthChanged, AddressOf GridColumnWidthChanged
                 RemoveHandler dgv.Scroll, AddressOf GridScroll
                 RemoveHandler dgv.RowPostPaint, AddressOf GridRowPostPaint
                 RemoveHandler dgv.GotFocus, AddressOf GridGotFocus
+                RemoveHandler dgv.KeyPress, AddressOf GridKeyPress
                 RemoveHandler fGrid.Leave, AddressOf GridGotFocus
                 RemoveHandler fGrid.Footer.Paint, AddressOf FooterPaint
-                fGrid.Grid.EnterInEditor = Nothing
+                fGrid.Grid.DialogKey = Nothing
                 fGrid.Grid.KeyHandler = Nothing
                 dgv.DataSource = Nothing
                 dgv.Columns.Clear()
@@ -181,6 +179,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Finally
                 syncing = False
             End Try
+            ColumnsChanged()
             fGrid.Footer.Invalidate()
         End Sub
 
@@ -216,7 +215,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 dgv.RowHeadersVisible = OptionsView.ShowIndicator
                 If fIndicatorWidth > 0 Then dgv.RowHeadersWidth = Math.Max(4, fIndicatorWidth)
                 If fRowHeight > 0 Then dgv.RowTemplate.Height = fRowHeight
-                dgv.ColumnHeadersVisible = OptionsView.ShowColumnHeaders
                 If OptionsView.ColumnHeaderAutoHeight = DefaultBoolean.True Then
                     dgv.ColumnHeadersDefaultCellStyle.WrapMode = DataGridViewTriState.True
                     dgv.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.AutoSize
@@ -267,7 +265,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
                     If Not String.IsNullOrEmpty(c.ToolTip) Then dc.ToolTipText = c.ToolTip
                     cols.Add(dc)
                 Next
-                dgv.AutoSizeColumnsMode = If(OptionsView.ColumnAutoWidth, DataGridViewAutoSizeColumnsMode.Fill, DataGridViewAutoSizeColumnsMode.None)
+                ' ColumnAutoWidth keeps the designer widths: Mono's DataGridView repaints without end in Fill mode once it scrolls.
+                dgv.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
                 dgv.Columns.AddRange(cols.ToArray())
                 fGrid.Footer.Visible = OptionsView.ShowFooter
                 fGrid.CaptionLabel.Visible = OptionsView.ShowViewCaption
@@ -421,7 +420,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Dim key = KeyOf(GetRow(rowHandle))
             For Each r In FormatRules
                 If Not ruleRows(r).Contains(key) Then Continue For
-                If Not (r.ApplyToRow OrElse r.ColumnApplyTo Is column OrElse (r.ColumnApplyTo Is Nothing AndAlso r.Column Is column)) Then Continue For
+                If Not (r.ColumnApplyTo Is column OrElse (r.ColumnApplyTo Is Nothing AndAlso r.Column Is column)) Then Continue For
                 Dim ra = DirectCast(r.Rule, FormatConditionRuleExpression).Appearance
                 If ra.Options.UseBackColor Then a.BackColor = ra.BackColor
                 If ra.Options.UseForeColor Then a.ForeColor = ra.ForeColor
@@ -432,7 +431,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Private Sub GridRowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs)
             If CustomDrawRowIndicatorEvent Is Nothing OrElse Not dgv.RowHeadersVisible Then Return
             Dim b As New Rectangle(e.RowBounds.Left, e.RowBounds.Top, dgv.RowHeadersWidth, e.RowBounds.Height)
-            Dim a As New RowIndicatorCustomDrawEventArgs(e.RowIndex, e.Graphics, b)
+            Dim a As New RowIndicatorCustomDrawEventArgs(e.RowIndex)
             RaiseEvent CustomDrawRowIndicator(Me, a)
             If Not String.IsNullOrEmpty(a.Info.DisplayText) Then
                 Dim flags = TextFormatFlags.VerticalCenter Or If(a.Appearance.TextOptions.HAlignment = HorzAlignment.Far, TextFormatFlags.Right,
@@ -552,12 +551,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
             e.Cancel = False
         End Sub
 
-        Public ReadOnly Property ActiveEditor As BaseEdit
-            Get
-                Return activeEdit
-            End Get
-        End Property
-
         Public ReadOnly Property IsEditing As Boolean
             Get
                 Return activeEdit IsNot Nothing OrElse (dgv IsNot Nothing AndAlso dgv.IsCurrentCellInEditMode)
@@ -577,6 +570,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         ' Shows the column's repository editor over the cell; its value is written back when it closes.
         Private Sub OpenEditor(rowHandle As Integer, c As GridColumn)
             If dgv Is Nothing OrElse Not CanEdit(c) Then Return
+            If activeEdit IsNot Nothing AndAlso editColumn Is c AndAlso Object.Equals(editKey, KeyOf(GetRow(rowHandle))) Then Return
             CloseEditor()
             Dim ci = GridIndexOf(c)
             If ci < 0 OrElse rowHandle < 0 OrElse rowHandle >= dgv.Rows.Count Then Return
@@ -591,6 +585,29 @@ Namespace DevExpress.XtraGrid.Views.Grid
             dgv.Controls.Add(ed)
             ed.BringToFront()
             ed.Focus()
+            ' A key typed on the cell starts the editor's text, as typing into a cell does.
+            Dim box = ed.Controls.OfType(Of TextBox)().FirstOrDefault()
+            If typedChar <> Nothing AndAlso box IsNot Nothing AndAlso Not TypeOf ed Is PopupBaseEdit Then
+                box.Text = typedChar
+                box.SelectionStart = 1
+            End If
+            typedChar = Nothing
+        End Sub
+
+        ' The key that opened the editor reaches the grid before or after the editor shows: it is kept or passed on.
+        Private Sub GridKeyPress(sender As Object, e As KeyPressEventArgs)
+            Dim c = If(dgv.CurrentCell Is Nothing, Nothing, ColumnOf(dgv.CurrentCell.ColumnIndex))
+            If Char.IsControl(e.KeyChar) OrElse c Is Nothing OrElse Not UsesEditor(c) Then Return
+            If activeEdit Is Nothing Then
+                typedChar = e.KeyChar
+            Else
+                Dim box = activeEdit.Controls.OfType(Of TextBox)().FirstOrDefault()
+                If box IsNot Nothing AndAlso Not TypeOf activeEdit Is PopupBaseEdit Then
+                    box.SelectedText = e.KeyChar
+                    box.SelectionStart = box.TextLength
+                End If
+                e.Handled = True
+            End If
         End Sub
 
         Private Function EditHandle() As Integer
@@ -653,23 +670,22 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         Private Sub EditorKeyDown(sender As Object, e As KeyEventArgs)
             fGrid.RaiseEditorKeyDown(e)
-            If e.Handled Then Return
-            Select Case e.KeyCode
-                Case Keys.Enter
-                    e.Handled = True : e.SuppressKeyPress = True
-                    CloseEditor()
-                    dgv.Focus()
-                    If OptionsNavigation.EnterMoveNextColumn Then MoveNextCell()
-                Case Keys.Escape
-                    e.Handled = True : e.SuppressKeyPress = True
-                    HideEditor()
-                    dgv.Focus()
-            End Select
         End Sub
 
-        Private Function EnterInEditor() As Boolean
-            dgv.EndEdit()
-            If OptionsNavigation.EnterMoveNextColumn Then MoveNextCell()
+        ' Enter and Escape in a cell editor close it (the grid does not move down a row).
+        Private Function DialogKey(keyData As Keys) As Boolean
+            If keyData <> Keys.Enter AndAlso keyData <> Keys.Escape Then Return False
+            If activeEdit Is Nothing AndAlso Not dgv.IsCurrentCellInEditMode Then Return False
+            Dim e As New KeyEventArgs(keyData)
+            fGrid.RaiseEditorKeyDown(e)
+            If e.Handled Then Return True
+            If keyData = Keys.Escape Then
+                HideEditor()
+            Else
+                CloseEditor()
+                If OptionsNavigation.EnterMoveNextColumn Then MoveNextCell()
+            End If
+            dgv.Focus()
             Return True
         End Function
 
@@ -731,6 +747,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             RaiseClick(e)
         End Sub
 
+        ' A right click asks for the view's menu (the handler shows its own and clears Allow).
         Private Sub GridMouseUp(sender As Object, e As MouseEventArgs)
             If e.Button <> MouseButtons.Right Then Return
             Dim p = fGrid.PointToClient(dgv.PointToScreen(e.Location))
@@ -753,13 +770,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 Case Else
                     hi.HitTest = If(dgv.ClientRectangle.Contains(p), GridHitTest.EmptyRow, GridHitTest.None)
             End Select
-            If ht.RowIndex >= 0 Then hi.RowHandle = ht.RowIndex
-            If ht.ColumnIndex >= 0 Then hi.Column = ColumnOf(ht.ColumnIndex)
             Return hi
-        End Function
-
-        Public Function CalcHitInfo(x As Integer, y As Integer) As GridHitInfo
-            Return CalcHitInfo(New Point(x, y))
         End Function
 
         ' ---- columns ----
@@ -767,11 +778,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Sub BestFitColumns()
             If Not Live() OrElse OptionsView.ColumnAutoWidth Then Return
             dgv.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
-        End Sub
-
-        Friend Overrides Sub BestFitColumn(column As GridColumn)
-            Dim i = GridIndexOf(column)
-            If i >= 0 AndAlso Not OptionsView.ColumnAutoWidth Then dgv.AutoResizeColumn(i, DataGridViewAutoSizeColumnMode.AllCells)
         End Sub
 
         ' The column chooser: every column that may be shown, with a check for shown.

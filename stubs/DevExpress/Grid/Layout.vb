@@ -34,16 +34,8 @@ Namespace DevExpress.XtraGrid.Views.Base
             ToXml(columns).Save(path)
         End Sub
 
-        Public Sub Save(stream As IO.Stream, columns As IEnumerable(Of Object))
-            ToXml(columns).Save(stream)
-        End Sub
-
         Public Sub Restore(path As String, columns As IEnumerable(Of Object))
             If IO.File.Exists(path) Then FromXml(XDocument.Load(path), columns)
-        End Sub
-
-        Public Sub Restore(stream As IO.Stream, columns As IEnumerable(Of Object))
-            FromXml(XDocument.Load(stream), columns)
         End Sub
 
     End Module

@@ -47,8 +47,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Property AutoPopulateColumns As Boolean = True
         Public Property AllowFixedGroups As DefaultBoolean = DefaultBoolean.Default
         Public Property AutoExpandAllGroups As Boolean
-        Public Property AllowAddRows As DefaultBoolean = DefaultBoolean.Default
-        Public Property AllowDeleteRows As DefaultBoolean = DefaultBoolean.Default
         Public Property PopulateServiceColumns As Boolean
     End Class
 
@@ -72,14 +70,13 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End Set
         End Property
         Public Property EnableAppearanceFocusedCell As Boolean = True
-        Public Property EnableAppearanceFocusedRow As Boolean = True
         Public Property CheckBoxSelectorColumnWidth As Integer
         Public Property CheckBoxSelectorField As String = ""
     End Class
 
     Public Class GridOptionsView
         Inherits ViewOptionsBase
-        Private fFooter As Boolean, fIndicator As Boolean = True, fAutoWidth As Boolean = True, fHeaders As Boolean = True
+        Private fFooter As Boolean, fIndicator As Boolean = True, fAutoWidth As Boolean = True
         Public Property ShowFooter As Boolean
             Get
                 Return fFooter
@@ -104,86 +101,51 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 fAutoWidth = value : Notify()
             End Set
         End Property
-        Public Property ShowColumnHeaders As Boolean
-            Get
-                Return fHeaders
-            End Get
-            Set(value As Boolean)
-                fHeaders = value : Notify()
-            End Set
-        End Property
         Public Property ShowGroupPanel As Boolean = True
         Public Property ShowAutoFilterRow As Boolean
         Public Property ColumnHeaderAutoHeight As DefaultBoolean = DefaultBoolean.Default
         Public Property NewItemRowPosition As NewItemRowPosition
         Public Property RowAutoHeight As Boolean
         Public Property EnableAppearanceEvenRow As Boolean
-        Public Property EnableAppearanceOddRow As Boolean
         Public Property ShowDetailButtons As Boolean = True
         Public Property ShowGroupedColumns As Boolean
         Public Property ShowViewCaption As Boolean
         Public Property ShowVerticalLines As DefaultBoolean = DefaultBoolean.Default
-        Public Property ShowHorizontalLines As DefaultBoolean = DefaultBoolean.Default
     End Class
 
     Public Class GridOptionsCustomization
         Public Property AllowFilter As Boolean = True
         Public Property AllowGroup As Boolean = True
         Public Property AllowSort As Boolean = True
-        Public Property AllowColumnMoving As Boolean = True
-        Public Property AllowColumnResizing As Boolean = True
-        Public Property AllowQuickHideColumns As Boolean = True
     End Class
 
     Public Class GridOptionsFilter
         Public Property AllowFilterEditor As Boolean = True
-        Public Property AllowColumnMRUFilterList As Boolean = True
-        Public Property AllowMRUFilterList As Boolean = True
     End Class
 
     Public Class GridOptionsMenu
         Public Property EnableColumnMenu As Boolean = True
         Public Property EnableFooterMenu As Boolean = True
-        Public Property EnableGroupPanelMenu As Boolean = True
     End Class
 
     Public Class GridOptionsNavigation
         Public Property EnterMoveNextColumn As Boolean
-        Public Property AutoMoveRowFocus As Boolean = True
-        Public Property AutoFocusNewRow As Boolean
     End Class
 
     Public Class GridOptionsPrint
         Public Property AutoWidth As Boolean = True
-        Public Property PrintHeader As Boolean = True
-        Public Property PrintFooter As Boolean = True
     End Class
 
     Public Class GridOptionsDetail
         Public Property EnableMasterViewMode As Boolean = True
-        Public Property ShowDetailTabs As Boolean = True
-    End Class
-
-    Public Class GridOptionsFind
-        Public Property AlwaysVisible As Boolean
-        Public Property ShowFindButton As Boolean = True
-        Public Property ShowClearButton As Boolean = True
-        Public Property FindNullPrompt As String = ""
     End Class
 
     Public Class GridViewAppearances
         Public ReadOnly Property FocusedRow As New AppearanceObject
-        Public ReadOnly Property FocusedCell As New AppearanceObject
-        Public ReadOnly Property SelectedRow As New AppearanceObject
         Public ReadOnly Property HeaderPanel As New AppearanceObject
         Public ReadOnly Property GroupPanel As New AppearanceObject
         Public ReadOnly Property GroupRow As New AppearanceObject
         Public ReadOnly Property BandPanel As New AppearanceObject
-        Public ReadOnly Property Row As New AppearanceObject
-        Public ReadOnly Property EvenRow As New AppearanceObject
-        Public ReadOnly Property OddRow As New AppearanceObject
-        Public ReadOnly Property FooterPanel As New AppearanceObject
-        Public ReadOnly Property ViewCaption As New AppearanceObject
     End Class
 
     Public Class InitNewRowEventArgs
@@ -216,7 +178,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Sub
         Public ReadOnly Property RowHandle As Integer
         Public ReadOnly Property Appearance As AppearanceObject
-        Public Property HighPriority As Boolean
     End Class
 
     Public Delegate Sub RowStyleEventHandler(sender As Object, e As RowStyleEventArgs)
@@ -224,28 +185,23 @@ Namespace DevExpress.XtraGrid.Views.Grid
     Public Class IndicatorObjectInfoArgs
         Public Property IsRowIndicator As Boolean = True
         Public Property DisplayText As String = ""
-        Public Property Bounds As Rectangle
     End Class
 
     Public Class RowIndicatorCustomDrawEventArgs
         Inherits EventArgs
-        Public Sub New(rowHandle As Integer, graphics As Graphics, bounds As Rectangle)
-            Me.RowHandle = rowHandle : Me.Graphics = graphics : Me.Bounds = bounds
-            Info.Bounds = bounds
+        Public Sub New(rowHandle As Integer)
+            Me.RowHandle = rowHandle
         End Sub
         Public ReadOnly Property RowHandle As Integer
-        Public ReadOnly Property Graphics As Graphics
-        Public ReadOnly Property Bounds As Rectangle
         Public ReadOnly Property Info As New IndicatorObjectInfoArgs
         Public ReadOnly Property Appearance As New AppearanceObject
-        Public Property Handled As Boolean
     End Class
 
     Public Delegate Sub RowIndicatorCustomDrawEventHandler(sender As Object, e As RowIndicatorCustomDrawEventArgs)
 
     Public Class PopupMenuShowingEventArgs
         Inherits EventArgs
-        Public Sub New(hitInfo As ViewInfo.GridHitInfo, point As Point)
+        Friend Sub New(hitInfo As ViewInfo.GridHitInfo, point As Point)
             Me.HitInfo = hitInfo : Me.Point = point
         End Sub
         Public ReadOnly Property HitInfo As ViewInfo.GridHitInfo
@@ -272,21 +228,15 @@ Namespace DevExpress.XtraGrid.Views.Grid.ViewInfo
 
     Public Class GridHitInfo
         Public Property HitTest As GridHitTest
-        Public Property RowHandle As Integer = GridControl.InvalidRowHandle
-        Public Property Column As GridColumn
         Public ReadOnly Property InRowCell As Boolean
             Get
                 Return HitTest = GridHitTest.RowCell
             End Get
         End Property
+        ' On a row: one of its cells, its indicator, or the row itself.
         Public ReadOnly Property InRow As Boolean
             Get
-                Return HitTest = GridHitTest.RowCell OrElse HitTest = GridHitTest.RowIndicator OrElse HitTest = GridHitTest.Row
-            End Get
-        End Property
-        Public ReadOnly Property InColumn As Boolean
-            Get
-                Return HitTest = GridHitTest.Column
+                Return HitTest = GridHitTest.Row OrElse HitTest = GridHitTest.RowCell OrElse HitTest = GridHitTest.RowIndicator
             End Get
         End Property
     End Class

@@ -67,7 +67,7 @@ Namespace DevExpress.XtraBars.Navigation
         End Sub
 
         Public ReadOnly Property Pages As NavigationPageCollection
-        Public ReadOnly Property Appearance As New AppearanceObject
+        Public Shadows ReadOnly Property Appearance As New AppearanceObject
         Public Property RegularSize As Size
 
         Public Property SelectedPage As NavigationPageBase

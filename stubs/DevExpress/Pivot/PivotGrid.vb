@@ -13,28 +13,14 @@ Namespace DevExpress.XtraPivotGrid
         DataArea
     End Enum
 
-    Public Enum PivotSummaryType
-        Count
-        Sum
-        Min
-        Max
-        Average
-    End Enum
-
     Public Class PivotGridField
         Private fArea As PivotArea = PivotArea.FilterArea
         Friend Owner As PivotGridControl
-        Public Sub New()
-        End Sub
-        Public Sub New(fieldName As String, area As PivotArea)
-            Me.FieldName = fieldName : fArea = area
-        End Sub
         Public Property Name As String = ""
         Public Property FieldName As String = ""
         Public Property Caption As String = ""
         Public Property AreaIndex As Integer
         Public Property Visible As Boolean = True
-        Public Property SummaryType As PivotSummaryType = PivotSummaryType.Sum
         Public Property Area As PivotArea
             Get
                 Return fArea
@@ -164,7 +150,7 @@ Namespace DevExpress.XtraPivotGrid
         End Function
 
         ' Recomputes the table from the data source and the fields' areas.
-        Public Sub RefreshData()
+        Friend Sub RefreshData()
             If initializing Then Return
             fieldList.Items.Clear()
             For Each f In Fields.Where(Function(x) x.Visible)
@@ -229,7 +215,7 @@ Namespace DevExpress.XtraPivotGrid
                              Next
                              For i = 0 To dataCols.Count - 1
                                  Dim vals As List(Of Object) = Nothing
-                                 If cells.TryGetValue(rk & ChrW(2) & dataCols(i).Item1 & ChrW(2) & dataCols(i).Item2.FieldName, vals) Then r(rowF.Count + i) = Summarize(vals, dataCols(i).Item2.SummaryType)
+                                 If cells.TryGetValue(rk & ChrW(2) & dataCols(i).Item1 & ChrW(2) & dataCols(i).Item2.FieldName, vals) Then r(rowF.Count + i) = Sum(vals)
                              Next
                              t.Rows.Add(r)
                          End Sub
@@ -240,33 +226,18 @@ Namespace DevExpress.XtraPivotGrid
             Return t
         End Function
 
-        Private Shared Function Summarize(vals As List(Of Object), kind As PivotSummaryType) As Object
-            If kind = PivotSummaryType.Count Then Return CDec(vals.Count)
+        Private Shared Function Sum(vals As List(Of Object)) As Object
             Dim nums As New List(Of Decimal)
             For Each v In vals
                 Dim d As Decimal
                 If TypeOf v Is IConvertible AndAlso Decimal.TryParse(Convert.ToString(v, CultureInfo.CurrentCulture), NumberStyles.Any, CultureInfo.CurrentCulture, d) Then nums.Add(d)
             Next
-            If nums.Count = 0 Then Return DBNull.Value
-            Select Case kind
-                Case PivotSummaryType.Min : Return nums.Min()
-                Case PivotSummaryType.Max : Return nums.Max()
-                Case PivotSummaryType.Average : Return nums.Average()
-                Case Else : Return nums.Sum()
-            End Select
+            Return If(nums.Count = 0, DBNull.Value, CObj(nums.Sum()))
         End Function
 
         Public Sub ExportToXlsx(filePath As String)
             Dim headers = result.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName).ToList()
             DevExpress.XtraPrinting.SheetFile.WriteXlsx(filePath, "Pivot", headers, result.Rows.Cast(Of DataRow).Select(Function(r) r.ItemArray).ToList())
-        End Sub
-
-        Public Sub ExportToXlsx(filePath As String, options As DevExpress.XtraPrinting.XlsxExportOptions)
-            ExportToXlsx(filePath)
-        End Sub
-
-        Public Sub ExportToXls(filePath As String)
-            ExportToXlsx(filePath)
         End Sub
     End Class
 

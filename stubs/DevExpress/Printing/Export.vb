@@ -1,6 +1,5 @@
 ' Stand-in for DevExpress.XtraPrinting export options and DevExpress.Export (commercial, not served); the sheets
 ' themselves are written with ClosedXML.
-Imports System.Globalization
 Imports ClosedXML.Excel
 
 Namespace DevExpress.Export
@@ -14,8 +13,6 @@ End Namespace
 Namespace DevExpress.XtraPrinting
 
     Public Class XlsxExportOptions
-        Public Property SheetName As String = ""
-        Public Property ShowGridLines As Boolean = True
     End Class
 
     Public Class XlsxExportOptionsEx
@@ -23,15 +20,7 @@ Namespace DevExpress.XtraPrinting
         Public Property ExportType As DevExpress.Export.ExportType
     End Class
 
-    Public Class XlsExportOptions
-        Public Property SheetName As String = ""
-    End Class
-
-    Public Class CsvExportOptions
-        Public Property Separator As String = ";"
-    End Class
-
-    ' Writes a header row and value rows to an xlsx or csv file.
+    ' Writes a header row and value rows to an xlsx file.
     Friend Module SheetFile
 
         Public Sub WriteXlsx(path As String, sheetName As String, headers As IList(Of String), rows As IEnumerable(Of Object()))
@@ -72,20 +61,6 @@ Namespace DevExpress.XtraPrinting
             If s = "" Then s = "Sayfa1"
             Return If(s.Length > 31, s.Substring(0, 31), s)
         End Function
-
-        Public Sub WriteCsv(path As String, headers As IList(Of String), rows As IEnumerable(Of Object()))
-            Dim sep = CultureInfo.CurrentCulture.TextInfo.ListSeparator
-            Dim q = Function(v As Object) As String
-                        Dim s = If(v Is Nothing OrElse IsDBNull(v), "", Convert.ToString(v))
-                        Return If(s.Contains(sep) OrElse s.Contains("""") OrElse s.Contains(vbLf), """" & s.Replace("""", """""") & """", s)
-                    End Function
-            Using w As New IO.StreamWriter(path, False, Text.Encoding.UTF8)
-                w.WriteLine(String.Join(sep, headers.Select(Function(h) q(h))))
-                For Each row In rows
-                    w.WriteLine(String.Join(sep, row.Select(Function(v) q(v))))
-                Next
-            End Using
-        End Sub
 
     End Module
 

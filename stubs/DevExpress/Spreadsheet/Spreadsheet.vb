@@ -34,11 +34,6 @@ Namespace DevExpress.Spreadsheet
             End Get
         End Property
 
-        Public ReadOnly Property IsEmpty As Boolean
-            Get
-                Return fValue Is Nothing
-            End Get
-        End Property
         Public ReadOnly Property IsNumeric As Boolean
             Get
                 Return TypeOf fValue Is Double
@@ -49,16 +44,6 @@ Namespace DevExpress.Spreadsheet
                 Return TypeOf fValue Is Date
             End Get
         End Property
-        Public ReadOnly Property IsText As Boolean
-            Get
-                Return TypeOf fValue Is String
-            End Get
-        End Property
-        Public ReadOnly Property IsBoolean As Boolean
-            Get
-                Return TypeOf fValue Is Boolean
-            End Get
-        End Property
         Public ReadOnly Property NumericValue As Double
             Get
                 Return If(TypeOf fValue Is Double, CDbl(fValue), If(TypeOf fValue Is Date, CDate(fValue).ToOADate(), 0))
@@ -67,16 +52,6 @@ Namespace DevExpress.Spreadsheet
         Public ReadOnly Property DateTimeValue As DateTime
             Get
                 Return If(TypeOf fValue Is Date, CDate(fValue), If(TypeOf fValue Is Double, DateTime.FromOADate(CDbl(fValue)), DateTime.MinValue))
-            End Get
-        End Property
-        Public ReadOnly Property TextValue As String
-            Get
-                Return TryCast(fValue, String)
-            End Get
-        End Property
-        Public ReadOnly Property BooleanValue As Boolean
-            Get
-                Return TypeOf fValue Is Boolean AndAlso CBool(fValue)
             End Get
         End Property
 
@@ -100,16 +75,6 @@ Namespace DevExpress.Spreadsheet
         Public ReadOnly Property LeftColumnIndex As Integer
         Public ReadOnly Property BottomRowIndex As Integer
         Public ReadOnly Property RightColumnIndex As Integer
-        Public ReadOnly Property RowCount As Integer
-            Get
-                Return BottomRowIndex - TopRowIndex + 1
-            End Get
-        End Property
-        Public ReadOnly Property ColumnCount As Integer
-            Get
-                Return RightColumnIndex - LeftColumnIndex + 1
-            End Get
-        End Property
         Default Public ReadOnly Property Item(rowOffset As Integer, columnOffset As Integer) As Cell
             Get
                 Return New Cell(Sheet, TopRowIndex + rowOffset, LeftColumnIndex + columnOffset)
@@ -128,24 +93,9 @@ Namespace DevExpress.Spreadsheet
         Friend Sub New(sheet As Worksheet, row As Integer, column As Integer)
             MyBase.New(sheet, row, column, row, column)
         End Sub
-        Public ReadOnly Property RowIndex As Integer
-            Get
-                Return TopRowIndex
-            End Get
-        End Property
-        Public ReadOnly Property ColumnIndex As Integer
-            Get
-                Return LeftColumnIndex
-            End Get
-        End Property
         Public ReadOnly Property Value As CellValue
             Get
                 Return New CellValue(Sheet.ValueAt(TopRowIndex, LeftColumnIndex))
-            End Get
-        End Property
-        Public ReadOnly Property DisplayText As String
-            Get
-                Return Value.ToString()
             End Get
         End Property
     End Class

@@ -84,7 +84,7 @@ Namespace DevExpress.XtraTab
         Public Event SelectedPageChanging As TabPageChangingEventHandler
         Public Event SelectedPageChanged As TabPageChangedEventHandler
 
-        Public ReadOnly Property Appearance As New AppearanceObject
+        Public Shadows ReadOnly Property Appearance As New AppearanceObject
 
         Public Property HeaderLocation As TabHeaderLocation
             Get

@@ -137,22 +137,13 @@ Namespace DevExpress.XtraTreeList.Nodes
             End Get
         End Property
 
-        Public Function GetDisplayText(column As Object) As String
-            Dim v = GetValue(column)
-            Return If(v Is Nothing OrElse IsDBNull(v), "", Convert.ToString(v))
-        End Function
     End Class
 
     Public Class TreeListNodes
         Inherits List(Of TreeListNode)
-        Public ReadOnly Property FirstNode As TreeListNode
+        Friend ReadOnly Property FirstNode As TreeListNode
             Get
                 Return If(Count > 0, Me(0), Nothing)
-            End Get
-        End Property
-        Public ReadOnly Property LastNode As TreeListNode
-            Get
-                Return If(Count > 0, Me(Count - 1), Nothing)
             End Get
         End Property
     End Class
@@ -181,7 +172,6 @@ Namespace DevExpress.XtraTreeList
 
     Public Class TreeListOptionsView
         Public Property ShowIndicator As Boolean = True
-        Public Property ShowColumns As Boolean = True
         Public Property ShowAutoFilterRow As Boolean
     End Class
 
@@ -197,8 +187,6 @@ Namespace DevExpress.XtraTreeList
         Private shown As New List(Of TreeListNode)
         Private updating As Integer, syncing As Boolean
         Private Const Indent As Integer = 16
-
-        Public Event FocusedNodeChanged As EventHandler
 
         Public Sub New()
             Columns = New TreeListColumnCollection(Me)
@@ -279,7 +267,6 @@ Namespace DevExpress.XtraTreeList
             End If
             fFocused = Nodes.FirstNode
             RowsChanged()
-            RaiseEvent FocusedNodeChanged(Me, EventArgs.Empty)
         End Sub
 
         Private Shared Function ColumnValue(item As Object, field As String) As Object
@@ -340,11 +327,6 @@ Namespace DevExpress.XtraTreeList
             Return AllNodes().FirstOrDefault(Function(n) KeyText(n.GetValue(KeyFieldName)) = k)
         End Function
 
-        Public Function FindNodeByFieldValue(fieldName As String, value As Object) As TreeListNode
-            Dim k = KeyText(value)
-            Return AllNodes().FirstOrDefault(Function(n) KeyText(n.GetValue(fieldName)) = k)
-        End Function
-
         Public Function GetDataRecordByNode(node As TreeListNode) As Object
             Return If(node Is Nothing, Nothing, node.Data)
         End Function
@@ -358,7 +340,6 @@ Namespace DevExpress.XtraTreeList
                 fFocused = value
                 If value IsNot Nothing Then MakeNodeVisible(value)
                 ShowFocus()
-                RaiseEvent FocusedNodeChanged(Me, EventArgs.Empty)
             End Set
         End Property
 
@@ -429,7 +410,6 @@ Namespace DevExpress.XtraTreeList
                         .Tag = c, .FillWeight = Math.Max(1, c.Width), .SortMode = DataGridViewColumnSortMode.NotSortable})
                 Next
                 grid.RowHeadersVisible = OptionsView.ShowIndicator
-                grid.ColumnHeadersVisible = OptionsView.ShowColumns
             Finally
                 syncing = False
             End Try
@@ -491,10 +471,7 @@ Namespace DevExpress.XtraTreeList
         Private Sub GridCurrentCellChanged(sender As Object, e As EventArgs)
             If syncing OrElse grid.CurrentRow Is Nothing Then Return
             Dim n = TryCast(grid.CurrentRow.Tag, TreeListNode)
-            If n IsNot Nothing AndAlso n IsNot fFocused Then
-                fFocused = n
-                RaiseEvent FocusedNodeChanged(Me, EventArgs.Empty)
-            End If
+            If n IsNot Nothing Then fFocused = n
         End Sub
 
         Private Sub GridCellPainting(sender As Object, e As DataGridViewCellPaintingEventArgs)
@@ -536,14 +513,6 @@ Namespace DevExpress.XtraTreeList
             Dim cols = Columns.Where(Function(k) k.Visible).OrderBy(Function(k) k.VisibleIndex).ToList()
             Dim rows = AllNodes().Select(Function(n) cols.Select(Function(c) n.GetValue(c)).ToArray()).ToList()
             DevExpress.XtraPrinting.SheetFile.WriteXlsx(filePath, "Sayfa1", cols.Select(Function(c) c.HeaderText).ToList(), rows)
-        End Sub
-
-        Public Sub ExportToXlsx(filePath As String, options As DevExpress.XtraPrinting.XlsxExportOptions)
-            ExportToXlsx(filePath)
-        End Sub
-
-        Public Sub ExportToXls(filePath As String)
-            ExportToXlsx(filePath)
         End Sub
 
         Public Sub SaveLayoutToXml(xmlFile As String)

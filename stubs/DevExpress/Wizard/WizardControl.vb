@@ -82,8 +82,8 @@ Namespace DevExpress.XtraWizard
             Pages = New WizardPageCollection(Me)
             SetStyle(ControlStyles.ResizeRedraw, True)
             Controls.AddRange({btnBack, btnNext, btnCancel})
-            AddHandler btnBack.Click, Sub(s, e) Move(-1)
-            AddHandler btnNext.Click, Sub(s, e) Move(1)
+            AddHandler btnBack.Click, Sub(s, e) Stepping(-1)
+            AddHandler btnNext.Click, Sub(s, e) Stepping(1)
             AddHandler btnCancel.Click, Sub(s, e) FindForm()?.Close()
         End Sub
 
@@ -111,7 +111,7 @@ Namespace DevExpress.XtraWizard
         End Property
 
         ' Next on the last page is Finish.
-        Private Sub Move(delta As Integer)
+        Private Sub Stepping(delta As Integer)
             Dim i = SelectedPageIndex + delta
             If delta > 0 AndAlso i >= Pages.Count Then
                 RaiseEvent FinishClick(Me, New CancelEventArgs)
