@@ -428,12 +428,7 @@ Public Class ListelerTests
 
     ' A new stock slip from the slip list (the screen that opens the barcode and detail-code pickers).
     Private Shared Function YeniFis() As FrmStkFis
-        Dim liste = CType(Ortam.MenudenAc("Stok Fişleri", "Stok Fiş Listesi"), FrmListStkFis)
-        Ortam.Acilinca(Of FrmStkFisTipList)(Sub(t) t.Controls.Find("txtara", True)(0).Text = "GIRIS Giriş")
-        liste.btnYeniUrunFisi.PerformClick()
-        Ortam.Bekle()
-        liste.Close()
-        Dim fis = Application.OpenForms.OfType(Of FrmStkFis)().Last()
+        Dim fis = Ortam.YeniFis("GIRIS Giriş")
         fis.GridViewsStokFisKalem.FocusedRowHandle = 0
         Return fis
     End Function

@@ -161,6 +161,19 @@ Public Module Ortam
         Return Application.OpenForms.Cast(Of Form)().Last(Function(f) Not onceki.Contains(f))
     End Function
 
+    ''' <summary>Starts a new slip from the slip list through the type picker (search text ara; one match is taken at
+    ''' once). On a transfer slip the picker offers transfer types only, so another slip is focused first.</summary>
+    Public Function YeniFis(ara As String) As LannoTra.FrmStkFis
+        Dim liste = CType(MenudenAc("Stok Fişleri", "Stok Fiş Listesi"), LannoTra.FrmListStkFis)
+        Dim gv = liste.GridViewFisListesi
+        gv.FocusedRowHandle = Enumerable.Range(0, gv.DataRowCount).Where(Function(i) Not CBool(gv.GetRowCellValue(i, "STKFISDEPOBIT"))).DefaultIfEmpty(-1).First()
+        Acilinca(Of LannoTra.FrmStkFisTipList)(Sub(t) t.txtara.Text = ara)
+        liste.btnYeniUrunFisi.PerformClick()
+        Bekle()
+        liste.Close()
+        Return Application.OpenForms.OfType(Of LannoTra.FrmStkFis)().Last()
+    End Function
+
     ''' <summary>Runs SQL on a connection of its own (to put test data in and read results back).</summary>
     Public Function Sorgu(sql As String, ParamArray degerler() As Object) As DataTable
         Using bag As New SqlConnection(ObredexCommon.Islemler.Command.Connection.ConnectionString), da As New SqlDataAdapter(sql, bag)

@@ -384,10 +384,7 @@ Public Class PartiTests
                      Parti("P11-L12C", "P11-S12X")
                      Hareket("P11-L12A", "P11-S12", "D11-A", 1, 5)
                      Hareket("P11-L12C", "P11-S12X", "D11-A", 1, 5)
-                     Dim liste = Ortam.MenudenAc("Stok Fişleri", "Stok Fiş Listesi")
-                     Ortam.Acilinca(Of FrmStkFisTipList)(Sub(t) t.Controls.Find("txtara", True)(0).Text = "GIRIS Giriş")
-                     Tikla(liste, "btnYeniUrunFisi")
-                     Dim fis = Application.OpenForms.OfType(Of FrmStkFis)().Last()
+                     Dim fis = Ortam.YeniFis("GIRIS Giriş")
                      Dim gv = fis.GridViewsStokFisKalem
                      gv.FocusedRowHandle = 0
                      gv.SetRowCellValue(0, "STKHARSTKKOD", "P11-S12")
@@ -407,7 +404,6 @@ Public Class PartiTests
                      Ortam.Yanitlar.Enqueue(DialogResult.OK)
                      Ortam.Yanitlar.Enqueue(DialogResult.OK)
                      fis.Close()
-                     liste.Close()
                  End Sub)
     End Sub
 

@@ -254,12 +254,7 @@ Public Class RaporTests
                      Dim stk = Kod("EKS"), depo = Kod("D")
                      Ortam.Sorgu("INSERT INTO DEPO (DEPKOD, DEPADI) VALUES (@p0, @p0)", depo)
                      Kart(stk, 0, 0, 0)
-                     Dim liste = CType(Ortam.MenudenAc("Stok Fişleri", "Stok Fiş Listesi"), FrmListStkFis)
-                     Ortam.Acilinca(Of FrmStkFisTipList)(Sub(t) t.txtara.Text = "GIRIS Giriş")
-                     liste.btnYeniUrunFisi.PerformClick()
-                     Ortam.Bekle()
-                     liste.Close()
-                     Dim sf = Acik(Of FrmStkFis)()
+                     Dim sf = Ortam.YeniFis("GIRIS Giriş")
                      sf.txtstkfisanadepo.Text = depo
                      sf.GridViewsStokFisKalem.FocusedRowHandle = 0
                      sf.GridViewsStokFisKalem.SetRowCellValue(0, "STKHARSTKKOD", stk)

@@ -32,18 +32,6 @@ Public Class StokFisTests
         Ortam.Sorgu("INSERT INTO STKKART (STKKOD, STKCINSI, STKBIRIM) VALUES (@p0, @p1, 'ADET')", stk, "Ürün " & stk)
     End Sub
 
-    ''' <summary>Opens the slip list from the menu and starts a new slip through the type picker (search text ara).</summary>
-    Private Shared Function YeniFis(ara As String) As FrmStkFis
-        Dim liste = CType(Ortam.MenudenAc("Stok Fişleri", "Stok Fiş Listesi"), FrmListStkFis)
-        ' on a transfer slip the picker offers transfer types only: stand on another slip
-        Dim gv = liste.GridViewFisListesi
-        gv.FocusedRowHandle = Enumerable.Range(0, gv.DataRowCount).Where(Function(i) Not CBool(gv.GetRowCellValue(i, "STKFISDEPOBIT"))).DefaultIfEmpty(-1).First()
-        Ortam.Acilinca(Of FrmStkFisTipList)(Sub(t) t.Controls.Find("txtara", True)(0).Text = ara)
-        Tikla(liste, "btnYeniUrunFisi")
-        liste.Close()
-        Return AcikForm(Of FrmStkFis)()
-    End Function
-
     ''' <summary>Enters one line (stock code, quantity, price) in row satir.</summary>
     Private Shared Sub Satir(fis As FrmStkFis, satir As Integer, stk As String, miktar As Decimal, fiyat As Decimal)
         Dim gv = fis.GridViewsStokFisKalem
@@ -55,7 +43,7 @@ Public Class StokFisTests
 
     ''' <summary>A saved slip of the type found by ara, with one line; returns its reference number.</summary>
     Private Shared Function KayitliFis(ara As String, depo As String, stk As String, miktar As Decimal, fiyat As Decimal) As Integer
-        Dim fis = YeniFis(ara)
+        Dim fis = Ortam.YeniFis(ara)
         fis.txtstkfisanadepo.Text = depo
         Satir(fis, 0, stk, miktar, fiyat)
         Tikla(fis, "btnKaydet")
@@ -73,7 +61,7 @@ Public Class StokFisTests
         Ortam.UI(Sub()
                      Ortam.Temizle()
                      Veri("S10-1", "D10-1")
-                     Dim fis = YeniFis("GIRIS Giriş")
+                     Dim fis = Ortam.YeniFis("GIRIS Giriş")
                      Assert.Contains("GIRIS", fis.Text)
                      fis.txtstkfisanadepo.Text = "D10-1"
                      Satir(fis, 0, "s10-1", 5D, 2D)
@@ -135,7 +123,7 @@ Public Class StokFisTests
         Ortam.UI(Sub()
                      Ortam.Temizle()
                      Veri("S10-3", "D10-3")
-                     Dim fis = YeniFis("CIKIS Çıkış")
+                     Dim fis = Ortam.YeniFis("CIKIS Çıkış")
                      ' no line
                      fis.txtstkfisanadepo.Text = "D10-3"
                      Tikla(fis, "btnKaydet")
@@ -311,7 +299,7 @@ Public Class StokFisTests
                      Veri("S10-7", "D10-7")
                      KayitliFis("GIRIS Giriş", "D10-7", "S10-7", 2D, 8.5D)
                      Ortam.Temizle()
-                     Dim fis = YeniFis("CIKIS Çıkış")
+                     Dim fis = Ortam.YeniFis("CIKIS Çıkış")
                      Satir(fis, 0, "S10-7", 3D, 0D)
                      Dim satirlar As Integer = -1
                      Ortam.Acilinca(Of FrmStkSonFiyat)(Sub(f)
@@ -336,7 +324,7 @@ Public Class StokFisTests
                      Ortam.Sorgu("UPDATE STKKART SET STKBIRIM2 = 'KOLI', STKBRM2CAR = 1, STKBRM2BOL = 12 WHERE STKKOD = 'S10-8'")
                      Ortam.Sorgu("INSERT INTO STKBARKOD (STKBARKOD, STKBARSTKKOD) VALUES ('8690108', 'S10-8')")
                      Ortam.Sorgu("INSERT INTO STKFIYAT (STKFIYSTKKOD, STKFIYNO, STKFIYTUTAR, STKFIYKDVFLAG, STKFIYKDVNO) VALUES ('S10-8', 2, 118, 1, 18)")
-                     Dim fis = YeniFis("GIRIS Giriş")
+                     Dim fis = Ortam.YeniFis("GIRIS Giriş")
                      Dim gv = fis.GridViewsStokFisKalem
                      gv.FocusedRowHandle = 0
                      gv.SetRowCellValue(0, "STKHARSTKKOD", "8690108")
@@ -370,7 +358,7 @@ Public Class StokFisTests
                      Veri("S10-9", "D10-9")
                      Dim refno = KayitliFis("GIRIS Giriş", "D10-9", "S10-9", 6D, 1D)
                      Ortam.Temizle()
-                     Dim fis = YeniFis("CIKIS Çıkış")
+                     Dim fis = Ortam.YeniFis("CIKIS Çıkış")
                      Ortam.Acilinca(Of FrmListStkFis)(Sub(l)
                                                           Dim gv = l.GridViewFisListesi
                                                           gv.FocusedRowHandle = Enumerable.Range(0, gv.DataRowCount).FirstOrDefault(Function(i) CInt(gv.GetRowCellValue(i, "STKFISREFNO")) = refno)
@@ -455,7 +443,7 @@ Public Class StokFisTests
                      Ortam.Temizle()
                      Veri("S10-12", "D10-12")
                      Ortam.Sorgu("INSERT INTO STKKART (STKKOD, STKCINSI, STKBIRIM) VALUES ('S10-12B', 'İkinci', 'KG')")
-                     Dim fis = YeniFis("GIRIS Giriş")
+                     Dim fis = Ortam.YeniFis("GIRIS Giriş")
                      Clipboard.SetText("S10-12" & vbTab & "4" & vbCrLf & "S10-12B" & vbTab & "2" & vbCrLf)
                      fis.GridViewsStokFisKalem.FocusedRowHandle = 0
                      Tikla(fis, "btnYapistir")
@@ -477,7 +465,7 @@ Public Class StokFisTests
                      Ortam.Sorgu("INSERT INTO CARKART (CARKOD, CARUNVAN, CARCALFLAG, CARUYARI) VALUES ('C10-1', 'Aktif Cari On', 1, 'Vadesi geçmiş borç var')")
                      Ortam.Sorgu("INSERT INTO CARKART (CARKOD, CARUNVAN, CARCALFLAG) VALUES ('C10-2', 'Kapalı Cari On', 0)")
                      Ortam.Sorgu("INSERT INTO CARKART (CARKOD, CARUNVAN, CARCALFLAG, CARKARALISTEFLAG) VALUES ('C10-3', 'Kara Liste On', 1, 1)")
-                     Dim fis = YeniFis("CIKIS Çıkış")
+                     Dim fis = Ortam.YeniFis("CIKIS Çıkış")
                      Dim Enter = Sub(kod As String)
                                      fis.txtstkfiscarunvan.Text = ""
                                      fis.txtstkfiscarkod.Text = kod
@@ -518,7 +506,7 @@ Public Class StokFisTests
         Ortam.UI(Sub()
                      Ortam.Temizle()
                      Ortam.Sorgu("INSERT INTO PARTI (PARTIKOD, PARTIACIKLAMA, PARTIKAYKOD) VALUES ('P10-1', 'Parti On', 'S10-14')")
-                     Dim fis = YeniFis("GIRIS Giriş")
+                     Dim fis = Ortam.YeniFis("GIRIS Giriş")
                      Ortam.Acilinca(Of FrmListParti)(Sub(l)
                                                          Dim gv = l.GridViewPartiBakiyeListesi
                                                          gv.FocusedRowHandle = Enumerable.Range(0, gv.DataRowCount).First(Function(i) CStr(gv.GetRowCellValue(i, "PARTIKOD")) = "P10-1")
@@ -551,7 +539,7 @@ Public Class StokFisTests
                      Ortam.Temizle()
                      Veri("S10-15", "D10-15A")
                      Ortam.Sorgu("INSERT INTO DEPO (DEPKOD, DEPADI) VALUES ('D10-15B', 'B')")
-                     Dim fis = YeniFis("TRANSFER")
+                     Dim fis = Ortam.YeniFis("TRANSFER")
                      fis.txtstkfisanadepo.Text = "D10-15A"
                      Satir(fis, 0, "S10-15", 2D, 0D)
                      Tikla(fis, "btnKaydet")
