@@ -44,7 +44,7 @@ Public Class FrmStkFisTipList
                 "STKFTKOD + ' ' + STKFTACIKLAMA LIKE '%' + @Ara   +'%'"
             ' Typing "*" acts as a SQL wildcard. Empty text becomes '%%' and lists every approved
             ' type.
-            Cmd.Parameters.AddWithValue("@Ara", Replace(Me.txtara.Text.Trim, "*", "%"))
+            Cmd.Parameters.AddWithValue("@Ara", Me.txtara.Text.Trim.Replace("*", "%"))
             Dim DA As New SqlDataAdapter(Cmd) : Dim DT As New DataTable : DA.Fill(DT) : Me.GridControl1.DataSource = DT
 
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
@@ -75,7 +75,6 @@ Public Class FrmStkFisTipList
     End Sub
     Private Sub FrmStkFisTipList_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Try
-            Dispose()
         Catch ex As Exception
             msg.Hata(ex)
         End Try

@@ -253,8 +253,7 @@ Public Class DepoBakiyeTests
                      For Each k In {"B13-T1", "B13-T2"}
                          gv.SelectRow(Satirlar(gv).FindIndex(Function(r) r("STKKOD").ToString.Trim = k))
                      Next
-                     ' the type picker lists the one transfer type; it is picked once the dialog shows
-                     Ortam.Acilinca(Of FrmStkFisTipList)(Sub(t) t.BeginInvoke(Sub() t.Controls.Find("txtara", True)(0).Text = "TRANSFER"))
+                     ' the type picker lists the one transfer type and picks it by itself
                      Tikla(l, "btnTransferEt")
                      Dim fis = Application.OpenForms.OfType(Of FrmStkFis)().Last()
                      Dim kalem = fis.GridViewsStokFisKalem

@@ -488,7 +488,6 @@ Public Class DepoTalepTests
                                  Assert.Equal(1, kf.DepoKarsiTalepGridView1.DataRowCount)
                                  Assert.Equal(4D, CDec(bek.GetRowCellValue(0, "KARSIMIKTAR")))
                                  Assert.Equal(6D, CDec(bek.GetRowCellValue(0, "KALANMIKTAR")))
-                                 Ortam.Acilinca(Of FrmStkFisTipList)(Sub(t) t.txtara.Text = "TRANSFER")
                                  kf.btnKaydet.PerformClick()
                              Catch ex As Exception
                                  hata = ex

@@ -161,15 +161,21 @@ Public Module Ortam
         Return Application.OpenForms.Cast(Of Form)().Last(Function(f) Not onceki.Contains(f))
     End Function
 
-    ''' <summary>Starts a new slip from the slip list through the type picker (search text ara; one match is taken at
-    ''' once). On a transfer slip the picker offers transfer types only, so another slip is focused first.</summary>
+    ''' <summary>Starts a new slip from the slip list through the type picker: a double-click on the type whose code and
+    ''' text begin with ara, in the list the picker shows unsearched. On a transfer slip the picker offers transfer types
+    ''' only, so another slip is focused first.</summary>
     Public Function YeniFis(ara As String) As LannoTra.FrmStkFis
         Dim liste = CType(MenudenAc("Stok Fişleri", "Stok Fiş Listesi"), LannoTra.FrmListStkFis)
         Dim gv = liste.GridViewFisListesi
         gv.FocusedRowHandle = Enumerable.Range(0, gv.DataRowCount).Where(Function(i) Not CBool(gv.GetRowCellValue(i, "STKFISDEPOBIT"))).DefaultIfEmpty(-1).First()
-        Acilinca(Of LannoTra.FrmStkFisTipList)(Sub(t) t.txtara.Text = ara)
+        Acilinca(Of LannoTra.FrmStkFisTipList)(Sub(t)
+                                                   Dim tv = t.GridView1
+                                                   tv.FocusedRowHandle = Enumerable.Range(0, tv.DataRowCount).First(Function(i) (tv.GetRowCellValue(i, "STKFTKOD") & " " & tv.GetRowCellValue(i, "STKFTACIKLAMA")).StartsWith(ara))
+                                                   GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(t.GridControl1.Controls.OfType(Of DataGridView)().First(), {EventArgs.Empty})
+                                               End Sub)
         liste.btnYeniUrunFisi.PerformClick()
         Bekle()
+        Assert.False(liste.IsDisposed)
         liste.Close()
         Return Application.OpenForms.OfType(Of LannoTra.FrmStkFis)().Last()
     End Function

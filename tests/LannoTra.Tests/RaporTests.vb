@@ -43,11 +43,6 @@ Public Class RaporTests
         GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dgv, {EventArgs.Empty})
     End Sub
 
-    ''' <summary>Searches the slip type list for kod when it opens (one match is taken at once).</summary>
-    Private Shared Sub TipSec(kod As String)
-        Ortam.Acilinca(Of FrmStkFisTipList)(Sub(t) t.BeginInvoke(Sub() t.txtara.Text = kod))
-    End Sub
-
     ''' <summary>Exports to a new file when the export dialog opens; returns the file.</summary>
     Private Shared Function DisaVerince() As String
         Dim dosya = GeciciDosya()
@@ -152,7 +147,6 @@ Public Class RaporTests
                      f.chkGenelBakiye.Checked = True
                      f.btnListe.PerformClick()
                      f.btnTumuSec.PerformClick()
-                     TipSec("TRANSFER")
                      f.btnDepoTransfer.PerformClick()
                      Ortam.Bekle()
                      Dim sf = Acik(Of FrmStkFis)()
@@ -500,14 +494,7 @@ Public Class RaporTests
                      Dim refNo = Fis(stk, "20260403", 3, 2, 1, depo:=1)
                      Dim f = Hareketler()
                      f.GridViewUrunFisKalemListesi.FocusedRowHandle = Satir(f, refNo)
-                     Dim sunulan = -1                                ' slip types offered for "I" (all five match it)
-                     Ortam.Acilinca(Of FrmStkFisTipList)(Sub(t) t.BeginInvoke(Sub()
-                                                                                  t.txtara.Text = "I"
-                                                                                  sunulan = t.GridView1.DataRowCount
-                                                                                  If t.DialogResult = DialogResult.None Then t.DialogResult = DialogResult.Cancel
-                                                                              End Sub))
-                     f.btnYeniUrunFisi.PerformClick()
-                     Assert.Equal(1, sunulan)                        ' a transfer line offers only transfer slips
+                     f.btnYeniUrunFisi.PerformClick()                ' a transfer line offers only the transfer type, picked at once
                      Ortam.Bekle()
                      Dim sf = Acik(Of FrmStkFis)()
                      Assert.NotNull(sf)
