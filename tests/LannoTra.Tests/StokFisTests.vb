@@ -352,6 +352,26 @@ Public Class StokFisTests
     End Sub
 
     <Fact>
+    Public Sub CikisSatiri_KodOnceGirilinceAdFiyatVeMiktarGelir()
+        Ortam.UI(Sub()
+                     Ortam.Temizle()
+                     Veri("S10-12", "D10-12")
+                     Ortam.Sorgu("UPDATE STKKART SET STKOTOCIKFIY = 1 WHERE STKKOD = 'S10-12'")
+                     Ortam.Sorgu("INSERT INTO STKFIYAT (STKFIYSTKKOD, STKFIYNO, STKFIYTUTAR, STKFIYKDVFLAG, STKFIYKDVNO) VALUES ('S10-12', 1, 12.5, 0, 0)")
+                     Dim fis = Ortam.YeniFis("CIKIS Çıkış")
+                     Dim gv = fis.GridViewsStokFisKalem
+                     gv.FocusedRowHandle = 0
+                     gv.SetRowCellValue(0, "STKHARSTKKOD", "S10-12")
+                     Assert.Empty(Ortam.Mesajlar)
+                     Assert.Equal("Ürün S10-12", gv.GetRowCellValue(0, "STKHARSTKCINS"))
+                     Assert.Equal(12.5D, CDec(gv.GetRowCellValue(0, "STKHARFIYAT")))
+                     Assert.Equal(1D, CDec(gv.GetRowCellValue(0, "STKHARMIKTAR")))
+                     Ortam.Yanitlar.Enqueue(DialogResult.OK)
+                     fis.Close()
+                 End Sub)
+    End Sub
+
+    <Fact>
     Public Sub FisListesiF7_SecilenFisAcilir()
         Ortam.UI(Sub()
                      Ortam.Temizle()

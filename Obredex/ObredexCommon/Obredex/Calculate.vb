@@ -18,10 +18,11 @@ Namespace ObredexCommon.Obredex.Calculate
         End Class
 
         ''' <summary>Given the quantity in unit 1 (Tip Miktar2: compute the others) or in unit 2 (Tip Miktar1:
-        ''' compute unit 1 from it), returns all three; a unit without factors gives 0.</summary>
+        ''' compute unit 1 from it), returns all three; a unit without factors gives 0. The factors are read on a connection
+        ''' of its own, as the caller may hold a reader open on _Command's.</summary>
         Function MiktarConvert(Tip As MiktarType, Miktar As Decimal, StkKod As String, _Command As SqlCommand) As Miktars
             Dim Car2 As Decimal, Bol2 As Decimal, Car3 As Decimal, Bol3 As Decimal
-            Using dr = Komut(_Command, "SELECT STKBRM2CAR, STKBRM2BOL, STKBRM3CAR, STKBRM3BOL FROM " & S("STKKART") & " WITH(NOLOCK) WHERE STKKOD=@Kod", "@Kod", StkKod).ExecuteReader()
+            Using con As New SqlConnection(_Command.Connection.ConnectionString), dr = Komut(New SqlCommand With {.Connection = con}, "SELECT STKBRM2CAR, STKBRM2BOL, STKBRM3CAR, STKBRM3BOL FROM " & S("STKKART") & " WITH(NOLOCK) WHERE STKKOD=@Kod", "@Kod", StkKod).ExecuteReader()
                 If dr.Read() Then
                     Car2 = Ondalik(dr(0)) : Bol2 = Ondalik(dr(1)) : Car3 = Ondalik(dr(2)) : Bol3 = Ondalik(dr(3))
                 End If

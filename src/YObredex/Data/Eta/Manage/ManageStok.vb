@@ -80,6 +80,18 @@ Public Class ManageStok
                     End If
                 End If
 
+                If StkKart.LISTGENEL IsNot Nothing Then
+                    If StkKart.LISTGENEL.Count Then
+                        InsertGenel(StkKart.STKKOD, StkKart.LISTGENEL)
+                    End If
+                End If
+
+                If StkKart.LISTREZERV IsNot Nothing Then
+                    If StkKart.LISTREZERV.Count Then
+                        InsertRezerv(StkKart.STKKOD, StkKart.LISTREZERV)
+                    End If
+                End If
+
                 StkKart.STKKOD = StkKart.STKKOD.Replace("'", "")
                 StkKart.STKCINSI = StkKart.STKCINSI.Replace("'", "")
                 StkKart.STKCINSI2 = StkKart.STKCINSI2.Replace("'", "")
@@ -307,6 +319,42 @@ Public Class ManageStok
         End Try
     End Sub
 
+    Sub InsertGenel(_StkKod As String, _Genel As List(Of TSTKGENEL))
+        Try
+            For Each Gen In _Genel
+                Command.Parameters.Clear()
+                Command.Parameters.AddWithValue("@StkKod", _StkKod)
+                Command.Parameters.AddWithValue("@Modul", Gen.GENMODUL)
+                Command.Parameters.AddWithValue("@Konu", Gen.GENKONU)
+                Command.Parameters.AddWithValue("@Int", Gen.GENINT)
+                Command.Parameters.AddWithValue("@Str", Gen.GENSTR)
+                Command.Parameters.AddWithValue("@Dbl", Gen.GENDBL)
+                Command.Parameters.AddWithValue("@Date", Gen.GENDATE)
+                Command.CommandText = "INSERT INTO " & Islemler.SirketName & "..TSTKGENEL(GENSTKKOD,GENMODUL,GENKONU,GENINT,GENSTR,GENDBL,GENDATE) VALUES(@StkKod,@Modul,@Konu,@Int,@Str,@Dbl,@Date)"
+                Command.ExecuteNonQuery()
+            Next
+            Command.Parameters.Clear()
+        Catch ex As Exception
+            Throw
+        End Try
+    End Sub
+
+    Sub InsertRezerv(_StkKod As String, _Rezerv As List(Of STKREZERV))
+        Try
+            For Each Rez In _Rezerv
+                Command.Parameters.Clear()
+                Command.Parameters.AddWithValue("@StkKod", _StkKod)
+                Command.Parameters.AddWithValue("@TemGun", Rez.STKREZGIRSIPTEMGUN)
+                Command.Parameters.AddWithValue("@MinMik", Rez.STKREZGIRSIPMINMIK)
+                Command.CommandText = "INSERT INTO " & Islemler.SirketName & "..STKREZERV(STKREZSTKKOD,STKREZGIRSIPTEMGUN,STKREZGIRSIPMINMIK) VALUES(@StkKod,@TemGun,@MinMik)"
+                Command.ExecuteNonQuery()
+            Next
+            Command.Parameters.Clear()
+        Catch ex As Exception
+            Throw
+        End Try
+    End Sub
+
     Sub DeleteStok(_StkKod As String)
         Try
             Command.Parameters.Clear()
@@ -325,6 +373,8 @@ Public Class ManageStok
             DeleteDetay(_StkKod)
             DeleteFiyat(_StkKod)
             DeleteEbatlar(_StkKod)
+            DeleteGenel(_StkKod)
+            DeleteRezerv(_StkKod)
         Catch ex As Exception
             Throw
         End Try
@@ -370,6 +420,30 @@ Public Class ManageStok
             Command.Parameters.Clear()
             Command.Parameters.AddWithValue("@StkKod", If(_StkKod, ""))
             Command.CommandText = "DELETE FROM " & Islemler.SirketName & "..EBATLAR WHERE EBATKOD=@StkKod AND EBATMODUL=" & CInt(Moduller.Stok) & ""
+            Command.ExecuteNonQuery()
+            Command.Parameters.Clear()
+        Catch ex As Exception
+            Throw
+        End Try
+    End Sub
+
+    Sub DeleteGenel(_StkKod As String)
+        Try
+            Command.Parameters.Clear()
+            Command.Parameters.AddWithValue("@StkKod", If(_StkKod, ""))
+            Command.CommandText = "DELETE FROM " & Islemler.SirketName & "..TSTKGENEL WHERE GENSTKKOD=@StkKod AND GENMODUL=" & CInt(Moduller.Stok) & ""
+            Command.ExecuteNonQuery()
+            Command.Parameters.Clear()
+        Catch ex As Exception
+            Throw
+        End Try
+    End Sub
+
+    Sub DeleteRezerv(_StkKod As String)
+        Try
+            Command.Parameters.Clear()
+            Command.Parameters.AddWithValue("@StkKod", If(_StkKod, ""))
+            Command.CommandText = "DELETE FROM " & Islemler.SirketName & "..STKREZERV WHERE STKREZSTKKOD=@StkKod"
             Command.ExecuteNonQuery()
             Command.Parameters.Clear()
         Catch ex As Exception
