@@ -8,7 +8,7 @@ Public Class FrmAnaMenu
 
     Public Sub New()
         Text = "LannoTra - Stok"
-        Size = New Size(900, 600)
+        Size = New Size(1000, 600)
         IsMdiContainer = False
         Controls.Add(AnaMenu)
         MainMenuStrip = AnaMenu

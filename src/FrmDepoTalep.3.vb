@@ -409,9 +409,10 @@ WHERE TALFISID=@ID"
                 General.SetSirketLog(Moduller.DepoTalepleri, KulKod, RID, "", SirlogKytTipi.Add, SirlogKonu.KartBilgileri)
 
                 Tran.Commit()
-                ' Writing the new id back means a second save on this form updates this
-                ' request instead of inserting another.
+                ' Reloading what was saved (the id and the lines' tracking numbers) means a second
+                ' save on this form updates this request instead of inserting another.
                 txtId.Text = RID.ToString
+                Eski(RID)
                 Baglan.Close()
 
                 Msg.Mesaj(Msg.Saved, False)

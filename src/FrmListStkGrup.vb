@@ -51,6 +51,8 @@ Public Class FrmListStkGrup
     End Sub
     Private Sub GroupControl2_CustomButtonClick(sender As Object, e As BaseButtonEventArgs) Handles GroupControl2.CustomButtonClick
         Try
+            Dim Frm = New ObredexForms.FrmExport(GridView1, Name)
+            Frm.ShowDialog()
         Catch ex As Exception
         End Try
     End Sub

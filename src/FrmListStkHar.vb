@@ -150,7 +150,7 @@ where 1=1 " & ModulKisiti & refnokod & depotur
             Msg.Hata(ex)
         End Try
     End Sub
-    Private Sub GridControl1_DoubleClick(sender As Object, e As EventArgs) Handles GridControl2.DoubleClick
+    Private Sub GridControl1_DoubleClick(sender As Object, e As EventArgs) Handles GridControl2.DoubleClick, btnDuzenle.ItemClick
         Try
             ' Negative handles are group or new-item rows that have no data row, so they are
             ' skipped.

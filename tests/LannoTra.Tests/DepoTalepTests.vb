@@ -125,6 +125,8 @@ Public Class DepoTalepTests
                      Assert.Equal("D12A1", har.Rows(0)!TALHARDEPO.ToString())
                      Assert.Equal("D12A2", har.Rows(0)!TALHARONDEPO.ToString())
                      Assert.NotEqual("", har.Rows(0)!TALHARTAKIPNO.ToString())
+                     f.btnKaydet.PerformClick()                      ' a second save keeps the line's tracking number
+                     Assert.Equal(har.Rows(0)!TALHARTAKIPNO.ToString(), Satirlar("EV12A").Rows(0)!TALHARTAKIPNO.ToString())
                      Assert.Equal(1, Ortam.Sorgu("SELECT * FROM TDEPTALFIS WHERE TALFISEVRNO = 'EV12A' AND TALFISDEPO = 'D12A2'").Rows.Count)
                      f.Close()
                  End Sub)

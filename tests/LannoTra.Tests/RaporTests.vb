@@ -466,7 +466,7 @@ Public Class RaporTests
                                                        evrak = sf.txtstkfisevrakno1.Text
                                                        sf.BeginInvoke(Sub() sf.Close())
                                                    End Sub)
-                     CiftTikla(f.GridControl2)
+                     f.btnDuzenle.PerformClick()                     ' Düzenle > Stok Fişi Düzenle
                      Assert.Equal("E" & refNo, evrak)
                      f.Close()
                  End Sub)
