@@ -107,7 +107,7 @@ Public Class ListelerTests
                              e.txtOzKod1.Text = "OZ1"
                              e.txtTedarik.Text = "5"
                              e.txtMinAlisMik.Text = "12.5"
-                             e.lkKaliteKontrol.EditValue = 901
+                             Ortam.AcilirdanSec(e.lkKaliteKontrol, 901)
                              Bekleyince(Of ObredexForms.FrmListStkBirim)(Sub(b)
                                                                                 b.txtAra.Text = birim
                                                                                 b.GridView1.FocusedRowHandle = 0

@@ -174,6 +174,19 @@ Public Module Ortam
         Return Application.OpenForms.OfType(Of LannoTra.FrmStkFis)().Last()
     End Function
 
+    ''' <summary>Picks a value from a look-up editor's drop-down list as a user does: opens the list and clicks the
+    ''' row that shows the value's text.</summary>
+    Public Sub AcilirdanSec(edit As DevExpress.XtraEditors.LookUpEdit, deger As Object)
+        Dim metin = Convert.ToString(edit.Properties.GetDisplayValueByKeyValue(deger))
+        edit.ShowPopup()
+        Dim drop = CType(GetType(DevExpress.XtraEditors.PopupBaseEdit).GetField("drop", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(edit), ToolStripDropDown)
+        Dim g = CType(CType(drop.Items(0), ToolStripControlHost).Control, DataGridView)
+        Dim r = g.Rows.Cast(Of DataGridViewRow)().First(Function(x) x.Cells.Cast(Of DataGridViewCell)().Any(Function(c) Convert.ToString(c.Value) = metin))
+        g.CurrentCell = r.Cells(0)
+        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(0, r.Index)})
+        Bekle(50)
+    End Sub
+
     ''' <summary>Runs SQL on a connection of its own (to put test data in and read results back).</summary>
     Public Function Sorgu(sql As String, ParamArray degerler() As Object) As DataTable
         Using bag As New SqlConnection(ObredexCommon.Islemler.Command.Connection.ConnectionString), da As New SqlDataAdapter(sql, bag)

@@ -30,9 +30,10 @@ Public Class PartiTests
 
     ''' <summary>Fills a new card with code, description and a stock as its source.</summary>
     Private Shared Sub Doldur(k As FrmPartiKarti, kod As String, stk As String)
+        ' The source first: the pick takes the focus, and a code left behind is looked up (and offered to open).
+        Ortam.AcilirdanSec(CType(Ed(k, "txtmodul"), DevExpress.XtraEditors.LookUpEdit), 1)
         Ed(k, "txtPartiKod").Text = kod
         Ed(k, "txtpartiaciklama").Text = "Parti " & kod
-        Ed(k, "txtmodul").EditValue = 1
         Ed(k, "txtkartkodu").Text = stk
     End Sub
 

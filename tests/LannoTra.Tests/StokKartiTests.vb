@@ -451,11 +451,11 @@ Public Class StokKartiTests
         Ortam.UI(Sub()
                      Ortam.Temizle()
                      Dim f = CType(Ortam.MenudenAc(Grup, "Stok Kodu Oluştur"), FrmStkKodOlustur)
-                     f.SecParametre1.EditValue = tur
+                     Ortam.AcilirdanSec(f.SecParametre1, tur)
                      Assert.True(f.SecParametre2.Visible)
                      f.BtnAktar.PerformClick()
                      Assert.Contains("Renk seçilmelidir.", Ortam.Mesajlar)
-                     f.SecParametre2.EditValue = deger
+                     Ortam.AcilirdanSec(f.SecParametre2, deger)
                      Assert.Equal(onEk & "0000", f.TxtKodOnizleme.Text)
                      Assert.Equal(onEk & " Kırmızı", f.TxtCinsOnizleme.Text)
                      f.BtnAktar.PerformClick()
@@ -538,9 +538,14 @@ Public Class StokKartiTests
                              Next
                              i.txtSheets.SelectedIndex = 0
                              i.WizardControl1.SelectedPage = i.tabAlan
+                             Ortam.Bekle()
+                             ' Each field's look-up cell: its editor, a pick from its drop-down list, then the cell is left.
                              Dim eslestir = Sub(alan As String, sutun As String)
-                                                Dim r = Enumerable.Range(0, i.GridView1.DataRowCount).First(Function(x) CStr(i.GridView1.GetRowCellValue(x, "ColumnName")) = alan)
-                                                i.GridView1.SetRowCellValue(r, "Field", sutun)
+                                                i.GridView1.FocusedRowHandle = Enumerable.Range(0, i.GridView1.DataRowCount).First(Function(x) CStr(i.GridView1.GetRowCellValue(x, "ColumnName")) = alan)
+                                                i.GridView1.FocusedColumn = i.GridView1.Columns.ColumnByFieldName("Field")
+                                                i.GridView1.ShowEditor()
+                                                Ortam.AcilirdanSec(i.GridControl1.Controls.OfType(Of DataGridView)().First().Controls.OfType(Of DevExpress.XtraEditors.LookUpEdit)().First(), sutun)
+                                                i.GridView1.CloseEditor()
                                             End Sub
                              eslestir("STKKOD", "0") : eslestir("STKCINSI", "1") : eslestir("STKEBTMIK1", "2")
                              Dim ileri = CType(GetType(DevExpress.XtraWizard.WizardControl).GetField("btnNext", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(i.WizardControl1), Button)

@@ -45,11 +45,16 @@ Namespace DevExpress.XtraEditors
             c.Focus()
         End Sub
 
+        ' Escape dismisses the drop-down first: Mono keeps a shown one as its keyboard capture until then, and asks
+        ' it for its handle on the next key or click. The editor takes the keys again.
         Public Sub ClosePopup()
             If drop IsNot Nothing Then
+                Dim esc = Message.Create(drop.Handle, &H100, New IntPtr(Keys.Escape), IntPtr.Zero)
+                drop.PreProcessMessage(esc)
                 drop.Close()
                 drop.Dispose()
                 drop = Nothing
+                Focus()
             End If
         End Sub
     End Class
