@@ -74,6 +74,11 @@ Public Class RaporTests
         Return f
     End Function
 
+    ''' <summary>A key pressed on the form, as the keyboard does: True when a bar item's shortcut ran.</summary>
+    Private Shared Function Tus(f As Form, k As Keys) As Boolean
+        Return CBool(GetType(Form).GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {New Message(), k}))
+    End Function
+
     <Fact>
     Public Sub Bulundurma_DepoVeGenelBakiyeyeGoreIhtiyaciHesaplar()
         Ortam.UI(Sub()
@@ -83,11 +88,12 @@ Public Class RaporTests
                      Kart(stk, 35, 10, 50, d1, 1, 30D, d2, 1, 5D)
                      Dim f = Bulundurma(stk)
                      Assert.Equal(CInt(Ortam.Sorgu("SELECT COUNT(*) AS N FROM DEPO").Rows(0)!N), f.chkDepoList.ItemCount)
-                     f.chkGenelBakiye.Checked = False
+                     CType(f.chkGenelBakiye.Controls(0), CheckBox).Checked = False     ' a click on the box
+                     Assert.True(f.chkDepoList.Enabled)                                ' the depots can be ticked now
                      For Each it As CheckedListBoxItem In f.chkDepoList.Items
                          If CStr(it.Value) = d1 Then it.CheckState = CheckState.Checked
                      Next
-                     f.btnListe.PerformClick()
+                     Assert.True(Tus(f, Keys.F2))            ' Listele's shortcut
                      Dim r = Tablo(f.GridControl1).Rows.Cast(Of DataRow).Single()
                      Assert.Equal(30D, CDec(r!BAKIYE))
                      Assert.Equal(20D, CDec(r!TALEPMIKTAR))     ' optimal 50 - 30 in this depot

@@ -12,7 +12,7 @@ Namespace DevExpress.XtraEditors
         Inherits BaseEdit
 
         Private ReadOnly box As New CheckBox With {.Dock = DockStyle.Fill, .AutoSize = False}
-        Private syncing As Boolean
+        Private syncing As Boolean, shown As Boolean
 
         Public Event CheckedChanged As EventHandler
 
@@ -62,13 +62,14 @@ Namespace DevExpress.XtraEditors
             End Set
         End Property
 
+        ' shown: the state last reported (a click has already changed the box when its value arrives here).
         Protected Overrides Sub OnEditValueSet()
-            Dim was = box.Checked
             syncing = True
             box.Checked = RepositoryItemLookUpEditBase.SameValue(EditValue, Properties.ValueChecked) OrElse
                 (TypeOf EditValue Is Boolean AndAlso CBool(EditValue) AndAlso TypeOf Properties.ValueChecked Is Boolean)
             syncing = False
-            If was <> box.Checked Then
+            If shown <> box.Checked Then
+                shown = box.Checked
                 RaiseEvent CheckedChanged(Me, EventArgs.Empty)
                 Properties.RaiseCheckedChanged(Me, EventArgs.Empty)
             End If

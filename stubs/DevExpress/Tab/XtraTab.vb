@@ -74,12 +74,16 @@ Namespace DevExpress.XtraTab
         Inherits TabControl
         Implements System.ComponentModel.ISupportInitialize
 
+        ' Pages added or selected by the designer (between BeginInit and EndInit) raise no page events.
         Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+            initializing = True
         End Sub
         Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+            initializing = False
+            prev = SelectedTab
         End Sub
 
-        Private pending As TabPage, prev As TabPage, bySetter As Boolean
+        Private pending As TabPage, prev As TabPage, bySetter As Boolean, initializing As Boolean
 
         Public Event SelectedPageChanging As TabPageChangingEventHandler
         Public Event SelectedPageChanged As TabPageChangedEventHandler
@@ -124,7 +128,7 @@ Namespace DevExpress.XtraTab
 
         Protected Overrides Sub OnSelecting(e As TabControlCancelEventArgs)
             MyBase.OnSelecting(e)
-            If bySetter OrElse e.Cancel OrElse e.TabPage Is prev Then Return
+            If initializing OrElse bySetter OrElse e.Cancel OrElse e.TabPage Is prev Then Return
             RaiseEvent SelectedPageChanging(Me, New TabPageChangingEventArgs(TryCast(e.TabPage, XtraTabPage)))
         End Sub
 
@@ -134,7 +138,7 @@ Namespace DevExpress.XtraTab
         End Sub
 
         Private Sub PageChanged()
-            If SelectedTab Is prev Then Return
+            If initializing OrElse SelectedTab Is prev Then Return
             prev = SelectedTab
             RaiseEvent SelectedPageChanged(Me, New TabPageChangedEventArgs(TryCast(prev, XtraTabPage)))
         End Sub
