@@ -107,11 +107,16 @@ Public Class DepoTalepTests
                      Veri("T12A", "D12A1", "D12A2")
                      Dim f = YeniTalep()
                      f.txtEvrNo.Text = "EV12A"
+                     f.txtDepo.Text = "YOK12A"
+                     f.btnKaydet.PerformClick()
+                     Assert.Equal("Belirtmiş Olduğunuz Depo Kodu Tabloda Bulunamadı ...", SonMesaj())
                      Sec(Of ObredexForms.FrmListDepo)("D12A2")
                      Dugme(f.txtDepo)
                      Assert.Equal("D12A2", f.txtDepo.Text)
                      Dim gv = f.GridViewDepoTalep
-                     gv.FocusedRowHandle = 0
+                     ' The refused save left no line focused: a click on line 1, in the column it was in, focuses it again.
+                     Dim g = gv.GridControl.Controls.OfType(Of DataGridView)().First()
+                     g.CurrentCell = g(g.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Tag Is gv.FocusedColumn).Index, 0)
                      gv.SetRowCellValue(0, "TALHARSTKKOD", "T12A")
                      gv.SetRowCellValue(0, "TALHARSTKMIKTAR", 5D)
                      gv.SetRowCellValue(0, "TALHARDEPO", "D12A1")

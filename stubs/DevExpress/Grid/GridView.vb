@@ -300,7 +300,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Friend Overrides Sub FocusedRowSet()
             If Not Live() Then Return
             Dim h = FocusedRowHandle
-            If h < 0 OrElse h >= dgv.Rows.Count Then Return
+            If h >= dgv.Rows.Count Then Return
             Dim ci = GridIndexOf(FocusedColumn)
             If ci < 0 AndAlso dgv.CurrentCell IsNot Nothing Then ci = dgv.CurrentCell.ColumnIndex
             If ci < 0 OrElse Not dgv.Columns(ci).Visible Then ci = If(dgv.Columns.Count > 0, dgv.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.Visible).Index, -1)
@@ -308,7 +308,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If FocusedColumn Is Nothing Then SetFocusedColumnFromGrid(ColumnOf(ci))
             syncing = True
             Try
-                If dgv.CurrentCell Is Nothing OrElse dgv.CurrentCell.RowIndex <> h OrElse dgv.CurrentCell.ColumnIndex <> ci Then dgv.CurrentCell = dgv(ci, h)
+                ' No focused row: no current cell either, so that a click on any cell focuses its row.
+                If h < 0 OrElse dgv.CurrentCell Is Nothing OrElse dgv.CurrentCell.RowIndex <> h OrElse dgv.CurrentCell.ColumnIndex <> ci Then dgv.CurrentCell = If(h < 0, Nothing, dgv(ci, h))
             Catch ex As InvalidOperationException
             Finally
                 syncing = False
