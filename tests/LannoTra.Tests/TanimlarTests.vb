@@ -21,9 +21,14 @@ Public Class TanimlarTests
         Ortam.Bekle(50)
     End Sub
 
-    ''' <summary>Adds a row to a grid as its new-item row does and fills its cells.</summary>
+    ''' <summary>Adds a row through the grid's new-item row (its tab shown, its first cell edited, as clicking and
+    ''' typing into it do) and fills its cells.</summary>
     Private Shared Function SatirEkle(v As GridView, ParamArray alanDeger() As Object) As Integer
-        v.AddNewRow()
+        Dim sayfa = TryCast(v.GridControl.Parent.Parent, TabPage)
+        If sayfa IsNot Nothing Then CType(sayfa.Parent, TabControl).SelectedTab = sayfa : Ortam.Bekle(50)
+        Dim g = v.GridControl.Controls.OfType(Of DataGridView)().First()
+        g.CurrentCell = g.Rows(g.NewRowIndex).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
+        g.BeginEdit(False)
         Dim h = v.FocusedRowHandle
         For i = 0 To alanDeger.Length - 1 Step 2
             v.SetRowCellValue(h, CStr(alanDeger(i)), alanDeger(i + 1))

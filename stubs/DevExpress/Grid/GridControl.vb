@@ -143,8 +143,26 @@ Namespace DevExpress.XtraGrid
             RowHeadersWidth = 24
             RowTemplate.Height = 20
             DoubleBuffered = True
-            StandardTab = True
         End Sub
+
+        ' Mono adds a row to the data source as soon as the new row is entered; the view adds one when a cell is edited.
+        Protected Overrides Sub OnUserAddedRow(e As DataGridViewRowEventArgs)
+        End Sub
+
+        ' Entering the new row also moves the list's position there; the list, without that row, moves it back to its last
+        ' row and the current cell with it. That inner move is skipped.
+        Private enteringNewRow As Boolean
+
+        Protected Overrides Function SetCurrentCellAddressCore(columnIndex As Integer, rowIndex As Integer, setAnchorCellAddress As Boolean,
+                                                               validateCurrentCellAddress As Boolean, throughMouseClick As Boolean) As Boolean
+            If enteringNewRow Then Return False
+            enteringNewRow = rowIndex >= 0 AndAlso rowIndex = NewRowIndex
+            Try
+                Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCellAddress, throughMouseClick)
+            Finally
+                enteringNewRow = False
+            End Try
+        End Function
     End Class
 
     Friend Class GridFooter

@@ -148,7 +148,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         ' True when the DataGridView shows this view's rows one to one.
         Private Function Live() As Boolean
-            Return dgv IsNot Nothing AndAlso dgv.Columns.Count > 0 AndAlso dgv.DataSource IsNot Nothing AndAlso dgv.Rows.Count = DataRowCount
+            Return dgv IsNot Nothing AndAlso dgv.Columns.Count > 0 AndAlso dgv.DataSource IsNot Nothing AndAlso dgv.Rows.Count - If(dgv.NewRowIndex >= 0, 1, 0) = DataRowCount
         End Function
 
         Private Function ColumnOf(index As Integer) As GridColumn
@@ -213,6 +213,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             syncing = True
             Try
                 dgv.RowHeadersVisible = OptionsView.ShowIndicator
+                dgv.AllowUserToAddRows = OptionsView.NewItemRowPosition <> NewItemRowPosition.None
                 If fIndicatorWidth > 0 Then dgv.RowHeadersWidth = Math.Max(4, fIndicatorWidth)
                 If fRowHeight > 0 Then dgv.RowTemplate.Height = fRowHeight
                 If OptionsView.ColumnHeaderAutoHeight = DefaultBoolean.True Then
@@ -483,11 +484,21 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If syncing Then e.Cancel = True : Return
             Dim c = ColumnOf(e.ColumnIndex)
             If c Is Nothing OrElse Not CanEdit(c) Then e.Cancel = True : Return
-            If UsesEditor(c) Then
+            If e.RowIndex = dgv.NewRowIndex Then
+                e.Cancel = True
+                EditNewRow(e.ColumnIndex)
+            ElseIf UsesEditor(c) Then
                 e.Cancel = True
                 Dim row = e.RowIndex
                 dgv.BeginInvoke(New MethodInvoker(Sub() OpenEditor(row, c)))
             End If
+        End Sub
+
+        ' Editing the new-item row adds a row (AddNewRow raises InitNewRow) and edits the same cell of it.
+        Private Sub EditNewRow(columnIndex As Integer)
+            AddNewRow()
+            FocusedRowSet()
+            If FocusedRowHandle >= 0 Then GridCellClick(dgv, New DataGridViewCellEventArgs(columnIndex, FocusedRowHandle))
         End Sub
 
         Private Sub GridCellValueChanged(sender As Object, e As DataGridViewCellEventArgs)
@@ -526,7 +537,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             ' A click on an editable cell opens its editor, as in the real grid.
             If TypeOf c.ColumnEdit Is RepositoryItemCheckEdit Then
                 ToggleCheck(e.RowIndex, c)
-            ElseIf UsesEditor(c) Then
+            ElseIf UsesEditor(c) AndAlso e.RowIndex <> dgv.NewRowIndex Then
                 OpenEditor(e.RowIndex, c)
             ElseIf dgv.CurrentCell IsNot Nothing AndAlso Not dgv.IsCurrentCellInEditMode Then
                 dgv.BeginEdit(False)
