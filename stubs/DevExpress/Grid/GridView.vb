@@ -148,7 +148,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         ' True when the DataGridView shows this view's rows one to one.
         Private Function Live() As Boolean
-            Return dgv IsNot Nothing AndAlso dgv.Columns.Count > 0 AndAlso dgv.DataSource IsNot Nothing AndAlso dgv.Rows.Count = DataRowCount
+            Return dgv IsNot Nothing AndAlso dgv.Columns.Count > 0 AndAlso dgv.DataSource IsNot Nothing AndAlso dgv.Rows.Count - If(dgv.NewRowIndex >= 0, 1, 0) = DataRowCount
         End Function
 
         Private Function ColumnOf(index As Integer) As GridColumn
@@ -213,6 +213,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             syncing = True
             Try
                 dgv.RowHeadersVisible = OptionsView.ShowIndicator
+                dgv.AllowUserToAddRows = OptionsView.NewItemRowPosition <> NewItemRowPosition.None
                 If fIndicatorWidth > 0 Then dgv.RowHeadersWidth = Math.Max(4, fIndicatorWidth)
                 If fRowHeight > 0 Then dgv.RowTemplate.Height = fRowHeight
                 If OptionsView.ColumnHeaderAutoHeight = DefaultBoolean.True Then
@@ -300,7 +301,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Friend Overrides Sub FocusedRowSet()
             If Not Live() Then Return
             Dim h = FocusedRowHandle
-            If h < 0 OrElse h >= dgv.Rows.Count Then Return
+            If h >= dgv.Rows.Count Then Return
             Dim ci = GridIndexOf(FocusedColumn)
             If ci < 0 AndAlso dgv.CurrentCell IsNot Nothing Then ci = dgv.CurrentCell.ColumnIndex
             If ci < 0 OrElse Not dgv.Columns(ci).Visible Then ci = If(dgv.Columns.Count > 0, dgv.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.Visible).Index, -1)
@@ -308,7 +309,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If FocusedColumn Is Nothing Then SetFocusedColumnFromGrid(ColumnOf(ci))
             syncing = True
             Try
-                If dgv.CurrentCell Is Nothing OrElse dgv.CurrentCell.RowIndex <> h OrElse dgv.CurrentCell.ColumnIndex <> ci Then dgv.CurrentCell = dgv(ci, h)
+                ' No focused row: no current cell either, so that a click on any cell focuses its row.
+                If h < 0 OrElse dgv.CurrentCell Is Nothing OrElse dgv.CurrentCell.RowIndex <> h OrElse dgv.CurrentCell.ColumnIndex <> ci Then dgv.CurrentCell = If(h < 0, Nothing, dgv(ci, h))
             Catch ex As InvalidOperationException
             Finally
                 syncing = False
@@ -482,11 +484,21 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If syncing Then e.Cancel = True : Return
             Dim c = ColumnOf(e.ColumnIndex)
             If c Is Nothing OrElse Not CanEdit(c) Then e.Cancel = True : Return
-            If UsesEditor(c) Then
+            If e.RowIndex = dgv.NewRowIndex Then
+                e.Cancel = True
+                EditNewRow(e.ColumnIndex)
+            ElseIf UsesEditor(c) Then
                 e.Cancel = True
                 Dim row = e.RowIndex
                 dgv.BeginInvoke(New MethodInvoker(Sub() OpenEditor(row, c)))
             End If
+        End Sub
+
+        ' Editing the new-item row adds a row (AddNewRow raises InitNewRow) and edits the same cell of it.
+        Private Sub EditNewRow(columnIndex As Integer)
+            AddNewRow()
+            FocusedRowSet()
+            If FocusedRowHandle >= 0 Then GridCellClick(dgv, New DataGridViewCellEventArgs(columnIndex, FocusedRowHandle))
         End Sub
 
         Private Sub GridCellValueChanged(sender As Object, e As DataGridViewCellEventArgs)
@@ -525,7 +537,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             ' A click on an editable cell opens its editor, as in the real grid.
             If TypeOf c.ColumnEdit Is RepositoryItemCheckEdit Then
                 ToggleCheck(e.RowIndex, c)
-            ElseIf UsesEditor(c) Then
+            ElseIf UsesEditor(c) AndAlso e.RowIndex <> dgv.NewRowIndex Then
                 OpenEditor(e.RowIndex, c)
             ElseIf dgv.CurrentCell IsNot Nothing AndAlso Not dgv.IsCurrentCellInEditMode Then
                 dgv.BeginEdit(False)
