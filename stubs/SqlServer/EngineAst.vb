@@ -220,6 +220,7 @@ Friend Class TableDef
     Public PkName As String
     Public PkCols As New List(Of String)
     Public Uniques As New List(Of List(Of String))
+    Public Fks As New List(Of (Cols As List(Of String), Ref As String, RefCols As List(Of String), Actions As String))
 End Class
 
 Friend Class SetItem

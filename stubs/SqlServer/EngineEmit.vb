@@ -895,6 +895,10 @@ Friend Class Emitter
         For Each u In def.Uniques
             parts.Add("UNIQUE (" & String.Join(", ", u.Select(AddressOf Q)) & ")")
         Next
+        ' SQL Server does not enforce foreign keys on temp tables; SQLite looks for the parent in the child's database
+        For Each f In def.Fks.Where(Function(x) Not temp)
+            parts.Add("FOREIGN KEY (" & String.Join(", ", f.Cols.Select(AddressOf Q)) & ") REFERENCES " & Q(f.Ref) & If(f.RefCols Is Nothing, "", " (" & String.Join(", ", f.RefCols.Select(AddressOf Q)) & ")") & " " & f.Actions)
+        Next
         Return "CREATE " & If(temp, "TEMP ", "") & "TABLE " & If(temp, "", Q(schema) & ".") & Q(SqlName(tn)) & " (" & String.Join(", ", parts) & ")"
     End Function
 

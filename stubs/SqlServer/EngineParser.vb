@@ -636,11 +636,15 @@ Friend Class Parser
             Return True
         End If
         If Accept("FOREIGN") Then
-            Expect("KEY") : ParseIndexCols() : Expect("REFERENCES") : ParseTableName()
-            If IsW("(") Then ParseIndexCols()
+            Expect("KEY")
+            Dim cols = ParseIndexCols()
+            Expect("REFERENCES")
+            Dim ref = ParseTableName().Name, refCols = If(IsW("("), ParseIndexCols(), Nothing), a = P
             While Accept("ON")
                 Accept("DELETE", "UPDATE") : If Not Accept("CASCADE") Then Accept("NO") : Accept("ACTION") : Accept("SET") : Accept("NULL", "DEFAULT")
             End While
+            ' ON DELETE/UPDATE actions are written alike in SQLite
+            def.Fks.Add((cols, ref, refCols, String.Join(" ", T.Skip(a).Take(P - a).Select(Function(x) x.Text))))
             Return True
         End If
         If Accept("CHECK") Then

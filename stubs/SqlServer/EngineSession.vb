@@ -32,7 +32,7 @@ Friend Class SharedDb
         Conn.Open()
         TsqlFunctions.Register(Conn, Me)
         Using c = Conn.CreateCommand()
-            c.CommandText = "PRAGMA busy_timeout = 20000"
+            c.CommandText = "PRAGMA busy_timeout = 20000; PRAGMA foreign_keys = ON"
             c.ExecuteNonQuery()
         End Using
     End Sub
@@ -716,6 +716,7 @@ Public Class Session
         End If
         g = Regex.Match(m, "^NOT NULL constraint failed: ([^.]+)\.(.*)$")
         If g.Success Then Return New SqlServerError(515, $"Cannot insert the value NULL into column '{g.Groups(2).Value}', table '{_db}.dbo.{g.Groups(1).Value}'; column does not allow nulls. INSERT fails.")
+        If m = "FOREIGN KEY constraint failed" Then Return New SqlServerError(547, "The statement conflicted with a FOREIGN KEY constraint.")
         g = Regex.Match(m, "^no such table: (?:.*\.)?(.+?)(~\d+)?$")
         If g.Success Then Return New SqlServerError(208, $"Invalid object name '{g.Groups(1).Value}'.")
         g = Regex.Match(m, "^no such column: (?:.*\.)?(.+)$")

@@ -245,6 +245,31 @@ Public Class TanimlarTests
     End Sub
 
     <Fact>
+    Public Sub AltBaslikVeStokTuru_BagliKayitlariylaSilinir()
+        Ortam.UI(Sub()
+                     Ortam.Temizle()
+                     Dim turId = CInt(Tek("INSERT INTO TSTKTURU (KOD, AD, SIRA) OUTPUT INSERTED.ID VALUES ('T8K', 'Bağlı', 0)"))
+                     Dim kalite = CInt(Tek("INSERT INTO TSTKPARAMETRE (STKTURUID, AD, SIRA) OUTPUT INSERTED.ID VALUES (@p0, 'Kalite', 1)", turId))
+                     Dim boy = CInt(Tek("INSERT INTO TSTKPARAMETRE (STKTURUID, AD, SIRA) OUTPUT INSERTED.ID VALUES (@p0, 'Boy', 2)", turId))
+                     Ortam.Sorgu("INSERT INTO TSTKPARAMETREDEGER (PARAMETREID, KOD, ACIKLAMA) VALUES (@p0, 'S235', 'S235'), (@p1, '6M', '6 m')", kalite, boy)
+                     Ortam.Sorgu("INSERT INTO TSTKKODSAYAC (STKTURUID, SONNUMARA) VALUES (@p0, 7)", turId)
+                     Ortam.Sorgu("INSERT INTO TSTKTURUMARKA (STKTURUID, AD) VALUES (@p0, 'Alfa')", turId)
+                     Dim f = Parametre()
+                     TurSec(f, "T8K")
+                     Dim v = Gorunum(f, "ViewAltBaslik")
+                     v.FocusedRowHandle = v.LocateByValue("AD", "Kalite")
+                     Tikla(f, "BtnAltBaslikSil")
+                     Assert.Equal(0, CInt(Tek("SELECT COUNT(*) FROM TSTKPARAMETREDEGER WHERE PARAMETREID=@p0", kalite)))
+                     Assert.Equal(1, CInt(Tek("SELECT COUNT(*) FROM TSTKPARAMETREDEGER WHERE PARAMETREID=@p0", boy)))
+                     TurSec(f, "T8K")
+                     Tikla(f, "BtnStokTuruSil")
+                     ' The remaining sub-heading, its value, the counter and the brand go with the type.
+                     Assert.Equal(0, CInt(Tek("SELECT (SELECT COUNT(*) FROM TSTKPARAMETRE WHERE STKTURUID=@p0) + (SELECT COUNT(*) FROM TSTKPARAMETREDEGER WHERE PARAMETREID=@p1) + (SELECT COUNT(*) FROM TSTKKODSAYAC WHERE STKTURUID=@p0) + (SELECT COUNT(*) FROM TSTKTURUMARKA WHERE STKTURUID=@p0)", turId, boy)))
+                     Kapat(f)
+                 End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Markalar_EklenirDegisirSilinirKaydedilir()
         Ortam.UI(Sub()
                      Ortam.Temizle()
