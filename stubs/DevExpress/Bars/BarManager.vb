@@ -447,6 +447,12 @@ Namespace DevExpress.XtraBars
                                           End Sub
             Return Register(v, link, inMenu)
         End Function
+
+        ' A sub-menu shows only its own hint: the caption as a tooltip would cover the first item of the open drop-down.
+        Friend Overrides Sub UpdateView(v As ToolStripItem)
+            MyBase.UpdateView(v)
+            v.AutoToolTip = False : v.ToolTipText = Hint
+        End Sub
     End Class
 
     Public Class OptionsBar
