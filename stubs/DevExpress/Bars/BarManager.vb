@@ -112,12 +112,23 @@ Namespace DevExpress.XtraBars
 
     ' One appearance of an item on a bar or menu.
     Public Class BarItemLink
-        Friend Sub New(item As BarItem)
-            Me.Item = item
+        Private ReadOnly info As LinkPersistInfo
+        Friend Sub New(info As LinkPersistInfo)
+            Me.info = info : Item = info.Item : BeginGroup = info.BeginGroup
         End Sub
         Public ReadOnly Property Item As BarItem
         Public Property BeginGroup As Boolean
-        Public Property UserPaintStyle As BarItemPaintStyle = CType(-1, BarItemPaintStyle)
+
+        ' Kept in the link's persist info, which the bar rebuilds its links from; the item's views show it at once.
+        Public Property UserPaintStyle As BarItemPaintStyle
+            Get
+                Return If((info.UserDefine And BarLinkUserDefines.PaintStyle) <> 0, info.UserPaintStyle, CType(-1, BarItemPaintStyle))
+            End Get
+            Set(value As BarItemPaintStyle)
+                info.UserDefine = info.UserDefine Or BarLinkUserDefines.PaintStyle : info.UserPaintStyle = value
+                Item.UpdateViews()
+            End Set
+        End Property
     End Class
 
     Public Class LinkPersistInfo
@@ -142,8 +153,7 @@ Namespace DevExpress.XtraBars
         Friend UserPaintStyle As BarItemPaintStyle
 
         Friend Function ToLink() As BarItemLink
-            Return New BarItemLink(Item) With {.BeginGroup = BeginGroup,
-                .UserPaintStyle = If((UserDefine And BarLinkUserDefines.PaintStyle) <> 0, UserPaintStyle, CType(-1, BarItemPaintStyle))}
+            Return New BarItemLink(Me)
         End Function
     End Class
 
