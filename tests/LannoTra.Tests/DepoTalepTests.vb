@@ -380,8 +380,10 @@ Public Class DepoTalepTests
                      AcikForm(Of FrmImports)().Close()
                      f.btnSutunSecimi.PerformClick()
                      f.GridViewDepoTalep.FocusedRowHandle = 0
+                     Dim mesaj = Ortam.Mesajlar.Count
                      f.btnDetay.PerformClick()
                      Assert.NotNull(AcikForm(Of FrmDetayStk)())
+                     Assert.Equal(mesaj, Ortam.Mesajlar.Count)      ' T12J has no movements: no error from its empty warehouse grid
                      AcikForm(Of FrmDetayStk)().Close()
                      f.btnYazdir.PerformClick()
                      Assert.NotNull(AcikForm(Of ObredexForms.FrmListDizaynTip)())

@@ -193,8 +193,8 @@ Namespace DevExpress.XtraGrid.Views.Base
             fFocused = If(DataRowCount > 0, 0, GridControl.InvalidRowHandle)
             fFocusedKey = KeyOf(GetRow(fFocused))
             FocusedRowSet()
-            ' No list and no focus before or after (a view joined to its grid in the designer): nothing changed.
-            If fList Is Nothing AndAlso prev = fFocused Then Return
+            ' No focus before or after (no list, or an empty one): nothing changed.
+            If prev = GridControl.InvalidRowHandle AndAlso prev = fFocused Then Return
             RaiseEvent FocusedRowChanged(Me, New FocusedRowChangedEventArgs(prev, fFocused))
             RaiseEvent FocusedRowObjectChanged(Me, New FocusedRowObjectChangedEventArgs(fFocused, GetRow(fFocused)))
         End Sub
