@@ -43,6 +43,15 @@ Public Class RaporTests
         GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dgv, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>Clicks a row of a grid as the user does (on its first cell).</summary>
+    Private Shared Sub Tikla(grid As DevExpress.XtraGrid.GridControl, satir As Integer)
+        Dim dgv = grid.Controls.OfType(Of DataGridView)().First()
+        Dim r = dgv.GetCellDisplayRectangle(0, satir, True)
+        For Each olay In {"OnMouseDown", "OnMouseUp"}
+            GetType(DataGridView).GetMethod(olay, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dgv, {New MouseEventArgs(MouseButtons.Left, 1, r.X + 2, r.Y + 2, 0)})
+        Next
+    End Sub
+
     ''' <summary>Searches the slip type list for kod when it opens (one match is taken at once).</summary>
     Private Shared Sub TipSec(kod As String)
         Ortam.Acilinca(Of FrmStkFisTipList)(Sub(t) t.BeginInvoke(Sub() t.txtara.Text = kod))
@@ -524,9 +533,12 @@ Public Class RaporTests
                      Ortam.Temizle()
                      Dim stk = Kod("HAR")
                      Dim refNo = Fis(stk, "20260404", 2, 2, 1, kaynak:=3)
+                     Dim elle = Fis(stk, "20260404", 1, 1, 1)
                      Dim f = Hareketler()
-                     f.GridViewUrunFisKalemListesi.FocusedRowHandle = Satir(f, refNo)
+                     f.GridViewUrunFisKalemListesi.FocusedRowHandle = Satir(f, elle)  ' on the manual line the user clicks the invoice line
+                     Tikla(f.GridControl2, Satir(f, refNo))
                      Assert.Equal("Fatura", f.GridViewUrunFisKalemListesi.GetRowCellDisplayText(Satir(f, refNo), f.colSTKHARKAYNAK))
+                     Assert.True(f.btnEntegreFisDuzenle.Enabled)
                      f.btnEntegreFisDuzenle.PerformClick()
                      Ortam.Bekle()
                      Dim fat = Acik(Of ObredexFaturaForms.FrmFatura)()

@@ -346,8 +346,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
             SetFocusedRow(dgv.CurrentCell.RowIndex, True)
         End Sub
 
+        ' The focused row moves first: SelectionChanged handlers read it.
         Private Sub GridSelectionChanged(sender As Object, e As EventArgs)
             If syncing OrElse Not dgv.MultiSelect OrElse Not Live() Then Return
+            GridCurrentCellChanged(sender, e)
             Dim rows As New HashSet(Of Integer)
             For Each c As DataGridViewCell In dgv.SelectedCells
                 rows.Add(c.RowIndex)
