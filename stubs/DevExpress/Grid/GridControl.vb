@@ -130,6 +130,12 @@ Namespace DevExpress.XtraGrid
             Return MyBase.ProcessDialogKey(keyData)
         End Function
 
+        ' Scrolls back to the first column (Mono's DataGridView keeps its first drawn column while its columns are replaced).
+        Friend Sub ScrollToFirstColumn()
+            HorizontalScrollBar.Value = 0
+            OnResize(EventArgs.Empty)
+        End Sub
+
         Public Sub New()
             Dock = DockStyle.Fill
             AutoGenerateColumns = False

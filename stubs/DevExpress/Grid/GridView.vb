@@ -234,6 +234,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 If fr.Options.UseBackColor Then dgv.DefaultCellStyle.SelectionBackColor = fr.BackColor
                 If fr.Options.UseForeColor Then dgv.DefaultCellStyle.SelectionForeColor = fr.ForeColor
 
+                If dgv.HorizontalScrollingOffset > 0 Then fGrid.Grid.ScrollToFirstColumn()
                 dgv.Columns.Clear()
                 Dim cols As New List(Of DataGridViewColumn)
                 If OptionsSelection.MultiSelect AndAlso OptionsSelection.MultiSelectMode = GridMultiSelectMode.CheckBoxRowSelect Then
