@@ -235,6 +235,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 If fr.Options.UseBackColor Then dgv.DefaultCellStyle.SelectionBackColor = fr.BackColor
                 If fr.Options.UseForeColor Then dgv.DefaultCellStyle.SelectionForeColor = fr.ForeColor
 
+                If dgv.HorizontalScrollingOffset > 0 Then fGrid.Grid.ScrollToFirstColumn()
                 dgv.Columns.Clear()
                 Dim cols As New List(Of DataGridViewColumn)
                 If OptionsSelection.MultiSelect AndAlso OptionsSelection.MultiSelectMode = GridMultiSelectMode.CheckBoxRowSelect Then
@@ -348,8 +349,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
             SetFocusedRow(dgv.CurrentCell.RowIndex, True)
         End Sub
 
+        ' The focused row moves first: SelectionChanged handlers read it.
         Private Sub GridSelectionChanged(sender As Object, e As EventArgs)
             If syncing OrElse Not dgv.MultiSelect OrElse Not Live() Then Return
+            GridCurrentCellChanged(sender, e)
             Dim rows As New HashSet(Of Integer)
             For Each c As DataGridViewCell In dgv.SelectedCells
                 rows.Add(c.RowIndex)
