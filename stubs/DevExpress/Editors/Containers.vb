@@ -16,6 +16,20 @@ Namespace DevExpress.XtraEditors
 
         Public ReadOnly Property IconOptions As FormIconOptions
 
+        ' Mono on an X server without a window manager gives the keys to no window when a dialog closes: the form that
+        ' had them when this dialog opened takes them again.
+        Private opener As Form
+
+        Protected Overrides Sub OnLoad(e As EventArgs)
+            If Modal Then opener = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f IsNot Me AndAlso f.ContainsFocus)
+            MyBase.OnLoad(e)
+        End Sub
+
+        Protected Overrides Sub OnFormClosed(e As FormClosedEventArgs)
+            MyBase.OnFormClosed(e)
+            If opener IsNot Nothing AndAlso Not opener.IsDisposed Then opener.BeginInvoke(New MethodInvoker(Sub() If opener.ActiveControl IsNot Nothing Then opener.ActiveControl.Focus()))
+        End Sub
+
         ' Control.DeviceDpi (.NET 4.7) is missing under Mono: the screen's DPI.
         Public Shadows ReadOnly Property DeviceDpi As Integer
             Get
