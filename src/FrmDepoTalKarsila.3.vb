@@ -472,7 +472,7 @@ Partial Public Class FrmDepoTalKarsila
                 DepoKarsiTalepGridView1.DeleteRow(DepoKarsiTalepGridView1.FocusedRowHandle)
             End If
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
 
     End Sub
