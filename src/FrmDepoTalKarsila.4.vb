@@ -314,12 +314,13 @@ Partial Public Class FrmDepoTalKarsila
 
     Private Sub txtBarkod_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles txtPartiNo.ButtonClick
         Try
-            Dim frm As New FrmListParti(txtStkKod.Text.Trim, True)
-            If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
-                txtPartiNo.Text = frm.Result(0).PartiKod
-            End If
+            Using frm As New FrmListParti(txtStkKod.Text.Trim, True)
+                If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
+                    txtPartiNo.Text = frm.Result(0).PartiKod
+                End If
+            End Using
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 
