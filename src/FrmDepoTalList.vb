@@ -73,6 +73,8 @@ Public Class FrmDepoTalList
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
             Msg.Hata(ex)
+        Finally
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
         End Try
     End Sub
     Private Sub GridControl1_DoubleClick(sender As Object, e As EventArgs) Handles GridControl1.DoubleClick
