@@ -108,7 +108,7 @@ Partial Public Class FrmDepoTalep
         Try
             ' The image is read on its own connection, so Baglan is not closed while a caller may
             ' still be using it.
-            Dim baglan1 As New SqlClient.SqlConnection(Baglan.ConnectionString)
+            Using baglan1 As New SqlClient.SqlConnection(Baglan.ConnectionString)
             If baglan1.State = ConnectionState.Open Then baglan1.Close()
             baglan1.Open()
 
@@ -121,8 +121,12 @@ Partial Public Class FrmDepoTalep
             ' When no image row exists, ExecuteScalar returns Nothing and the MemoryStream
             ' constructor throws, so the Catch shows the ResimYok image together with an error.
             Dim resim = CType(SqlComm.ExecuteScalar, Byte())
-            Dim ms As New IO.MemoryStream(resim)
-            picture.Image = Image.FromStream(ms)
+            Using ms As New IO.MemoryStream(resim)
+                Using img = Image.FromStream(ms)
+                    picture.Image = New Bitmap(img)
+                End Using
+            End Using
+            End Using
 
         Catch ex As Exception
             picture.Image = My.Resources.Resources.ResimYok
