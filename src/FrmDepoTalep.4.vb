@@ -360,13 +360,14 @@ Partial Public Class FrmDepoTalep
     Private Sub secStkKod_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles secStkKod.ButtonClick
         Try
             Try
-                Dim dt As New FrmListStk(True)
+                Using dt As New FrmListStk(True)
                 If dt.ShowDialog = Windows.Forms.DialogResult.OK Then
                     Saha = "-"
-                    ' Writing the code fires CellValueChanged, so YanTopla does the lookup, fills
-                    ' kind and unit, and may reset Saha.
-                    GridViewDepoTalep.SetFocusedRowCellValue("TALHARSTKKOD", dt.Result(0).StkKod.ToString.Trim)
+                    ' UrunGetir writes the chosen code without starting a search, then fills
+                    ' kind and unit.
+                    UrunGetir(dt.Result(0).StkKod.ToString.Trim, GridViewDepoTalep)
                 End If
+                End Using
             Catch ex As Exception
                 Msg.Hata(ex)
             End Try
