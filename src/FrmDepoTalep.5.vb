@@ -38,7 +38,7 @@ Partial Public Class FrmDepoTalep
             ' This is captured before AddNewRow moves the focus. The values are written from the
             ' previously focused row onward. For example, if row 3 is focused and two lines are
             ' pasted, rows 3 and 4 are filled.
-            Dim RAKTIF As Integer = GridViewDepoTalep.FocusedRowHandle - 1
+            Dim RAKTIF As Integer = Math.Max(GridViewDepoTalep.FocusedRowHandle, 0) - 1
             For S As Integer = 0 To dt.Rows.Count - 1
                 GridViewDepoTalep.AddNewRow()
             Next
@@ -55,7 +55,7 @@ Partial Public Class FrmDepoTalep
 
     Private Sub SecDepoButton_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles SecDepoButton.ButtonClick
         Try
-            Dim frm As New FrmListDepo(True)
+            Using frm As New FrmListDepo(True)
             If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Dim Column As DevExpress.XtraGrid.Columns.GridColumn = GridViewDepoTalep.FocusedColumn
                 ' Only the focused column decides which warehouse field gets the pick. In any
@@ -66,6 +66,7 @@ Partial Public Class FrmDepoTalep
                     GridViewDepoTalep.SetFocusedRowCellValue("TALHARONDEPO", frm.Result(0).DepKod)
                 End If
             End If
+            End Using
         Catch ex As Exception
             Msg.Hata(ex)
         End Try
@@ -118,8 +119,9 @@ Partial Public Class FrmDepoTalep
     Private Sub btnKayitBilgisi_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnKayitBilgisi.ItemClick
         Try
             If txtId.Text.Trim = "" Then Exit Sub
-            Dim frm As New FrmKayitBilgi(Obredex.Enums.Moduller.DepoTalep, CInt(txtId.Text.Trim), "")
-            frm.ShowDialog()
+            Using frm As New FrmKayitBilgi(Obredex.Enums.Moduller.DepoTalep, CInt(txtId.Text.Trim), "")
+                frm.ShowDialog()
+            End Using
         Catch ex As Exception
             Msg.Hata(ex)
         End Try
