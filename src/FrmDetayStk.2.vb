@@ -261,8 +261,10 @@ Partial Public Class FrmDetayStk
                     If reader.Read = True Then
                         refno = reader("FATFISREFNO").ToString.Trim
                         reader.Close()
+                        If Baglanti.State = ConnectionState.Open Then Baglanti.Close()
                     Else
                         reader.Close()
+                        If Baglanti.State = ConnectionState.Open Then Baglanti.Close()
                         Msg.Mesaj("Fatura Tabloda Bulunamadı ...", True)
                         Exit Sub
                     End If
