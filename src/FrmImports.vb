@@ -61,6 +61,7 @@ Public Class FrmImports
     Public Sub SablonGetir()
         Try
 
+            txtSablon.Properties.Items.Clear()
             Dim files As String() = System.IO.Directory.GetFiles(TemplatePath, Modul & "*.tmp")
             For Each File_Path In files
                 Dim file As FileInfo
@@ -68,7 +69,7 @@ Public Class FrmImports
                 ' Template files are named Modul_name.tmp, and the text between the first
                 ' underscore and the extension is listed. For example, 5_Fiyat.tmp gives start 2
                 ' and length 11 − 4 − 2 = 5, which yields "Fiyat".
-                If file.Name.StartsWith(CChar(Modul & "_")) Then txtSablon.Properties.Items.Add(file.Name.ToString.Substring((file.Name.IndexOf("_"c) + 1), file.Name.Length - file.Extension.Length - (file.Name.IndexOf("_"c) + 1)))
+                If file.Name.StartsWith(Modul & "_") Then txtSablon.Properties.Items.Add(file.Name.ToString.Substring((file.Name.IndexOf("_"c) + 1), file.Name.Length - file.Extension.Length - (file.Name.IndexOf("_"c) + 1)))
             Next
         Catch ex As Exception
 
@@ -87,7 +88,7 @@ Public Class FrmImports
                 If txtSheets.Properties.Items.Count = 1 Then txtSheets.SelectedIndex = 0
             End If
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
 
     End Sub
@@ -122,15 +123,14 @@ Public Class FrmImports
     Public Function TypeName(_type As CellValueType) As Object
         Try
             Dim _retval As String = ""
-            ' The literals with a dotted İ match only where the current culture upper-cases i to
-            ' İ, as Turkish does. Under other cultures, Numeric and DateTime values give an empty
-            ' string.
-            Select Case _type.ToString.ToUpper
+            ' The type name is upper-cased with the invariant culture, so the match does not
+            ' depend on the current culture.
+            Select Case _type.ToString.ToUpperInvariant
                 Case "TEXT"
                     _retval = "Metin"
-                Case "NUMERİC"
+                Case "NUMERIC"
                     _retval = "Sayı"
-                Case "DATETİME"
+                Case "DATETIME"
                     _retval = "Tarih"
                 Case "DATE"
                     _retval = "Tarih"
@@ -186,7 +186,7 @@ Public Class FrmImports
             Next
 
             ' Veri okuma
-            Dim lastRow As Integer = worksheet.Cells.CurrentRegion.BottomRowIndex
+            Dim lastRow As Integer = usedRange.BottomRowIndex
 
             ' Row 0 is always treated as the header. Data is read from row 1 through lastRow
             ' inclusive, and every row index adds one target row, even when all its mapped cells
@@ -230,7 +230,7 @@ Public Class FrmImports
 
                             ' In a Decimal column, a non-numeric cell becomes 0. In a DateTime
                             ' column, a non-date cell becomes DBNull. Any other type receives the
-                            ' cell's text.
+                            ' cell's text, or DBNull when the text does not fit the column.
                             If targetType = "System.Decimal" OrElse targetType = "Decimal" Then
                                 If cellValue.IsNumeric Then
                                     newRow(targetColName) = Convert.ToDecimal(cellValue.NumericValue)
@@ -245,7 +245,11 @@ Public Class FrmImports
                                 End If
                             Else
                                 ' default olarak string atıyoruz
-                                newRow(targetColName) = excelTypeStr
+                                Try
+                                    newRow(targetColName) = excelTypeStr
+                                Catch
+                                    newRow(targetColName) = DBNull.Value
+                                End Try
                             End If
                         End If
 
@@ -308,7 +312,7 @@ Public Class FrmImports
             Dt.WriteXml(TemplatePath & "\" & Modul & "_" & txtSablon.Text.ToString.Trim & ".tmp")
             SablonGetir()
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -371,7 +375,7 @@ Public Class FrmImports
 
             End If
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
 
     End Sub
