@@ -146,6 +146,10 @@ Public Class FrmKategoriEkle
             Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Catch ex As Exception
             Msg.Hata(ex)
+        Finally
+            If Baglan.State = ConnectionState.Open Then
+                Baglan.Close()
+            End If
         End Try
     End Sub
     '--------------------------------------------------------------------------------------------------------------------------------
@@ -161,10 +165,10 @@ Public Class FrmKategoriEkle
     Private Sub txtGrupAdi3_TextChanged(sender As Object, e As EventArgs) Handles txtGrupAdi3.TextChanged, chkAktif.CheckedChanged, txtGrupKodu.TextChanged, _
         txtGrupAdi2.TextChanged, txtGrupAdi.TextChanged, txtUstGrupKodu.TextChanged, txtOzKod1.TextChanged, txtUstGrupAdi.TextChanged, txtOzKod2.TextChanged, txtOzKod3.TextChanged, _
         txtOzKod4.TextChanged, txtOzKod5.TextChanged, txtAciklama1.TextChanged, txtAciklama2.TextChanged, txtAciklama3.TextChanged, txtAciklama4.TextChanged, _
-        txtAciklama5.TextChanged, txtbirim1.TextChanged, txtMinAlisMik.TextChanged, lkKaliteKontrol.EditValueChanged
+        txtAciklama5.TextChanged, txtbirim1.TextChanged, txtMinAlisMik.TextChanged, lkKaliteKontrol.EditValueChanged, _
+        txtMuhKod.TextChanged, txtTedarik.TextChanged, txtSatinalmaLimit.TextChanged
         Try
-            ' Only the listed editors mark the form dirty; txtMuhKod, txtTedarik and
-            ' txtSatinalmaLimit are not listed, so changing only those gives no warning on close.
+            ' Only the listed editors mark the form dirty.
             bekle = True
         Catch ex As Exception
         End Try
