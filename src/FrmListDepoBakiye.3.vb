@@ -28,10 +28,11 @@ Partial Public Class FrmListDepoBakiye
                 Exit Sub
             End If
             Dim _FisTipNo As Integer = 0
-            Dim FrST As New FrmStkFisTipList(2, 0, 1)
-            If FrST.ShowDialog() = DialogResult.OK Then
-                _FisTipNo = FrST.Result(0).FisTipNo
-            End If
+            Using FrST As New FrmStkFisTipList(2, 0, 1)
+                If FrST.ShowDialog() = DialogResult.OK Then
+                    _FisTipNo = FrST.Result(0).FisTipNo
+                End If
+            End Using
 
             ' A cancelled or failed type selection leaves 0, so no voucher opens.
             If _FisTipNo <> 0 Then
@@ -60,6 +61,7 @@ Partial Public Class FrmListDepoBakiye
                 FrStk.Show()
             End If
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -71,7 +73,7 @@ Partial Public Class FrmListDepoBakiye
             Dim Fr As New ObredexForms.FrmListDizaynTip(ObredexCommon.Obredex.Enums.Design.Moduller.Stoklar, "", "", "", dtMizan)
             Fr.Show()
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 
