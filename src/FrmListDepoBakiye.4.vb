@@ -142,8 +142,8 @@ Partial Public Class FrmListDepoBakiye
                     ORDER BY K.PARTIKOD
                 ) P
                 LEFT JOIN " & ObredexCommon.Islemler.SirketName & "..STKKART S WITH(NOLOCK)
-                    ON S.STKKOD = P.PARTIKAYKOD
-                   AND P.PARTIKAYPROG = @StokModulu
+                    ON S.STKKOD = ISNULL(P.PARTIKAYKOD, @StokKodu)
+                   AND ISNULL(P.PARTIKAYPROG, @StokModulu) = @StokModulu
                 ORDER BY H.PARTINO;"
                 cmd.Parameters.Add("@StokKodu", SqlDbType.VarChar, 40).Value = satir.Item("STKKOD").ToString.Trim
                 cmd.Parameters.Add("@DepoKodu", SqlDbType.VarChar, 40).Value = satir.Item("DEPSTKDEPOKOD").ToString.Trim
