@@ -7,7 +7,7 @@ Imports ObredexCommon.Obredex.Editors
 
 Public Class FrmListDepoTalKalem
     ''' <summary>
-    ''' This one connection serves every query on the form and is left open after each query.
+    ''' This one connection serves every query on the form and is closed after each query.
     ''' </summary>
     Dim Baglan As New SqlConnection(Islemler.Command.Connection.ConnectionString)
 
@@ -88,6 +88,8 @@ Public Class FrmListDepoTalKalem
             secKulKod.DisplayMember = "KULADI"
         Catch Ex As Exception
             Msg.Hata(Ex)
+        Finally
+            Baglan.Close()
         End Try
     End Sub
     Public Sub Liste()
@@ -213,6 +215,8 @@ Public Class FrmListDepoTalKalem
 
         Catch Ex As Exception
             Msg.Hata(Ex)
+        Finally
+            Baglan.Close()
         End Try
 
     End Sub
