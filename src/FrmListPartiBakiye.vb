@@ -199,6 +199,7 @@ Public Class FrmListPartiBakiye
                 Command.CommandText = "SELECT COUNT(*) FROM " & ObredexCommon.Islemler.SirketName & "..PARTI WITH(NOLOCK) WHERE PARTIKOD=@PARTIKOD"
                 Command.Parameters.AddWithValue("@PARTIKOD", Row("PARTIKOD").ToString.Trim)
                 Dim Sonuc As Integer = Command.ExecuteScalar
+                Baglan.Close()
                 If Sonuc > 0 Then
                     Dim Frm As New FrmPartiKarti
                     Frm.eski(Row("PARTIKOD").ToString)
@@ -210,6 +211,8 @@ Public Class FrmListPartiBakiye
             End If
         Catch ex As Exception
             Msg.Hata(ex)
+        Finally
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
         End Try
     End Sub
 
@@ -292,6 +295,7 @@ Public Class FrmListPartiBakiye
             FormPartiKarti.yeni()
             FormPartiKarti.Show()
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
 
