@@ -181,8 +181,8 @@ Public Class FrmListStk
             ' lands in KATEGORI1, B in KATEGORI2 and C in KATEGORI3. The search text is trimmed,
             ' quotes are doubled, * becomes % and the text is upper-cased. It is matched anywhere
             ' in code, name and name 2 joined with spaces, so "abc*12" becomes LIKE '%ABC%12%'.
-            ' Under SQL Server's default null concatenation, a NULL name makes the joined string
-            ' NULL and that row does not match.
+            ' A NULL name is taken as an empty string, so the joined string is never NULL and that
+            ' row can still match.
             Command.CommandText =
 $"
 
@@ -279,7 +279,7 @@ LEFT JOIN {SirketName}..STKREZERV T4 WITH(NOLOCK) ON(T1.STKKOD=T4.STKREZSTKKOD)
 LEFT JOIN KategoriPivot KAT ON T1.STKGRUPKOD = KAT.BaslangicKod
 
 
- WHERE 1=1 {StokKisit} AND (UPPER(STKKOD) + ' ' + UPPER(STKCINSI) + ' ' + UPPER(STKCINSI2)  LIKE '%' + '{txtAra.Text.Trim.Replace("'", "''").Replace("*", "%").ToUpper}' + '%')"
+ WHERE 1=1 {StokKisit} AND (UPPER(STKKOD) + ' ' + UPPER(ISNULL(STKCINSI,'')) + ' ' + UPPER(ISNULL(STKCINSI2,''))  LIKE '%' + '{txtAra.Text.Trim.Replace("'", "''").Replace("*", "%").ToUpper}' + '%')"
             Obredex.Data.DataFill.View(Command, GridControl1)
         Catch ex As Exception
             Msg.Hata(ex)
@@ -319,20 +319,20 @@ LEFT JOIN KategoriPivot KAT ON T1.STKGRUPKOD = KAT.BaslangicKod
                     ' Result sees every row chosen during this form's life.
                     Result.Add(New IResult With {
                         .StkKod = stkKod,
-                        .StkCinsi1 = cari!STKCINSI,
-                        .StkCinsi2 = cari!STKCINSI2,
-                        .StkCinsi3 = cari!STKCINSI3,
-                        .Ozkod1 = cari!STKOZKOD1,
-                        .Ozkod2 = cari!STKOZKOD2,
-                        .Ozkod3 = cari!STKOZKOD3,
-                        .Ozkod4 = cari!STKOZKOD4,
-                        .Ozkod5 = cari!STKOZKOD5,
+                        .StkCinsi1 = cari!STKCINSI.ToString(),
+                        .StkCinsi2 = cari!STKCINSI2.ToString(),
+                        .StkCinsi3 = cari!STKCINSI3.ToString(),
+                        .Ozkod1 = cari!STKOZKOD1.ToString(),
+                        .Ozkod2 = cari!STKOZKOD2.ToString(),
+                        .Ozkod3 = cari!STKOZKOD3.ToString(),
+                        .Ozkod4 = cari!STKOZKOD4.ToString(),
+                        .Ozkod5 = cari!STKOZKOD5.ToString(),
                         .Bakiye = cari!STKBAKIYE,
-                        .Aciklama1 = cari!STKACIK1,
-                        .Aciklama2 = cari!STKACIK2,
-                        .Aciklama3 = cari!STKACIK3,
-                        .Aciklama4 = cari!STKACIK4,
-                        .Aciklama5 = cari!STKACIK5,
+                        .Aciklama1 = cari!STKACIK1.ToString(),
+                        .Aciklama2 = cari!STKACIK2.ToString(),
+                        .Aciklama3 = cari!STKACIK3.ToString(),
+                        .Aciklama4 = cari!STKACIK4.ToString(),
+                        .Aciklama5 = cari!STKACIK5.ToString(),
                         .StkBirim = cari!STKBIRIM.ToString()
                     })
                     ' Setting DialogResult on a form shown with ShowDialog closes it.
