@@ -68,7 +68,7 @@ Public Class FrmListStkBarkod
                 ' together, so a part of any of them finds the row. A typed '*' becomes a SQL
                 ' wildcard, so "AB*12" gives LIKE '%AB%12%'. Quotes are doubled.
                 Islemler.Command.CommandText = "SELECT * FROM (select *," & vbNewLine & "(SELECT TOP 1 STKCINSI FROM " & Islemler.SirketName & "..STKKART WITH(NOLOCK) WHERE STKKOD=STKBARSTKKOD) AS STKCINSI FROM " & Islemler.SirketName & "..STKBARKOD with(nolock) )SS" & vbNewLine &
-                "WHERE STKBARKOD + '' + STKBARSTKKOD + '' + SS.STKCINSI  LIKE '%'+ '" & txtAra.Text.Trim.Replace("*", "%").Replace("'", "''") & "' + '%'"
+                "WHERE STKBARKOD + '' + STKBARSTKKOD + '' + ISNULL(SS.STKCINSI, '')  LIKE '%'+ '" & txtAra.Text.Trim.Replace("*", "%").Replace("'", "''") & "' + '%'"
 
                 colStkCinsi.Visible = True
                 colStkKod.Visible = True
@@ -129,7 +129,7 @@ Public Class FrmListStkBarkod
                 End If
             End If
         Catch ex As Exception
-            MsgBox(ex)
+            Msg.Hata(ex)
         End Try
     End Sub
 #End Region
