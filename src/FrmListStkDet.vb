@@ -52,7 +52,7 @@ Public Class FrmListStkDet
                 ' stay inside the literal.
                 Islemler.Command.CommandText = "SELECT * FROM (select *," + vbNewLine +
                 "(SELECT TOP 1 STKCINSI FROM " + Islemler.SirketName + "..STKKART WITH(NOLOCK) WHERE STKKOD=STKDETSKOD) AS STKCINSI FROM " + Islemler.SirketName + "..STKDETAY with(nolock) )SS" + vbNewLine +
-                "WHERE STKDETBKOD + '' + STKDETSKOD + '' + SS.STKCINSI  LIKE '%'+ '" + txtAra.Text.Trim.Replace("*", "%").Replace("'", "''") + "' + '%' and STKDETTIP=" & CInt(en)
+                "WHERE STKDETBKOD + '' + STKDETSKOD + '' + ISNULL(SS.STKCINSI,'')  LIKE '%'+ '" + txtAra.Text.Trim.Replace("*", "%").Replace("'", "''") + "' + '%' and STKDETTIP=" & CInt(en)
                 colStkCinsi.Visible = True
                 colStkKod.Visible = True
             Else
@@ -71,7 +71,7 @@ Public Class FrmListStkDet
             End If
             DataFill.View(Islemler.Command, GridControl1)
         Catch ex As Exception
-            MsgBox(ex)
+            Msg.Hata(ex)
         End Try
     End Sub
     Private Sub GroupControl2_CustomButtonClick(sender As Object, e As BaseButtonEventArgs) Handles GroupControl2.CustomButtonClick
