@@ -78,13 +78,13 @@ Public Class FrmListStkTedarik
             If StkKod = "" Then
                 Command.CommandText = "SELECT * FROM (select *,
                 (SELECT TOP 1 STKCINSI FROM " & SirketName & "..STKKART WITH(NOLOCK) WHERE STKKOD=T1.STKTEDSTKKOD) AS STKCINSI FROM " & SirketName & "..STKTEDARIK T1 WITH(NOLOCK))SS
-                WHERE  STKTEDSTKKOD + '' + STKTEDBKOD + '' + SS.STKCINSI  + '' + STKTEDCARKOD   LIKE '%'+ '" & txtAra.Text.Trim.Replace("*", "%").Replace("'", "''") & "' + '%'"
+                WHERE  ISNULL(STKTEDSTKKOD,'') + '' + ISNULL(STKTEDBKOD,'') + '' + ISNULL(SS.STKCINSI,'')  + '' + ISNULL(STKTEDCARKOD,'')   LIKE '%'+ '" & txtAra.Text.Trim.Replace("*", "%").Replace("'", "''") & "' + '%'"
                 colStkCinsi.Visible = True
                 colStkKod.Visible = True
             Else
                 Command.CommandText = "SELECT * FROM (select *,
                 (SELECT TOP 1 STKCINSI FROM " & SirketName & "..STKKART WITH(NOLOCK) WHERE STKKOD=T1.STKTEDSTKKOD) AS STKCINSI FROM " & SirketName & "..STKTEDARIK T1 WITH(NOLOCK))SS
-                WHERE STKTEDSTKKOD + '' + STKTEDBKOD + '' + SS.STKCINSI  + '' + STKTEDCARKOD    LIKE '%'+ '" & txtAra.Text.Trim.Replace("*", "%").Replace("'", "''") & "' + '%' 
+                WHERE ISNULL(STKTEDSTKKOD,'') + '' + ISNULL(STKTEDBKOD,'') + '' + ISNULL(SS.STKCINSI,'')  + '' + ISNULL(STKTEDCARKOD,'')    LIKE '%'+ '" & txtAra.Text.Trim.Replace("*", "%").Replace("'", "''") & "' + '%' 
                 AND STKTEDSTKKOD='" & StkKod.Replace("'", "''") & "'"
                 ' Every row here belongs to the same item, so the item code and name columns are
                 ' hidden.
@@ -157,7 +157,7 @@ Public Class FrmListStkTedarik
 
 
         Catch ex As Exception
-            MsgBox(ex)
+            Msg.Hata(ex)
         End Try
     End Sub
 
