@@ -252,6 +252,7 @@ Partial Public Class FrmPartiKarti
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
 
         Catch ex As Exception
+            If Baglan.State <> ConnectionState.Closed Then Baglan.Close()
             Msg.Hata(ex)
         End Try
     End Sub
@@ -274,6 +275,10 @@ Partial Public Class FrmPartiKarti
         Catch ex As Exception
             Msg.Hata(ex)
         End Try
+    End Sub
+
+    Private Sub FrmPartiKarti_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
+        Baglan.Dispose()
     End Sub
 
 End Class
