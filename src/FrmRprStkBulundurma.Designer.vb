@@ -1091,7 +1091,7 @@ Partial Class FrmRprStkBulundurma
         Me.GridColumn11.FieldName = "STKKRITIKSEVIYE"
         Me.GridColumn11.Name = "GridColumn11"
         Me.GridColumn11.OptionsColumn.ReadOnly = True
-        Me.GridColumn11.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "STKKRITIK", "{0:N3}")})
+        Me.GridColumn11.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "STKKRITIKSEVIYE", "{0:N3}")})
         Me.GridColumn11.Visible = True
         Me.GridColumn11.Width = 89
         '
