@@ -129,9 +129,9 @@ Partial Public Class FrmRprStkEkstre
                 txtOzelKod25.Text = txtOzelKod15.Text
 
             End If
-            ' Enter looks up the code typed in txtStkKod by exact match. On a match, the field is
-            ' rewritten with the stored code and name. With no match, both fields are left as
-            ' typed.
+            ' Enter looks up the code typed in the field that raised the event by exact match. On a
+            ' match, that field is rewritten with the stored code and name. With no match, both
+            ' fields are left as typed.
             If e.KeyCode = Keys.Enter Then
                 Try
                     ' The form shares one connection, so it is closed if open and then reopened,
@@ -143,13 +143,18 @@ Partial Public Class FrmRprStkEkstre
                     Dim CmdTEST_ As New SqlCommand
                     CmdTEST_.Connection = Baglan
                     CmdTEST_.CommandText = "SELECT STKKOD,STKCINSI FROM " & Islemler.SirketName & "..STKKART WITH(NOLOCK) WHERE STKKOD=@STKKOD"
-                    CmdTEST_.Parameters.AddWithValue("@STKKOD", txtStkKod.Text)
+                    CmdTEST_.Parameters.AddWithValue("@STKKOD", If(sender Is txtStkKod2, txtStkKod2.Text, txtStkKod.Text))
                     Dim Rdr52 As SqlDataReader
 
                     Rdr52 = CmdTEST_.ExecuteReader
                     If Rdr52.Read Then
-                        txtStkKod.Text = Rdr52("STKKOD")
-                        txtStkCins.Text = Rdr52("STKCINSI")
+                        If sender Is txtStkKod2 Then
+                            txtStkKod2.Text = Rdr52("STKKOD")
+                            txtStkCins2.Text = Rdr52("STKCINSI")
+                        Else
+                            txtStkKod.Text = Rdr52("STKKOD")
+                            txtStkCins.Text = Rdr52("STKCINSI")
+                        End If
                         Rdr52.Close()
                     Else
                         Rdr52.Close()
