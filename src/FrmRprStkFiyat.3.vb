@@ -40,7 +40,7 @@ Partial Public Class FrmRprStkFiyat
                 If oku.Read Then
                     ' Rewriting the code box raises its TextChanged handler, which sets Bekle.
                     txtStkKod2.Text = oku("STKKOD")
-                    txtStkCinsi2.Text = oku("STKCINSI")
+                    txtStkCinsi2.Text = oku("STKCINSI").ToString
                     oku.Close()
                 Else
                     oku.Close()
