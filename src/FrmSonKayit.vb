@@ -44,7 +44,7 @@ Public Class FrmSonKayit
                     + " WHERE SIRLOGMODUL='" + CStr(CInt(Mdl)) + "' AND SIRLOGKONU='" + CStr(CInt(Mdl)) + "' ORDER BY SIRLOGILKTAR DESC "
 
 
-            Dim DR As SqlDataReader = CmdBul.ExecuteReader
+            Using DR As SqlDataReader = CmdBul.ExecuteReader
             If DR.Read Then
                 txtKod.Text = DR("SIRLOGKYTKODU").ToString.Trim
                 txtCins.Text = DR("CINS").ToString.Trim
@@ -60,10 +60,13 @@ Public Class FrmSonKayit
                 txtKullanici.Text = ""
                 DR.Close()
             End If
+            End Using
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
 
         Catch ex As Exception
             Msg.Hata(ex)
+        Finally
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
         End Try
     End Sub
 
