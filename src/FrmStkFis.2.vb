@@ -228,12 +228,11 @@ Partial Public Class FrmStkFis
                 txtstkfiskardepo.Text = dr("STKFISKARDEPO").ToString.Trim()
                 txtstkfispartikod.Text = dr("STKFISPARTIKOD").ToString.Trim()
                 txtstkfismasmer.Text = dr("STKFISMASMER").ToString.Trim()
-                ' A NULL date reaches CDate as empty text, which throws. The outer catch then
-                ' reports it, and the remaining fields stay unfilled.
-                txtstkfisdovtar.EditValue = CDate(dr("STKFISDOVTAR").ToString().Trim())
+                ' A NULL date leaves the field empty instead of reaching CDate as empty text.
+                txtstkfisdovtar.EditValue = If(IsDBNull(dr("STKFISDOVTAR")), Nothing, CObj(CDate(dr("STKFISDOVTAR").ToString().Trim())))
                 txtstkfisdovkod.Text = dr("STKFISDOVKOD").ToString().Trim()
                 txtstkfisdovtur.Text = dr("STKFISDOVTUR").ToString().Trim()
-                txtstkfisdovkur.EditValue = CDec((dr("STKFISDOVKUR").ToString().Trim()))
+                txtstkfisdovkur.EditValue = If(IsDBNull(dr("STKFISDOVKUR")), Nothing, CObj(CDec((dr("STKFISDOVKUR").ToString().Trim()))))
                 txtstkfisdovtop.Text = dr("STKFISDOVTOP").ToString().Trim()
                 txtstkfisdistip.Text = dr("STKFISDISTIP").ToString.Trim
                 txtstkfisdiskod.Text = dr("STKFISDISKOD").ToString.Trim
@@ -242,7 +241,7 @@ Partial Public Class FrmStkFis
                 txtstkfiskaynak.EditValue = dr("STKFISKAYNAK").ToString.Trim
                 txtstkfisrefno.Text = dr("STKFISREFNO").ToString.Trim
                 txtstkfisrefno2.Text = dr("STKFISREFNO2").ToString.Trim
-                txtstkfistrntar.EditValue = CDate(dr("STKFISTRNTAR").ToString.Trim)
+                txtstkfistrntar.EditValue = If(IsDBNull(dr("STKFISTRNTAR")), Nothing, CObj(CDate(dr("STKFISTRNTAR").ToString.Trim)))
                 txtstkfistrnrefno.Text = dr("STKFISTRNREFNO").ToString.Trim
                 txtStkFisTipi.Text = dr("STKFISTIPI").ToString.Trim
 
@@ -350,6 +349,7 @@ Partial Public Class FrmStkFis
             GizleGoster()
             bekle = False
         Catch ex As Exception 'Hata Var İse
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Msg.Hata(ex)
         End Try
     End Sub
@@ -399,7 +399,7 @@ Partial Public Class FrmStkFis
 
             txttopmal.EditValue = TopMal
             txttopdov.EditValue = TopDov
-            txtstkfisdovtop.EditValue = 0.00D
+            txtstkfisdovtop.EditValue = TopDov
         Catch ex As Exception
             Throw ex
         End Try
