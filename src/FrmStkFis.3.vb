@@ -210,6 +210,7 @@ Partial Public Class FrmStkFis
                 txtstkfiscarkod.Text = DR("CARKOD").ToString.Trim
                 txtstkfiscarunvan.Text = DR("CARUNVAN").ToString.Trim
                 DR.Close()
+                If Baglan.State = ConnectionState.Open Then Baglan.Close()
 
             Else
                 ' An unknown code clears both fields, so no stale name stays next to it.
@@ -217,6 +218,7 @@ Partial Public Class FrmStkFis
                 txtstkfiscarkod.Text = ""
                 txtstkfiscarunvan.Text = ""
                 DR.Close()
+                If Baglan.State = ConnectionState.Open Then Baglan.Close()
             End If
 
         Catch ex As Exception
