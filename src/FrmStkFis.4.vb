@@ -134,6 +134,7 @@ Partial Public Class FrmStkFis
                     ' Only the first matching price row for the product and price number is used.
                     komut.CommandText = "select top 1 STKFIYTUTAR,STKFIYKDVFLAG,STKFIYKDVNO from " & ObredexCommon.Islemler.SirketName & "..STKFIYAT WHERE STKFIYSTKKOD=@stkkod AND STKFIYNO=@fiyno"
                     Dim dr As SqlClient.SqlDataReader = komut.ExecuteReader
+                    Try
                     If dr.Read Then
                         Dim fiyat As Decimal = 0
                         Dim kdv As Decimal
@@ -168,6 +169,9 @@ Partial Public Class FrmStkFis
                         ' here, so AltToplam at the end is not run on this path.
                         Exit Sub
                     End If
+                    Finally
+                        dr.Close()
+                    End Try
                 Case "STKHARBARKOD"
                     Dim stkkod As String = GridViewsStokFisKalem.GetFocusedRowCellValue("STKHARSTKKOD").ToString.Trim
                     If cell.ToString.Trim = "" Then
@@ -226,7 +230,7 @@ Partial Public Class FrmStkFis
                     End If
                 Case "STKHARPARTINO"
                     Dim stkkod As String = GridViewsStokFisKalem.GetFocusedRowCellValue("STKHARSTKKOD").ToString.Trim
-                    Dim partikod As String = e.Value.ToString.Trim
+                    Dim partikod As String = cell.Trim
                     If partikod <> "" Then
                         If Baglan.State = ConnectionState.Open Then Baglan.Close()
                         Baglan.Open()
@@ -307,7 +311,7 @@ Partial Public Class FrmStkFis
                         End If
                     End If
                 Case "STKHARCARKOD"
-                    Dim carkod As String = e.Value.ToString
+                    Dim carkod As String = cell
                     If carkod <> "" Then
                         ' An empty customer code clears the customer name; any other value is
                         ' looked up by CariGetir.
