@@ -54,13 +54,12 @@ Partial Public Class FrmStkFis
                 comm.Parameters.AddWithValue("@Kod", If(Kod, ""))
                 dr = comm.ExecuteReader
                 If dr.Read Then
-                    ' A NULL dimension becomes "" and CDec("") throws. The remaining cells are
-                    ' then left unset and the Catch reports the error.
-                    GridViewsStokFisKalem.SetFocusedRowCellValue("STKHAREBTEN", CDec(dr("EBATMIK1").ToString))
-                    GridViewsStokFisKalem.SetFocusedRowCellValue("STKHAREBTBOY", CDec(dr("EBATMIK2").ToString))
-                    GridViewsStokFisKalem.SetFocusedRowCellValue("STKHAREBTYUK", CDec(dr("EBATMIK3").ToString))
-                    GridViewsStokFisKalem.SetFocusedRowCellValue("STKHAREBTHCM", CDec(dr("EBATMIK4").ToString))
-                    GridViewsStokFisKalem.SetFocusedRowCellValue("STKHAREBTAGR", CDec(dr("EBATMIK5").ToString))
+                    ' A NULL dimension is written as 0, like a missing dimension record.
+                    GridViewsStokFisKalem.SetFocusedRowCellValue("STKHAREBTEN", If(IsDBNull(dr("EBATMIK1")), 0D, CDec(dr("EBATMIK1").ToString)))
+                    GridViewsStokFisKalem.SetFocusedRowCellValue("STKHAREBTBOY", If(IsDBNull(dr("EBATMIK2")), 0D, CDec(dr("EBATMIK2").ToString)))
+                    GridViewsStokFisKalem.SetFocusedRowCellValue("STKHAREBTYUK", If(IsDBNull(dr("EBATMIK3")), 0D, CDec(dr("EBATMIK3").ToString)))
+                    GridViewsStokFisKalem.SetFocusedRowCellValue("STKHAREBTHCM", If(IsDBNull(dr("EBATMIK4")), 0D, CDec(dr("EBATMIK4").ToString)))
+                    GridViewsStokFisKalem.SetFocusedRowCellValue("STKHAREBTAGR", If(IsDBNull(dr("EBATMIK5")), 0D, CDec(dr("EBATMIK5").ToString)))
                     dr.Close()
                 Else
                     GridViewsStokFisKalem.SetFocusedRowCellValue("STKHAREBTEN", 0)
@@ -166,6 +165,8 @@ Partial Public Class FrmStkFis
 
         Catch ex As Exception
             Msg.Hata(ex)
+        Finally
+            Baglanti.Dispose()
         End Try
     End Sub
 
@@ -511,7 +512,7 @@ Partial Public Class FrmStkFis
                         ' Item a is written to the originally focused handle plus a. For example,
                         ' with focus on handle 3 and two items, handles 3 and 4 are filled. All
                         ' rows are added before any are filled.
-                        Dim focr As Integer = GridViewsStokFisKalem.FocusedRowHandle - 1
+                        Dim focr As Integer = Math.Max(GridViewsStokFisKalem.FocusedRowHandle, 0) - 1
 
                         For a As Integer = 0 To clipDT.Rows.Count - 1
                             GridViewsStokFisKalem.AddNewRow()
