@@ -1,4 +1,5 @@
 Imports System.Data.SqlClient
+Imports Convert = System.Convert
 Imports DevExpress.XtraEditors.Controls
 Imports ObredexCommon
 
@@ -332,13 +333,14 @@ Partial Public Class FrmStkFis
                 ' Handles 0 to DataRowCount - 1 are the data rows. Lines with an empty stock code
                 ' are skipped, so blank lines keep their values.
                 For i As Integer = 0 To GridViewsStokFisKalem.DataRowCount - 1
-                    Dim kod As String = GridViewsStokFisKalem.GetRowCellValue(i, "STKHARSTKKOD").ToString.Trim
+                    Dim kod As String = Convert.ToString(GridViewsStokFisKalem.GetRowCellValue(i, "STKHARSTKKOD")).Trim
                     If kod <> "" Then
                         GridViewsStokFisKalem.SetRowCellValue(i, Alan, Deger)
                     End If
                 Next
             End If
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -417,6 +419,7 @@ Partial Public Class FrmStkFis
             End If
             Frm.Show()
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
 
