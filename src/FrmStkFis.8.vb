@@ -176,7 +176,7 @@ Partial Public Class FrmStkFis
     ''' </summary>
     Public Function DepoBakiye(command As SqlCommand, Kod As String, DepoKodu As String, miktar As Decimal) As Boolean
         Try
-            Dim Bakiye As Boolean = False
+            Dim Bakiye As Boolean = True
             command.CommandText = "select SUM(DEPSTKBAKIYE) from DEPSTKKART WITH (NOLOCK)  
                             where 1=1
                               AND DEPSTKSTKKOD =@DEPBAKSTKKOD
