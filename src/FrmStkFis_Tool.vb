@@ -13,6 +13,17 @@ Imports ObredexForms
 Partial Public Class FrmStkFis
     Inherits DevExpress.XtraEditors.XtraForm
 
+    ' The reference number suffix last appended to the form title.
+    Private mBaslikRefEk As String = ""
+
+    Private Sub BaslikRefNoYaz(ByVal ek As String)
+        If mBaslikRefEk <> "" AndAlso Me.Text.EndsWith(mBaslikRefEk) Then
+            Me.Text = Me.Text.Substring(0, Me.Text.Length - mBaslikRefEk.Length)
+        End If
+        mBaslikRefEk = ek
+        Me.Text &= ek
+    End Sub
+
     Private Sub SecOzdes_ButtonClick(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles SecOzdes.ButtonClick
         Try
             ' A negative handle means no data row has focus, so there is nothing to pick for.
@@ -118,7 +129,7 @@ Partial Public Class FrmStkFis
                 btnonceki.Enabled = False
                 btnsonraki.Enabled = False
                 btnkayitbil.Enabled = False
-                Me.Text &= "(0)"
+                BaslikRefNoYaz("(0)")
                 If Yetki.Stok(ObredexCommon.Obredex.Yetki.Stok.FisKaydet, False) = True Then
                     btnKaydet.Enabled = True
                     btnKaydet_Yeni.Enabled = True
@@ -144,7 +155,7 @@ Partial Public Class FrmStkFis
                 btnonceki.Enabled = True
                 btnsonraki.Enabled = True
                 btnkayitbil.Enabled = True
-                Me.Text &= "(" & txtstkfisrefno.Text.Trim & ")"
+                BaslikRefNoYaz("(" & txtstkfisrefno.Text.Trim & ")")
             End If
         Catch ex As Exception
             Msg.Hata(ex)
