@@ -254,14 +254,14 @@ AND NOT EXISTS (SELECT 1 FROM " & parametreDegerleri & " WITH (UPDLOCK,HOLDLOCK)
                 WHERE PARAMETREID=@Parametre AND (KOD=@Kod OR ACIKLAMA=@Aciklama))"
         komut.Parameters.Add("@Parametre", SqlDbType.Int).Value = CInt(Parametre("ID"))
         ' The parameters added below must match the placeholders olcuDegerleri adds.
-        If Not AktarimKurulu Then Return
-        OlcuParametresiEkle(komut, "@En", enDegeri)
-        OlcuParametresiEkle(komut, "@Boy", boyDegeri)
-        OlcuParametresiEkle(komut, "@Kalinlik", kalinlikDegeri)
         If EkHedeflerKurulu Then
             OlcuParametresiEkle(komut, "@Hacim", hacimDegeri)
             OlcuParametresiEkle(komut, "@Agirlik", agirlikDegeri)
         End If
+        If Not AktarimKurulu Then Return
+        OlcuParametresiEkle(komut, "@En", enDegeri)
+        OlcuParametresiEkle(komut, "@Boy", boyDegeri)
+        OlcuParametresiEkle(komut, "@Kalinlik", kalinlikDegeri)
         Dim ozKodMetni As String = If(OzKod?.Text, "").Trim
         ' The code is checked again inside the transaction because the selection in the list may
         ' no longer be valid.
