@@ -197,6 +197,9 @@ Public Class FrmStkKodOlustur
             SeciliStokTuruID = If(stokTuruListesi.EditValue Is Nothing OrElse stokTuruListesi.EditValue Is DBNull.Value, 0, Convert.ToInt32(stokTuruListesi.EditValue))
             AltBasliklariYukle()
         Catch ex As Exception
+            ' The attribute rows are already cleared, so the type is not kept as a valid selection.
+            SeciliStokTuruID = 0
+            OnizlemeyiGuncelle()
             Msg.Mesaj(ex.Message, False)
         End Try
     End Sub
@@ -489,8 +492,9 @@ Public Class FrmStkKodOlustur
 
     Private Sub TanimlarTiklandi(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BtnTanimlar.ItemClick
         If Not (Yetki.Stok(Obredex.Yetki.Stok.Kategori_Tanimlar, True)) Then Exit Sub
-        Dim frm As New FrmTanimStkParametre()
-        frm.ShowDialog(Me)
+        Using frm As New FrmTanimStkParametre()
+            frm.ShowDialog(Me)
+        End Using
         ' Definitions may have been edited, so the optional-column flags are refreshed. The full
         ' reload then clears all current selections.
         AktarimKurulu = StokParametreAktarimi.KuruluMu()
