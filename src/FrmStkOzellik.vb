@@ -47,6 +47,7 @@ Public Class FrmStkOzellik
             UrunOzellikGridView.FocusedRowHandle = -1
             UrunOzellikGridView.ClearFindFilter()
             UrunOzellikGridView.ClearColumnsFilter()
+            If txtOzellikBaslik.Text.Trim = "" Then Msg.Mesaj("Lütfen Özellik Başlığı Giriniz", True) : Exit Sub
             If Msg.Sor(Msg.AskSave, False) = DialogResult.OK Then Else Exit Sub
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Baglan.Open()
@@ -188,6 +189,13 @@ VALUES (@Baslik,@Deger,
             Msg.Hata(ex)
         End Try
     End Sub
+    Private Sub FrmStkOzellik_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        Try
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
+        Catch ex As Exception
+            Msg.Hata(ex)
+        End Try
+    End Sub
     Private Sub btnYeni_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYeni.ItemClick
         Try
             ' The prompt appears only when there are unsaved changes.
@@ -235,6 +243,7 @@ VALUES (@Baslik,@Deger,
         Try
             ' A negative handle, such as the auto-filter row, is not a heading row.
             If GridView1.FocusedRowHandle >= 0 Then
+                If Bekle = True Then If Msg.Sor(Msg.AskNew, True) = DialogResult.OK Then Else Exit Sub
                 Eski(GridView1.GetFocusedRowCellValue("STKGENOZBASLIK").ToString.Trim)
             End If
         Catch ex As Exception
@@ -243,7 +252,7 @@ VALUES (@Baslik,@Deger,
     End Sub
     Private Sub txtOzellikBaslik_TextChanged(sender As Object, e As System.EventArgs) Handles txtOzellikBaslik.TextChanged
         Try
-            ' Bekle marks unsaved changes. It is checked on close and on New.
+            ' Bekle marks unsaved changes. It is checked on close, on New and on loading a heading.
             Bekle = True
         Catch ex As Exception
             Msg.Hata(ex)
