@@ -13,6 +13,7 @@ Public Class FrmStkSonFiyat
     Private GcFlag As Integer
     Private CarKod As String = ""
     Private StkKod As String = ""
+    Private FiyatGrid As Control
     ''' <summary>
     ''' Gets one entry per double-click on a data row. It is never cleared in this class.
     ''' </summary>
@@ -83,6 +84,8 @@ Public Class FrmStkSonFiyat
         Catch ex As Exception
             Msg.Hata(ex)
             Exit Sub
+        Finally
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
         End Try
     End Sub
 
@@ -153,20 +156,20 @@ Public Class FrmStkSonFiyat
                 ' captions. Averages include zero prices, but last and cheapest skip them. For
                 ' prices 10, 0 and 20, the average is 10 and the cheapest is 10. With no matching
                 ' rows, AVG and MIN give 0, but the "En Son" subqueries return no row, so fewer
-                ' than six rows show. These tables are unprefixed, unlike the ones in Liste.
+                ' than six rows show. These tables are prefixed with SirketName, like the ones in Liste.
                 sqlcmd.CommandText = "DECLARE @STKKOD VARCHAR(40)" & vbCrLf &
                                      "set @STKKOD=@PRMSTKKOD" & vbCrLf &
-                                     "select 'Yıllık Ortalama Alış' as ACIKLAMA,ISNULL(AVG(STKHARFIYAT),0) FIYAT from STKHAR WHERE STKHARSTKKOD=@STKKOD AND STKHARGCFLAG=1 --YILLIK ORTALAMA ALIŞ VEYA SATIŞ" & vbCrLf &
+                                     "select 'Yıllık Ortalama Alış' as ACIKLAMA,ISNULL(AVG(STKHARFIYAT),0) FIYAT from " & Islemler.SirketName & "..STKHAR WHERE STKHARSTKKOD=@STKKOD AND STKHARGCFLAG=1 --YILLIK ORTALAMA ALIŞ VEYA SATIŞ" & vbCrLf &
                                      "UNION ALL" & vbCrLf &
-                                     "select  'Yıllık Ortalama Satış' as ACIKLAMA,ISNULL(AVG(STKHARFIYAT),0) from STKHAR WHERE STKHARSTKKOD=@STKKOD AND STKHARGCFLAG=2 --YILLIK ORTALAMA ALIŞ VEYA SATIŞ" & vbCrLf &
+                                     "select  'Yıllık Ortalama Satış' as ACIKLAMA,ISNULL(AVG(STKHARFIYAT),0) from " & Islemler.SirketName & "..STKHAR WHERE STKHARSTKKOD=@STKKOD AND STKHARGCFLAG=2 --YILLIK ORTALAMA ALIŞ VEYA SATIŞ" & vbCrLf &
                                      "UNION ALL" & vbCrLf &
-                                     "SELECT 'En Son Alış',* FROM (SELECT TOP 1 ISNULL(STKHARFIYAT,0) AS FIYAT FROM STKHAR WHERE STKHARSTKKOD =@STKKOD AND STKHARGCFLAG=1 AND STKHARFIYAT<>'0' ORDER BY STKHARTAR DESC)MM --ENSON ALIŞ ENSON SATIŞ" & vbCrLf &
+                                     "SELECT 'En Son Alış',* FROM (SELECT TOP 1 ISNULL(STKHARFIYAT,0) AS FIYAT FROM " & Islemler.SirketName & "..STKHAR WHERE STKHARSTKKOD =@STKKOD AND STKHARGCFLAG=1 AND STKHARFIYAT<>'0' ORDER BY STKHARTAR DESC)MM --ENSON ALIŞ ENSON SATIŞ" & vbCrLf &
                                      "UNION ALL" & vbCrLf &
-                                     "SELECT 'En Son Satış',* FROM(SELECT TOP 1 ISNULL(STKHARFIYAT,0)  AS FIYAT FROM STKHAR WHERE STKHARSTKKOD =@STKKOD AND STKHARGCFLAG=2 AND STKHARFIYAT<>'0' ORDER BY STKHARTAR DESC)SS --ENSON ALIŞ ENSON SATIŞ" & vbCrLf &
+                                     "SELECT 'En Son Satış',* FROM(SELECT TOP 1 ISNULL(STKHARFIYAT,0)  AS FIYAT FROM " & Islemler.SirketName & "..STKHAR WHERE STKHARSTKKOD =@STKKOD AND STKHARGCFLAG=2 AND STKHARFIYAT<>'0' ORDER BY STKHARTAR DESC)SS --ENSON ALIŞ ENSON SATIŞ" & vbCrLf &
                                     "UNION ALL" & vbCrLf &
-                                    "SELECT TOP 1 'En Ucuz Alış',ISNULL(MIN(STKHARFIYAT),0) FROM STKHAR WHERE STKHARSTKKOD=@STKKOD AND STKHARGCFLAG=1 AND  STKHARFIYAT<>'0'" & vbCrLf &
+                                    "SELECT TOP 1 'En Ucuz Alış',ISNULL(MIN(STKHARFIYAT),0) FROM " & Islemler.SirketName & "..STKHAR WHERE STKHARSTKKOD=@STKKOD AND STKHARGCFLAG=1 AND  STKHARFIYAT<>'0'" & vbCrLf &
                                     "UNION ALL" & vbCrLf &
-                                            "SELECT TOP 1 'En Ucuz Satış',ISNULL(MIN(STKHARFIYAT),0) FROM STKHAR WHERE STKHARSTKKOD =@STKKOD AND STKHARGCFLAG=2 AND  STKHARFIYAT<>'0'"
+                                            "SELECT TOP 1 'En Ucuz Satış',ISNULL(MIN(STKHARFIYAT),0) FROM " & Islemler.SirketName & "..STKHAR WHERE STKHARSTKKOD =@STKKOD AND STKHARGCFLAG=2 AND  STKHARFIYAT<>'0'"
                 sqlcmd.Parameters.AddWithValue("@PRMSTKKOD", If(StkKod, ""))
 
                 Dim da As New SqlDataAdapter(sqlcmd)
@@ -175,8 +178,15 @@ Public Class FrmStkSonFiyat
                 GridControl3.DataSource = dt
                 ' Takes the grid from a FrmListStkFiyat built for the same item and shows it in
                 ' GroupControl4.
-                Dim Dt2 = New FrmListStkFiyat(StkKod).GridControl1
+                Dim FrmFiyat As New FrmListStkFiyat(StkKod)
+                Dim Dt2 = FrmFiyat.GridControl1
+                If FiyatGrid IsNot Nothing Then
+                    GroupControl4.Controls.Remove(FiyatGrid)
+                    FiyatGrid.Dispose()
+                End If
                 GroupControl4.Controls.Add(Dt2)
+                FiyatGrid = Dt2
+                FrmFiyat.Dispose()
                 ' The adapter holds this same command object and @PRMSTKKOD stays attached, so the
                 ' next Fill runs this price-list query.
                 sqlcmd.CommandText = "select " & vbCrLf &
@@ -186,7 +196,7 @@ Public Class FrmStkSonFiyat
                 Dim dt4 As New DataTable
                 da.Fill(dt4)
                 Dt2.DataSource = dt4
-                ' Only this handler closes the connection after use.
+                ' The connection is closed after use.
                 If Baglan.State = ConnectionState.Open Then Baglan.Close()
             End If
 
