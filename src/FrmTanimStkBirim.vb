@@ -94,7 +94,7 @@ Public Class FrmTanimStkBirim
             Try
                 ' The delete and the inserts share one transaction, so a failing insert also
                 ' undoes this delete.
-                Komut.CommandText = "delete from STKBIRIM"
+                Komut.CommandText = "delete from " & Islemler.SirketName & "..STKBIRIM"
                 Komut.ExecuteNonQuery()
 
                 Dim Kontrol As Integer = 0
@@ -152,7 +152,7 @@ Public Class FrmTanimStkBirim
             Bekle = True
             Dim KTipi As String = ""
             If e.Column.FieldName = "STKBIRIMKOD" Then
-                KTipi = e.Value.ToString
+                KTipi = e.Value.ToString.Trim
                 If KTipi <> "" Then
                     Dim i As Integer = 0
                     Dim j As Integer = 0
