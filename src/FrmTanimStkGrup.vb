@@ -51,7 +51,7 @@ Public Class FrmTanimStkGrup
         Try
             If e.KeyCode = Keys.Escape Then Me.Close()
             If e.Control = True AndAlso e.KeyCode = Keys.Insert Then Views.Grid.ArayaSatir(GridViewStokGrupTanim)
-            If e.Control = True AndAlso e.KeyCode = Keys.Delete Then GridViewStokGrupTanim.DeleteRow(GridViewStokGrupTanim.FocusedRowHandle)
+            If e.Control = True AndAlso e.KeyCode = Keys.Delete Then GridViewStokGrupTanim.DeleteRow(GridViewStokGrupTanim.FocusedRowHandle) : Bekle = True
 
         Catch ex As Exception
         End Try
@@ -178,7 +178,7 @@ Public Class FrmTanimStkGrup
 
             Try
 
-                Komut1.CommandText = "delete from STKGRUP"
+                Komut1.CommandText = "delete from " & Islemler.SirketName & "..STKGRUP"
                 Komut1.ExecuteNonQuery()
                 Dim Count As Integer = 0
                 For i As Integer = 0 To GridViewStokGrupTanim.DataRowCount - 1
