@@ -462,6 +462,10 @@ Public Class FrmTanimStkKod
 
         Try
             Dim StokTuruID As Integer = SeciliStokTuruID
+            If StokTuruID <= 0 Then
+                BilgiGoster("Önce stok türünü kaydedip seçin.")
+                Return
+            End If
             ViewAltBaslik.DeleteRow(ViewAltBaslik.FocusedRowHandle)
             ' Other pending edits in the sub-heading grid are written in the same transaction as
             ' this deletion.
@@ -480,6 +484,10 @@ Public Class FrmTanimStkKod
 
         Try
             Dim ParametreID As Integer = SeciliParametreID
+            If ParametreID <= 0 Then
+                BilgiGoster("Önce alt başlığı kaydedip seçin.")
+                Return
+            End If
             ViewIcerik.DeleteRow(ViewIcerik.FocusedRowHandle)
             ' Other pending edits in the content grid are written in the same transaction as this
             ' deletion.
