@@ -437,7 +437,7 @@ Partial Public Class FrmTanimStkParametre
             ' PostEditor and UpdateCurrentRow write the open cell edit into the DataTable first;
             ' without them the last edit is not saved.
             ViewStokTuru.PostEditor()
-            ViewStokTuru.UpdateCurrentRow()
+            If Not ViewStokTuru.UpdateCurrentRow() Then Return
             StokTurleriniKaydet()
             StokTurleriniYukle()
             BilgiGoster("Stok türleri kaydedildi.")
@@ -479,7 +479,7 @@ Partial Public Class FrmTanimStkParametre
 
         Try
             ViewIcerik.PostEditor()
-            ViewIcerik.UpdateCurrentRow()
+            If Not ViewIcerik.UpdateCurrentRow() Then Return
             DegerleriKaydet(parametreID)
             IcerikleriYukle(parametreID)
             BilgiGoster("Alt başlık içerikleri kaydedildi.")
