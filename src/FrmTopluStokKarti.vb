@@ -17,6 +17,7 @@ Imports ObredexCommon.Obredex.Enums
 Imports ObredexCommon.Obredex.Views
 Imports ObredexForms
 Imports ObredexIrsaliyeForms
+Imports Convert = System.Convert
 #End Region
 
 ''' <summary>
@@ -138,7 +139,7 @@ Public Class FrmTopluStokKarti
                     If Kayitekle Then
                         ' Stok Yoksa Yeni Satir Ekle
                         DtStok.Rows.Add(
-                            True, "Yeni Stok", item.Kod, item.Cinsi, "", "", item.Birim, item.OzKod1, item.OzKod2, item.OzKod3, item.OzKod4, item.OzKod5, "", "", "", "", "", "", "", 0, 0, "", "", 0, 0, 0, item.En, item.Boy, item.Kalinlik)
+                            True, "Yeni Stok", item.Kod, item.Cinsi, "", "", item.Birim, "", "", "", "", item.OzKod1, item.OzKod2, item.OzKod3, item.OzKod4, item.OzKod5, "", "", "", "", "", "", "", 0, 0, "", "", Nothing, 0, 0, 0, 0, 0, 0, 0, 0, Nothing, "", item.En, item.Boy, item.Kalinlik)
                     End If
                 Next
             End If
@@ -394,9 +395,10 @@ Public Class FrmTopluStokKarti
             YanBekle = False
             Dim sayac As Integer = 0
             Dim ssss As Object() = GridViewTopluStokKarti.GetDataRow(GridViewTopluStokKarti.FocusedRowHandle).ItemArray
-            For Each item As String In ssss
-                If item Is Nothing Then Continue For
-                If Not item.Trim = "" Then
+            For Each col As DataColumn In DtStok.Columns
+                Dim item As Object = ssss(col.Ordinal)
+                If item Is Nothing OrElse col.ColumnName = "FLAG" Then Continue For
+                If Not item.ToString.Trim = "" Then
                     sayac = 1
                     Exit For
                 End If
@@ -610,12 +612,13 @@ Public Class FrmTopluStokKarti
                         ' GENMODUL 1. CDate parses the date text with the current culture.
                         ListGen.Add(New TSTKGENEL With {.GENSTKKOD = Dr("STKKOD").ToString.Trim, .GENMODUL = 1, .GENKONU = 1, .GENINT = 0, .GENSTR = Dr("DEPOKODU").ToString.Trim, .GENDBL = 0, .GENDATE = CDate("01.01.1900")})
                         ListRez.Add(New STKREZERV With {.STKREZSTKKOD = Dr("STKKOD").ToString.Trim, .STKREZGIRSIPMINMIK = If(Dr("STKREZGIRSIPMINMIK").ToString.Trim = "", 0, CDec(Dr("STKREZGIRSIPMINMIK").ToString.Trim)), .STKREZGIRSIPTEMGUN = If(Dr("STKREZGIRSIPTEMGUN").ToString.Trim = "", 0, CDec(Dr("STKREZGIRSIPTEMGUN").ToString.Trim))})
-                        ' STKGENKDVNO and STKCALFLAG are written as 1 for every card. STKSEVNO
+                        ' STKGENKDVNO comes from the row, or 1 when blank, and STKCALFLAG is
+                        ' written as 1 for every card. STKSEVNO
                         ' comes from KulSevNo, and the size, warehouse and reserve lists travel
                         ' inside each card.
                         ListStk.Add(New STKKART With {.STKKOD = Dr("STKKOD").ToString.Trim, .STKCINSI = Dr("STKCINSI").ToString.Trim, .STKCINSI2 = Dr("STKCINSI2").ToString.Trim, .STKCINSI3 = Dr("STKCINSI3").ToString.Trim, .STKACIK1 = Dr("STKACIK1").ToString.Trim, .STKACIK2 = Dr("STKACIK2").ToString.Trim, .STKACIK3 = Dr("STKACIK3").ToString.Trim, .STKACIK4 = Dr("STKACIK4").ToString.Trim, .STKACIK5 = Dr("STKACIK5").ToString.Trim, .STKOZKOD1 = Dr("STKOZKOD1").ToString.Trim, .STKOZKOD2 = Dr("STKOZKOD2").ToString.Trim, .STKOZKOD3 = Dr("STKOZKOD3").ToString.Trim, .STKOZKOD4 = Dr("STKOZKOD4").ToString.Trim, .STKOZKOD5 = Dr("STKOZKOD5").ToString.Trim, .STKBIRIM = Dr("STKBIRIM").ToString.Trim,
                                  .STKBIRIM2 = Dr("STKBIRIM2").ToString.Trim, .STKBIRIM3 = Dr("STKBIRIM3").ToString.Trim, .STKBIRIM4 = Dr("STKBIRIM4").ToString.Trim, .STKBIRIM5 = Dr("STKBIRIM5").ToString.Trim, .STKBRM2BOL = If(Dr("STKBRM2BOL").ToString.Trim = "", 0, CDec(Dr("STKBRM2BOL").ToString.Trim)), .STKBRM2CAR = If(Dr("STKBRM2CAR").ToString.Trim = "", 0, CDec(Dr("STKBRM2CAR").ToString.Trim)), .STKBRM3BOL = If(Dr("STKBRM3BOL").ToString.Trim = "", 0, CDec(Dr("STKBRM3BOL").ToString.Trim)), .STKBRM3CAR = If(Dr("STKBRM3CAR").ToString.Trim = "", 0, CDec(Dr("STKBRM3CAR").ToString.Trim)), .STKBRM4BOL = If(Dr("STKBRM4BOL").ToString.Trim = "", 0, CDec(Dr("STKBRM4BOL").ToString.Trim)), .STKBRM4CAR = If(Dr("STKBRM4CAR").ToString.Trim = "", 0, CDec(Dr("STKBRM4CAR").ToString.Trim)), .STKBRM5BOL = If(Dr("STKBRM5BOL").ToString.Trim = "", 0, CDec(Dr("STKBRM5BOL").ToString.Trim)), .STKBRM5CAR = If(Dr("STKBRM5CAR").ToString.Trim = "", 0, CDec(Dr("STKBRM5CAR").ToString.Trim)), .STKKRITIKSEVIYE = If(Dr("STKKRITIKSEVIYE").ToString.Trim = "", 0, CDec(Dr("STKKRITIKSEVIYE").ToString.Trim)), .STKOPTIMALSEVIYE = If(Dr("STKOPTIMALSEVIYE").ToString.Trim = "", 0, CDec(Dr("STKOPTIMALSEVIYE").ToString.Trim)), .STKRAFKODU = Dr("STKRAFKODU").ToString.Trim, .STKGRUPKOD = Dr("STKGRUPKOD").ToString.Trim, .STKREYKODU = Dr("STKREYKODU").ToString.Trim,
-                                 .STKKALKONTKOD = Dr("STKKALKONTKOD").ToString.Trim, .STKSEVNO = KulSevNo, .STKGENKDVNO = 1, .STKCALFLAG = 1, .LISTSTKEBAT = ListEbat, .LISTGENEL = ListGen, .LISTREZERV = ListRez})
+                                 .STKKALKONTKOD = Dr("STKKALKONTKOD").ToString.Trim, .STKSEVNO = KulSevNo, .STKGENKDVNO = If(Dr("STKGENKDVNO").ToString.Trim = "", 1, CInt(Dr("STKGENKDVNO").ToString.Trim)), .STKCALFLAG = 1, .LISTSTKEBAT = ListEbat, .LISTGENEL = ListGen, .LISTREZERV = ListRez})
                     End If
                 End If
             Next
@@ -666,9 +669,7 @@ Public Class FrmTopluStokKarti
                 '****************************************************************************
                 If StkKod = "" Then
                     If Cinsi = "" Then
-                        Msg.Mesaj("Lütfen Stok Cinsi Belirtiniz ...", True)
-                        GridViewTopluStokKarti.FocusedRowHandle = Sıra
-                        Exit Sub
+                        Continue For
                     Else
                         If Birim = "" Then
                             Msg.Mesaj("Lütfen Birim Seçimi Yapınız ...", True)
@@ -736,11 +737,12 @@ Public Class FrmTopluStokKarti
                 SplashScreenManager.CloseForm()
             End If
         Catch ex As Exception
-            ' On error the wait form is closed and the error is not shown.
+            ' On error the wait form is closed and the error is shown.
             Try
                 SplashScreenManager.CloseForm()
             Catch
             End Try
+            Msg.Hata(ex)
         End Try
     End Sub
     Private Sub btnKapat_ItemClick(ByVal sender As Object, ByVal e As ItemClickEventArgs) Handles btnKapat.ItemClick
@@ -859,25 +861,26 @@ Public Class FrmTopluStokKarti
                 '          STOK DEGERLERINI KATEGORIDEN GETIR
                 '****************************************************
                 Me.GridViewTopluStokKarti.SetFocusedRowCellValue(SutunKod, StkLstKategori.Result(0).GrpKod)
-                If Me.GridViewTopluStokKarti.GetFocusedRowCellValue("STKKALKONTKOD") = "" And StkLstKategori.Result(0).StkGrpKaliteKontrol <> Nothing Then
+                If Convert.ToString(Me.GridViewTopluStokKarti.GetFocusedRowCellValue("STKKALKONTKOD")) = "" And StkLstKategori.Result(0).StkGrpKaliteKontrol <> Nothing Then
                     Me.GridViewTopluStokKarti.SetFocusedRowCellValue("STKKALKONTKOD", StkLstKategori.Result(0).StkGrpKaliteKontrol)
                 End If
-                If Me.GridViewTopluStokKarti.GetFocusedRowCellValue("STKREZGIRSIPMINMIK") = "" And StkLstKategori.Result(0).StkGrpMinTedarikMiktar <> Nothing Then
+                If Convert.ToString(Me.GridViewTopluStokKarti.GetFocusedRowCellValue("STKREZGIRSIPMINMIK")) = "" And StkLstKategori.Result(0).StkGrpMinTedarikMiktar <> Nothing Then
                     Me.GridViewTopluStokKarti.SetFocusedRowCellValue("STKREZGIRSIPMINMIK", StkLstKategori.Result(0).StkGrpMinTedarikMiktar)
                 End If
-                If Me.GridViewTopluStokKarti.GetFocusedRowCellValue("STKBIRIM") = "" And StkLstKategori.Result(0).GrpBirim <> "" Then
+                If Convert.ToString(Me.GridViewTopluStokKarti.GetFocusedRowCellValue("STKBIRIM")) = "" And StkLstKategori.Result(0).GrpBirim <> "" Then
                     Me.GridViewTopluStokKarti.SetFocusedRowCellValue("STKBIRIM", StkLstKategori.Result(0).GrpBirim)
                 End If
-                If Me.GridViewTopluStokKarti.GetFocusedRowCellValue("STKREZGIRSIPTEMGUN") = "" And StkLstKategori.Result(0).StkGrpTedarikSure <> Nothing Then
+                If Convert.ToString(Me.GridViewTopluStokKarti.GetFocusedRowCellValue("STKREZGIRSIPTEMGUN")) = "" And StkLstKategori.Result(0).StkGrpTedarikSure <> Nothing Then
                     Me.GridViewTopluStokKarti.SetFocusedRowCellValue("STKREZGIRSIPTEMGUN", StkLstKategori.Result(0).StkGrpTedarikSure)
                 End If
-                If Me.GridViewTopluStokKarti.GetFocusedRowCellValue("SMBGRPKOD") = "" And StkLstKategori.Result(0).GrpMuhKod <> "" Then
+                If Convert.ToString(Me.GridViewTopluStokKarti.GetFocusedRowCellValue("SMBGRPKOD")) = "" And StkLstKategori.Result(0).GrpMuhKod <> "" Then
                     Me.GridViewTopluStokKarti.SetFocusedRowCellValue("SMBGRPKOD", StkLstKategori.Result(0).GrpMuhKod)
                 End If
             End If
 
 
         Catch Ex As Exception
+            Msg.Hata(Ex)
         End Try
     End Sub
 
