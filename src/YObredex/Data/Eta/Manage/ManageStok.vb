@@ -29,6 +29,9 @@ Public Class ManageStok
         End If
 
     End Sub
+    Private Function SqlMetin(Deger As String) As String
+        Return If(Deger, "").Replace("'", "''")
+    End Function
 #Region "Stok Kart Ekle Sil"
     Sub CreateStok(_StkKart As List(Of STKKART))
 
@@ -40,6 +43,8 @@ Public Class ManageStok
             Dim Mizan As Obredex.Data.Eta.Mizan = New Obredex.Data.Eta.Mizan(Command)
             For Each StkKart In _StkKart
                 If StkKart.STKKOD = "" Then Throw New Exception("Lütfen Stok Kodu Belirtiniz ...")
+                StkKart.STKKOD = StkKart.STKKOD.Replace("'", "")
+                If StkKart.STKKOD.Length > 40 Then StkKart.STKKOD = StkKart.STKKOD.Substring(0, 40)
                 Dim Kontrol As Boolean = False
                 Command.Parameters.Clear()
                 Command.Parameters.AddWithValue("@STKKOD", StkKart.STKKOD)
@@ -55,6 +60,12 @@ Public Class ManageStok
                 Command.Parameters.Clear()
                 If Kontrol = True Then
                     DeleteStok(StkKart.STKKOD)
+                    Command.Parameters.Clear()
+                    Command.Parameters.AddWithValue("@STKKOD", StkKart.STKKOD)
+                    Command.CommandText = "select count(*) FROM " & Islemler.SirketName & "..STKKART WITH(NOLOCK) WHERE STKKOD=@STKKOD"
+                    Dim Kalan As Integer = CInt(Command.ExecuteScalar)
+                    Command.Parameters.Clear()
+                    If Kalan > 0 Then Throw New Exception("Hareket Görmüş Stok Kartı Yeniden Oluşturulamaz ...")
                 End If
                 If StkKart.LISTSTKBARKOD IsNot Nothing Then
                     If StkKart.LISTSTKBARKOD.Count Then
@@ -197,9 +208,9 @@ Public Class ManageStok
                                       vbNewLine &
                                       "'" & StkKart.STKDOVKOD3 & "','" & StkKart.STKDOVTUR3 & "','" & StkKart.STKDOVKOD4 & "','" & StkKart.STKDOVTUR4 & "','" & StkKart.STKDOVKOD5 & "'," &
                                       vbNewLine &
-                                      "'" & StkKart.STKDOVTUR5 & "','" & StkKart.STKURUNSOR & "','" & StkKart.STKURETKOD & "','" & StkKart.STKURETADI & "','" & StkKart.STKTEDARIKKOD & "'," &
+                                      "'" & StkKart.STKDOVTUR5 & "','" & StkKart.STKURUNSOR & "','" & SqlMetin(StkKart.STKURETKOD) & "','" & SqlMetin(StkKart.STKURETADI) & "','" & SqlMetin(StkKart.STKTEDARIKKOD) & "'," &
                                       vbNewLine &
-                                      "'" & StkKart.STKTEDARIKADI & "','" & StkKart.STKKALKONTKOD & "','" & StkKart.STKSN1EVRAKNO & "','" & StkKart.STKSN2EVRAKNO & "','" & StkKart.STKGRUPKOD & "'," &
+                                      "'" & SqlMetin(StkKart.STKTEDARIKADI) & "','" & SqlMetin(StkKart.STKKALKONTKOD) & "','" & StkKart.STKSN1EVRAKNO & "','" & StkKart.STKSN2EVRAKNO & "','" & SqlMetin(StkKart.STKGRUPKOD) & "'," &
                                       vbNewLine &
                                       "'" & StkKart.STKSEVNO & "','" & Con.DecimalToSting(StkKart.STKOZELBAKIYE) & "','" & Con.DecimalToSting(StkKart.STKOZELBAKIYE2) & "','" & Con.DecimalToSting(StkKart.STKOZELBAKIYE3) & "'," &
                                       vbNewLine &
@@ -213,13 +224,13 @@ Public Class ManageStok
                                       vbNewLine &
                                       "'" & Con.DecimalToSting(StkKart.STKFIREORAN) & "','" & Con.DecimalToSting(StkKart.STKKARORAN) & "','" & StkKart.STKPARTIEVRAKNO & "','" & StkKart.STKOTVVERGIKOD & "'," &
                                       vbNewLine &
-                                      "'" & StkKart.STKEKVERGIKOD & "','" & StkKart.STKURESTKKOD & "','" & StkKart.STKTEDSTKKOD & "','" & StkKart.STKEKCHAR1 & "','" & StkKart.STKEKCHAR2 & "','" & StkKart.STKEKINT1 & "'," &
+                                      "'" & StkKart.STKEKVERGIKOD & "','" & SqlMetin(StkKart.STKURESTKKOD) & "','" & SqlMetin(StkKart.STKTEDSTKKOD) & "','" & SqlMetin(StkKart.STKEKCHAR1) & "','" & SqlMetin(StkKart.STKEKCHAR2) & "','" & StkKart.STKEKINT1 & "'," &
                                       vbNewLine &
                                       "'" & StkKart.STKEKINT2 & "','" & Con.DateToSting(StkKart.STKEKDATE1) & "','" & Con.DateToSting(StkKart.STKEKDATE2) & "','" & Con.DecimalToSting(StkKart.STKEKDBL1) & "'," &
                                       vbNewLine &
                                       "'" & Con.DecimalToSting(StkKart.STKEKDBL2) & "','" & StkKart.STKDISGTIPKOD & "','" & StkKart.STKDISMENSEI & "','" & StkKart.STKDISREJIM & "','" & StkKart.STKDISMARKATIP & "'," &
                                       vbNewLine &
-                                      "'" & StkKart.STKDISMARKATUR & "','" & StkKart.STKDISTESCILNO & "','" & StkKart.STKDISMARKAADI & "','" & StkKart.STKDISMARKAREFNO & "','" & StkKart.STKDISKABBRM & "'," &
+                                      "'" & StkKart.STKDISMARKATUR & "','" & SqlMetin(StkKart.STKDISTESCILNO) & "','" & SqlMetin(StkKart.STKDISMARKAADI) & "','" & SqlMetin(StkKart.STKDISMARKAREFNO) & "','" & StkKart.STKDISKABBRM & "'," &
                                       vbNewLine &
                                       "'" & StkKart.STKDISKABNO & "','" & StkKart.STKDISKABADET & "','" & StkKart.STKOKCTARTFLAG & "','" & StkKart.STKOKCPLUNO & "','" & StkKart.STKOKCDEPNO & "','" & StkKart.STKOKCGONFLAG & "')"
 
@@ -240,7 +251,7 @@ Public Class ManageStok
             For Each Barkod In _Barkod
                 Command.CommandText = "INSERT INTO " & Islemler.SirketName & "..STKBARKOD(STKBARKOD,STKBARSTKKOD,STKBARBRMNO,STKBARKATSAYI,STKBARTIP,STKBARYAPINO," &
                     vbNewLine &
-                    "STKBARBOYUT1,STKBARBOYUT2,STKBARBOYUT3,STKBARBOYUT4,STKBARBOYUT5,STKBARFIYTIP,STKBARITEMNO) VALUES('" & Barkod.STKBARKOD & "','" & _StkKod & "'," &
+                    "STKBARBOYUT1,STKBARBOYUT2,STKBARBOYUT3,STKBARBOYUT4,STKBARBOYUT5,STKBARFIYTIP,STKBARITEMNO) VALUES('" & SqlMetin(Barkod.STKBARKOD) & "','" & SqlMetin(_StkKod) & "'," &
                                 vbNewLine &
                                 "'" & Barkod.STKBARBRMNO & "','" & Con.DecimalToSting(Barkod.STKBARKATSAYI) & "','" & Barkod.STKBARTIP & "','" & Barkod.STKBARYAPINO & "','" & Barkod.STKBARBOYUT1 & "'," &
                                 vbNewLine &
@@ -366,7 +377,7 @@ Public Class ManageStok
                 Msg.Mesaj("Hareket Görmüş Stok Kartı Silme İşlemi Yapılamaz ...", True)
                 Exit Sub
             End If
-            Command.CommandText = "DELETE FROM " & Islemler.SirketName & "..STKKART WITH(NOLOCK) WHERE STKKOD=@StkKod"
+            Command.CommandText = "DELETE FROM " & Islemler.SirketName & "..STKKART WHERE STKKOD=@StkKod"
             Command.ExecuteNonQuery()
             Command.Parameters.Clear()
             DeleteBarkod(_StkKod)
@@ -572,7 +583,7 @@ Public Class ManageStok
                                       vbNewLine &
                                       "'" & _AnaDepo & "','" & _KarDepo & "','" & Har.STKHARSTKKOD & "'," &
                                       vbNewLine &
-                                      "'" & Har.STKHARSTKCINS & "','" & Har.STKHARSTKBRM & "'," &
+                                      "'" & SqlMetin(Har.STKHARSTKCINS) & "','" & Har.STKHARSTKBRM & "'," &
                                       vbNewLine &
                                       "'" & Har.STKHARBARKOD & "','" & Har.STKHAROZDESKOD & "'," &
                                       vbNewLine &
@@ -586,7 +597,7 @@ Public Class ManageStok
                                       vbNewLine &
                                       "'" & _DovKod & "','" & Har.STKHARDOVTUR & "','" & Con.DecimalToSting(Har.STKHARDOVTUTAR) & "'," &
                                       vbNewLine &
-                                      "'" & Har.STKHAROZKOD & "','" & Har.STKHARACIKLAMA & "'," &
+                                      "'" & SqlMetin(Har.STKHAROZKOD) & "','" & SqlMetin(Har.STKHARACIKLAMA) & "'," &
                                       vbNewLine &
                                       "'" & Con.DecimalToSting(Har.STKHARKDVYUZ) & "','" & Con.DecimalToSting(Har.STKHARISKYUZ1) & "'," &
                                       vbNewLine &
@@ -612,7 +623,7 @@ Public Class ManageStok
                                       vbNewLine &
                                       "'" & Con.DecimalToSting(Rsltp.ToplamTutar) & "','" & Con.DateToSting(Har.STKHARVADETAR) & "'," &
                                       vbNewLine &
-                                      "'" & Har.STKHARACIKLAMA1 & "','" & Har.STKHARACIKLAMA2 & "','" & Har.STKHARACIKLAMA3 & "'," &
+                                      "'" & SqlMetin(Har.STKHARACIKLAMA1) & "','" & SqlMetin(Har.STKHARACIKLAMA2) & "','" & SqlMetin(Har.STKHARACIKLAMA3) & "'," &
                                       vbNewLine &
                                       "'" & Har.STKHARPARTINO & "','" & _MasMer & "','" & Har.STKHARSERINO1 & "'," &
                                       vbNewLine &
@@ -636,7 +647,7 @@ Public Class ManageStok
                                       vbNewLine &
                                       "'" & Con.DecimalToSting(Har.STKHAREBTHCM) & "','" & Con.DecimalToSting(Har.STKHAREBTAGR) & "'," &
                                       vbNewLine &
-                                      "'" & Con.DecimalToSting(Har.STKHAREKCHAR1) & "','" & Con.DecimalToSting(Har.STKHAREKCHAR2) & "'," &
+                                      "'" & SqlMetin(Har.STKHAREKCHAR1) & "','" & SqlMetin(Har.STKHAREKCHAR2) & "'," &
                                       vbNewLine &
                                       "'" & Con.DecimalToSting(Har.STKHAREKINT1) & "','" & Con.DecimalToSting(Har.STKHAREKINT2) & "'," &
                                       vbNewLine &
@@ -896,15 +907,15 @@ vbNewLine &
                                       "  " & 0 & " ," & vbNewLine &
                                       "'" & Fatura.FATFISANADEPO & "'," & vbNewLine &
                                       "'" & "" & "'," & vbNewLine &
-                                      "'" & Fatura.FATFISOZKOD1 & "'," & vbNewLine &
-                                      "'" & Fatura.FATFISOZKOD2 & "'," & vbNewLine &
-                                      "'" & Fatura.FATFISOZKOD3 & "'," & vbNewLine &
-                                      "'" & Fatura.FATFISACIKLAMA1 & "'," & vbNewLine &
-                                      "'" & Fatura.FATFISACIKLAMA2 & "'," & vbNewLine &
-                                      "'" & Fatura.FATFISACIKLAMA3 & "'," & vbNewLine &
-                                      "'" & Fatura.FATFISEVRAKNO1 & "'," & vbNewLine &
-                                      "'" & Fatura.FATFISEVRAKNO2 & "'," & vbNewLine &
-                                      "'" & Fatura.FATFISEVRAKNO3 & "'," & vbNewLine &
+                                      "'" & SqlMetin(Fatura.FATFISOZKOD1) & "'," & vbNewLine &
+                                      "'" & SqlMetin(Fatura.FATFISOZKOD2) & "'," & vbNewLine &
+                                      "'" & SqlMetin(Fatura.FATFISOZKOD3) & "'," & vbNewLine &
+                                      "'" & SqlMetin(Fatura.FATFISACIKLAMA1) & "'," & vbNewLine &
+                                      "'" & SqlMetin(Fatura.FATFISACIKLAMA2) & "'," & vbNewLine &
+                                      "'" & SqlMetin(Fatura.FATFISACIKLAMA3) & "'," & vbNewLine &
+                                      "'" & SqlMetin(Fatura.FATFISEVRAKNO1) & "'," & vbNewLine &
+                                      "'" & SqlMetin(Fatura.FATFISEVRAKNO2) & "'," & vbNewLine &
+                                      "'" & SqlMetin(Fatura.FATFISEVRAKNO3) & "'," & vbNewLine &
                                       "'" & Con.DateToSting(Fatura.FATFISDOVTAR) & "'," & vbNewLine &
                                       "'" & Fatura.FATFISPARTIKOD & "'," & vbNewLine &
                                       "'" & Fatura.FATFISMASMER & "'," & vbNewLine &
@@ -962,7 +973,7 @@ vbNewLine &
                                           "'" & Har.FATHARDEPOKOD & "'," & vbNewLine &
                                           "''," & vbNewLine &
                                           "'" & Har.FATHARSTKKOD & "'," & vbNewLine &
-                                          "'" & Har.FATHARSTKCINS & "'," & vbNewLine &
+                                          "'" & SqlMetin(Har.FATHARSTKCINS) & "'," & vbNewLine &
                                           "'" & Har.FATHARSTKBRM & "'," & vbNewLine &
                                           "'" & Har.FATHARBARKOD & "'," & vbNewLine &
                                           "'" & Har.FATHAROZDESKOD & "'," & vbNewLine &
@@ -977,8 +988,8 @@ vbNewLine &
                                           "'" & Har.FATHARDOVKOD & "'," & vbNewLine &
                                           "'" & Har.FATHARDOVTUR & "'," & vbNewLine &
                                           "'" & Con.DecimalToSting(Har.FATHARDOVTUTAR) & "'," & vbNewLine &
-                                          "'" & Har.FATHAROZKOD & "'," & vbNewLine &
-                                          "'" & Har.FATHARACIKLAMA & "'," & vbNewLine &
+                                          "'" & SqlMetin(Har.FATHAROZKOD) & "'," & vbNewLine &
+                                          "'" & SqlMetin(Har.FATHARACIKLAMA) & "'," & vbNewLine &
                                           "'" & Con.DecimalToSting(Har.FATHARKDVYUZ) & "'," & vbNewLine &
                                           "'" & Con.DecimalToSting(Har.FATHARISKYUZ1) & "'," & vbNewLine &
                                           "'" & Con.DecimalToSting(Har.FATHARISKYUZ2) & "'," & vbNewLine &
@@ -1001,9 +1012,9 @@ vbNewLine &
                                           "'" & Con.DecimalToSting(Har.FATHARKDVTUTAR) & "'," & vbNewLine &
                                           "'" & Con.DecimalToSting(Har.FATHARTOPLAMTUT) & "'," & vbNewLine &
                                           "'" & Con.DateToSting(Har.FATHARVADETAR) & "'," & vbNewLine &
-                                          "'" & Har.FATHARACIKLAMA1 & "'," & vbNewLine &
-                                          "'" & Har.FATHARACIKLAMA2 & "'," & vbNewLine &
-                                          "'" & Har.FATHARACIKLAMA3 & "'," & vbNewLine &
+                                          "'" & SqlMetin(Har.FATHARACIKLAMA1) & "'," & vbNewLine &
+                                          "'" & SqlMetin(Har.FATHARACIKLAMA2) & "'," & vbNewLine &
+                                          "'" & SqlMetin(Har.FATHARACIKLAMA3) & "'," & vbNewLine &
                                           "'" & Har.FATHARPARTINO & "'," & vbNewLine &
                                           "'" & Har.FATHARMASMER & "'," & vbNewLine &
                                           "'" & Har.FATHARSERINO1 & "'," & vbNewLine &
@@ -1030,8 +1041,8 @@ vbNewLine &
                                           "'" & Con.DecimalToSting(Har.FATHAREBTYUK) & "'," & vbNewLine &
                                           "'" & Con.DecimalToSting(Har.FATHAREBTHCM) & "'," & vbNewLine &
                                           "'" & Con.DecimalToSting(Har.FATHAREBTAGR) & "'," & vbNewLine &
-                                          "'" & Har.FATHAREKCHAR1 & "'," & vbNewLine &
-                                          "'" & Har.FATHAREKCHAR2 & "'," & vbNewLine &
+                                          "'" & SqlMetin(Har.FATHAREKCHAR1) & "'," & vbNewLine &
+                                          "'" & SqlMetin(Har.FATHAREKCHAR2) & "'," & vbNewLine &
                                           "'" & Har.FATHAREKINT1 & "'," & vbNewLine &
                                           "'" & Har.FATHAREKINT2 & "'," & vbNewLine &
                                           "'" & Con.DateToSting(Har.FATHAREKDATE1) & "'," & vbNewLine &
@@ -1096,15 +1107,15 @@ vbNewLine &
                                       "0 ," & vbNewLine &
                                       "'" & Irsaliye.IRSFISANADEPO & "'," & vbNewLine &
                                       "''  ," & vbNewLine &
-                                      "'" & Irsaliye.IRSFISOZKOD1 & "'," & vbNewLine &
-                                      "'" & Irsaliye.IRSFISOZKOD2 & "'," & vbNewLine &
-                                      "'" & Irsaliye.IRSFISOZKOD3 & "'," & vbNewLine &
-                                      "'" & Irsaliye.IRSFISACIKLAMA1 & "'," & vbNewLine &
-                                      "'" & Irsaliye.IRSFISACIKLAMA2 & "'," & vbNewLine &
-                                      "'" & Irsaliye.IRSFISACIKLAMA3 & "'," & vbNewLine &
-                                      "'" & Irsaliye.IRSFISEVRAKNO1 & "'," & vbNewLine &
-                                      "'" & Irsaliye.IRSFISEVRAKNO2 & "'," & vbNewLine &
-                                      "'" & Irsaliye.IRSFISEVRAKNO3 & "'," & vbNewLine &
+                                      "'" & SqlMetin(Irsaliye.IRSFISOZKOD1) & "'," & vbNewLine &
+                                      "'" & SqlMetin(Irsaliye.IRSFISOZKOD2) & "'," & vbNewLine &
+                                      "'" & SqlMetin(Irsaliye.IRSFISOZKOD3) & "'," & vbNewLine &
+                                      "'" & SqlMetin(Irsaliye.IRSFISACIKLAMA1) & "'," & vbNewLine &
+                                      "'" & SqlMetin(Irsaliye.IRSFISACIKLAMA2) & "'," & vbNewLine &
+                                      "'" & SqlMetin(Irsaliye.IRSFISACIKLAMA3) & "'," & vbNewLine &
+                                      "'" & SqlMetin(Irsaliye.IRSFISEVRAKNO1) & "'," & vbNewLine &
+                                      "'" & SqlMetin(Irsaliye.IRSFISEVRAKNO2) & "'," & vbNewLine &
+                                      "'" & SqlMetin(Irsaliye.IRSFISEVRAKNO3) & "'," & vbNewLine &
                                       "'" & Con.DateToSting(Irsaliye.IRSFISDOVTAR) & "'," & vbNewLine &
                                       "'" & Irsaliye.IRSFISPARTIKOD & "'," & vbNewLine &
                                       "'" & Irsaliye.IRSFISMASMER & "'," & vbNewLine &
@@ -1153,7 +1164,7 @@ vbNewLine &
                                             "'" & Har.IRSHARCARKOD & "'," & vbNewLine &
                                             "'" & Har.IRSHARSIRANO & "'," & vbNewLine &
                                             "'" & Har.IRSHARSTKKOD & "'," & vbNewLine &
-                                            "'" & Har.IRSHARSTKCINS & "'," & vbNewLine &
+                                            "'" & SqlMetin(Har.IRSHARSTKCINS) & "'," & vbNewLine &
                                             "'" & Har.IRSHARSTKBRM & "'," & vbNewLine &
                                             "'" & Har.IRSHARDEPOKOD & "'," & vbNewLine &
                                             "'" & Har.IRSHARBARKOD & "'," & vbNewLine &
@@ -1170,8 +1181,8 @@ vbNewLine &
                                             "'" & Har.IRSHARDOVKOD & "'," & vbNewLine &
                                             "'" & Har.IRSHARDOVTUR & "'," & vbNewLine &
                                             "'" & Con.DecimalToSting(Har.IRSHARDOVTUTAR) & "'," & vbNewLine &
-                                            "'" & Har.IRSHAROZKOD & "'," & vbNewLine &
-                                            "'" & Har.IRSHARACIKLAMA & "'," & vbNewLine &
+                                            "'" & SqlMetin(Har.IRSHAROZKOD) & "'," & vbNewLine &
+                                            "'" & SqlMetin(Har.IRSHARACIKLAMA) & "'," & vbNewLine &
                                             "'" & Con.DecimalToSting(Har.IRSHARKDVYUZ) & "'," & vbNewLine &
                                             "'" & Con.DecimalToSting(Har.IRSHARISKYUZ1) & "'," & vbNewLine &
                                             "'" & Con.DecimalToSting(Har.IRSHARISKYUZ2) & "'," & vbNewLine &
@@ -1194,9 +1205,9 @@ vbNewLine &
                                             "'" & Con.DecimalToSting(Har.IRSHARKDVTUTAR) & "'," & vbNewLine &
                                             "'" & Con.DecimalToSting(Har.IRSHARTOPLAMTUT) & "'," & vbNewLine &
                                             "'" & Con.DateToSting(Har.IRSHARVADETAR) & "'," & vbNewLine &
-                                            "'" & Har.IRSHARACIKLAMA1 & "'," & vbNewLine &
-                                            "'" & Har.IRSHARACIKLAMA2 & "'," & vbNewLine &
-                                            "'" & Har.IRSHARACIKLAMA3 & "'," & vbNewLine &
+                                            "'" & SqlMetin(Har.IRSHARACIKLAMA1) & "'," & vbNewLine &
+                                            "'" & SqlMetin(Har.IRSHARACIKLAMA2) & "'," & vbNewLine &
+                                            "'" & SqlMetin(Har.IRSHARACIKLAMA3) & "'," & vbNewLine &
                                             "'" & Har.IRSHARPARTINO & "'," & vbNewLine &
                                             "'" & Har.IRSHARMASMER & "'," & vbNewLine &
                                             "'" & Har.IRSHARSERINO1 & "'," & vbNewLine &
@@ -1221,8 +1232,8 @@ vbNewLine &
                                             "'" & Con.DecimalToSting(Har.IRSHAREBTYUK) & "'," & vbNewLine &
                                             "'" & Con.DecimalToSting(Har.IRSHAREBTHCM) & "'," & vbNewLine &
                                             "'" & Con.DecimalToSting(Har.IRSHAREBTAGR) & "'," & vbNewLine &
-                                            "'" & Har.IRSHAREKCHAR1 & "'," & vbNewLine &
-                                            "'" & Har.IRSHAREKCHAR2 & "'," & vbNewLine &
+                                            "'" & SqlMetin(Har.IRSHAREKCHAR1) & "'," & vbNewLine &
+                                            "'" & SqlMetin(Har.IRSHAREKCHAR2) & "'," & vbNewLine &
                                             "'" & Har.IRSHAREKINT1 & "'," & vbNewLine &
                                             "'" & Har.IRSHAREKINT2 & "'," & vbNewLine &
                                             "'" & Con.DateToSting(Har.IRSHAREKDATE1) & "'," & vbNewLine &
