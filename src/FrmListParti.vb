@@ -243,7 +243,7 @@ ORDER BY PARTIKOD"
 
             Data.DataFill.View(Command, GridControl1)
         Catch ex As Exception
-            MsgBox(ex)
+            Msg.Hata(ex)
         End Try
 
     End Sub

@@ -142,7 +142,7 @@ Public Class FrmListPartiBakiye
             ' selected, so such rows can look identical. MAX picks one unit per group.
             ObredexCommon.Obredex.Data.DataFill.View(Command, GridControl1)
         Catch ex As Exception
-            MsgBox(ex)
+            Msg.Hata(ex)
         End Try
     End Sub
 
