@@ -304,7 +304,7 @@ Partial Public Class FrmDepoTalep
                     Baglan.Open()
                     Dim StokKart As New SqlCommand
                     StokKart.Connection = Baglan
-                    StokKart.CommandText = "SELECT COUNT(*) FROM " & Islemler.SirketName & "..STKKART WITH(NOLOCK) WHERE STKKOD + ' '  + STKCINSI LIKE '%' +  @StkAra  + '%'"
+                    StokKart.CommandText = "SELECT COUNT(*) FROM " & Islemler.SirketName & "..STKKART WITH(NOLOCK) WHERE STKKOD + ' '  + ISNULL(STKCINSI,'') LIKE '%' +  @StkAra  + '%'"
                     ' "*" typed by the user works as the SQL wildcard. The text is matched
                     ' anywhere in the code plus a space plus the kind.
                     StokKart.Parameters.AddWithValue("@StkAra", CStr(e.Value.ToString.Replace("*", "%")))
@@ -313,7 +313,7 @@ Partial Public Class FrmDepoTalep
                     ' Exactly one match is filled in directly. With no match or several, the list
                     ' form opens with the typed text, and the chosen code sets Saha to "-".
                     If Say = 1 Then
-                        StokKart.CommandText = "SELECT top 1 STKKOD FROM " & Islemler.SirketName & "..STKKART WITH(NOLOCK) WHERE STKKOD + ' '  + STKCINSI LIKE '%' +  @StkAra  + '%'"
+                        StokKart.CommandText = "SELECT top 1 STKKOD FROM " & Islemler.SirketName & "..STKKART WITH(NOLOCK) WHERE STKKOD + ' '  + ISNULL(STKCINSI,'') LIKE '%' +  @StkAra  + '%'"
                         Dim dr2 As SqlDataReader
                         dr2 = StokKart.ExecuteReader
                         If dr2.Read = True Then

@@ -34,13 +34,13 @@ Partial Public Class FrmStkFis
                             ' is matched against code plus a space plus name, so the text can hit
                             ' either part.
                             komut.Parameters.AddWithValue("@ara", Replace(cell, "*", "%"))
-                            komut.CommandText = "Select COUNT(*) from " & ObredexCommon.Islemler.SirketName & "..STKKART WITH(NOLOCK) WHERE STKKOD + ' ' + STKCINSI LIKE '%' + @ara + '%'"
+                            komut.CommandText = "Select COUNT(*) from " & ObredexCommon.Islemler.SirketName & "..STKKART WITH(NOLOCK) WHERE STKKOD + ' ' + ISNULL(STKCINSI,'') LIKE '%' + @ara + '%'"
                             sayi = CInt(komut.ExecuteScalar)
 
                             ' Only an exact single match is turned into its stock code. Zero or
                             ' several matches pass the raw text to UrunGetir unchanged.
                             If sayi = 1 Then
-                                komut.CommandText = "Select top 1 STKKOD from " & ObredexCommon.Islemler.SirketName & "..STKKART WITH(NOLOCK) WHERE STKKOD + ' ' + STKCINSI LIKE '%' + @ara + '%'"
+                                komut.CommandText = "Select top 1 STKKOD from " & ObredexCommon.Islemler.SirketName & "..STKKART WITH(NOLOCK) WHERE STKKOD + ' ' + ISNULL(STKCINSI,'') LIKE '%' + @ara + '%'"
                                 sonKod = CStr(komut.ExecuteScalar)
                                 If Baglan.State = ConnectionState.Open Then Baglan.Close()
                                 UrunGetir(sonKod)
