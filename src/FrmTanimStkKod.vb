@@ -380,7 +380,7 @@ Public Class FrmTanimStkKod
             ' The open cell editor and the current row are pushed into the DataRow first.
             ' Otherwise the last edit would not show in RowState and would not be saved.
             ViewStokTuru.PostEditor()
-            ViewStokTuru.UpdateCurrentRow()
+            If Not ViewStokTuru.UpdateCurrentRow() Then Return
             StokTurleriniKaydet()
             ' Reloading is what gives inserted rows their database IDs and resets every RowState
             ' to Unchanged. Nothing here accepts changes, so without the reload the next save
@@ -405,7 +405,7 @@ Public Class FrmTanimStkKod
 
         Try
             ViewAltBaslik.PostEditor()
-            ViewAltBaslik.UpdateCurrentRow()
+            If Not ViewAltBaslik.UpdateCurrentRow() Then Return
             ParametreleriKaydet(StokTuruID)
             AltBasliklariYukle(StokTuruID)
             BilgiGoster("Seçili stok türünün alt başlıkları kaydedildi.")
@@ -426,7 +426,7 @@ Public Class FrmTanimStkKod
 
         Try
             ViewIcerik.PostEditor()
-            ViewIcerik.UpdateCurrentRow()
+            If Not ViewIcerik.UpdateCurrentRow() Then Return
             DegerleriKaydet(ParametreID)
             IcerikleriYukle(ParametreID)
             BilgiGoster("Alt başlık içerikleri kaydedildi.")

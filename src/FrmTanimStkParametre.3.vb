@@ -511,6 +511,10 @@ Partial Public Class FrmTanimStkParametre
             ' The stock type is read before DeleteRow, so the save and the reload use the type the
             ' deleted row belonged to.
             Dim StokTuruID As Integer = SeciliStokTuruID
+            If StokTuruID <= 0 Then
+                BilgiGoster("Önce stok türünü kaydedip seçin.")
+                Return
+            End If
             ViewAltBaslik.DeleteRow(ViewAltBaslik.FocusedRowHandle)
             ParametreleriKaydet(StokTuruID)
             AltBasliklariYukle(StokTuruID, 0)
@@ -527,6 +531,10 @@ Partial Public Class FrmTanimStkParametre
             ' The sub-heading is read before DeleteRow, so the save and the reload use the same
             ' parameter.
             Dim ParametreID As Integer = SeciliParametreID
+            If ParametreID <= 0 Then
+                BilgiGoster("Önce alt başlığı kaydedip seçin.")
+                Return
+            End If
             ViewIcerik.DeleteRow(ViewIcerik.FocusedRowHandle)
             DegerleriKaydet(ParametreID)
             IcerikleriYukle(ParametreID)
