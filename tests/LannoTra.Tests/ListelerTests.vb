@@ -317,6 +317,9 @@ Public Class ListelerTests
                      Assert.False(cubukGorunur)
                      Assert.Equal({"Sadece En Alt Kategoriler Stoklar İçin Seçilebilir ..."}, Ortam.Mesajlar)
                      Assert.Equal(alt, v.GetRowCellValue(0, "STKGRUPKOD").ToString.Trim)
+                     ' The category's defaults fill the row's empty cells.
+                     Assert.Equal("KOLI", v.GetRowCellValue(0, "STKBIRIM").ToString.Trim)
+                     Assert.Equal("153", v.GetRowCellValue(0, "SMBGRPKOD").ToString.Trim)
                      Assert.Equal("Yaprak", secilen.GrpAdı.Trim)
                      Assert.Equal("KOLI", secilen.GrpBirim.Trim)
                      Assert.Equal("153", secilen.GrpMuhKod.Trim)

@@ -244,6 +244,9 @@ Public Class RaporTests
                      Fis(stk, "20260105", 1, 1, 5)
                      Fis(stk, "20260110", 2, 2, 3)
                      Dim f = Ekstre(stk)
+                     ' Enter in the end code fills the end name.
+                     GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f.txtStkKod2, {New KeyEventArgs(Keys.Return)})
+                     Assert.Equal(stk & " adı", f.txtStkCins2.Text)
                      f.btnListe.PerformClick()
                      Dim dt = Tablo(f.GridControl1)
                      Assert.Equal({"Nakli Yekun", "05.01.2026", "10.01.2026", "Toplam"}, dt.Rows.Cast(Of DataRow).Select(Function(r) CStr(r!TARIH)).ToArray())

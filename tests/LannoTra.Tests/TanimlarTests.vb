@@ -640,6 +640,10 @@ Public Class TanimlarTests
                      Dim v = Gorunum(f, "UrunOzellikGridView")
                      Assert.True(v.LocateByValue("STKGENOZELLIK", "M") >= 0)
                      v.SetRowCellValue(v.LocateByValue("STKGENOZELLIK", "M"), "STKGENOZELLIK", "L")
+                     ' A cleared heading is refused, and the loaded heading keeps its rows.
+                     CType(Uye(f, "txtOzellikBaslik"), Control).Text = ""
+                     Tikla(f, "btnKaydet")
+                     Assert.Equal(2, CInt(Tek("SELECT COUNT(*) FROM TSTKGENOZELLIK WHERE STKGENOZBASLIK='Beden 8'")))
                      CType(Uye(f, "txtOzellikBaslik"), Control).Text = "Beden 8B"
                      Tikla(f, "btnKaydet")
                      Assert.Equal(0, CInt(Tek("SELECT COUNT(*) FROM TSTKGENOZELLIK WHERE STKGENOZBASLIK='Beden 8'")))
