@@ -380,7 +380,7 @@ Public Class FrmTanimStkKod
             ' The open cell editor and the current row are pushed into the DataRow first.
             ' Otherwise the last edit would not show in RowState and would not be saved.
             ViewStokTuru.PostEditor()
-            ViewStokTuru.UpdateCurrentRow()
+            If Not ViewStokTuru.UpdateCurrentRow() Then Return
             StokTurleriniKaydet()
             ' Reloading is what gives inserted rows their database IDs and resets every RowState
             ' to Unchanged. Nothing here accepts changes, so without the reload the next save
@@ -405,7 +405,7 @@ Public Class FrmTanimStkKod
 
         Try
             ViewAltBaslik.PostEditor()
-            ViewAltBaslik.UpdateCurrentRow()
+            If Not ViewAltBaslik.UpdateCurrentRow() Then Return
             ParametreleriKaydet(StokTuruID)
             AltBasliklariYukle(StokTuruID)
             BilgiGoster("Seçili stok türünün alt başlıkları kaydedildi.")
@@ -426,7 +426,7 @@ Public Class FrmTanimStkKod
 
         Try
             ViewIcerik.PostEditor()
-            ViewIcerik.UpdateCurrentRow()
+            If Not ViewIcerik.UpdateCurrentRow() Then Return
             DegerleriKaydet(ParametreID)
             IcerikleriYukle(ParametreID)
             BilgiGoster("Alt başlık içerikleri kaydedildi.")
@@ -462,6 +462,10 @@ Public Class FrmTanimStkKod
 
         Try
             Dim StokTuruID As Integer = SeciliStokTuruID
+            If StokTuruID <= 0 Then
+                BilgiGoster("Önce stok türünü kaydedip seçin.")
+                Return
+            End If
             ViewAltBaslik.DeleteRow(ViewAltBaslik.FocusedRowHandle)
             ' Other pending edits in the sub-heading grid are written in the same transaction as
             ' this deletion.
@@ -480,6 +484,10 @@ Public Class FrmTanimStkKod
 
         Try
             Dim ParametreID As Integer = SeciliParametreID
+            If ParametreID <= 0 Then
+                BilgiGoster("Önce alt başlığı kaydedip seçin.")
+                Return
+            End If
             ViewIcerik.DeleteRow(ViewIcerik.FocusedRowHandle)
             ' Other pending edits in the content grid are written in the same transaction as this
             ' deletion.
