@@ -1,4 +1,0 @@
-Partial Class FrmRprStkEkstre
-    Inherits DevExpress.XtraEditors.XtraForm
-
-End Class

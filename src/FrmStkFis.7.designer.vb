@@ -1,4 +1,0 @@
-Partial Class FrmStkFis
-    Inherits DevExpress.XtraEditors.XtraForm
-
-End Class
