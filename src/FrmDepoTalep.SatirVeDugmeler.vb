@@ -142,9 +142,9 @@ Partial Public Class FrmDepoTalep
 
     Private Sub txtCarKod_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles txtCarKod.ButtonClick
         Try
-            Dim dt As ObredexCariForms.FrmListCarKart = New ObredexCariForms.FrmListCarKart(True)
-            If dt.ShowDialog = Windows.Forms.DialogResult.OK Then
-                CariGetir(dt.Result(0).CarKod)
+            Dim frm As ObredexCariForms.FrmListCarKart = New ObredexCariForms.FrmListCarKart(True)
+            If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
+                CariGetir(frm.Result(0).CarKod)
             End If
         Catch ex As Exception
             Msg.Hata(ex)
@@ -183,9 +183,9 @@ Partial Public Class FrmDepoTalep
     Private Sub btnListe_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnListe.ItemClick
         Try
             Try
-                Dim dt As FrmDepoTalList = New FrmDepoTalList(True)
-                If dt.ShowDialog = Windows.Forms.DialogResult.OK Then
-                    Eski(dt.IResult(0).TALID)
+                Dim frm As FrmDepoTalList = New FrmDepoTalList(True)
+                If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
+                    Eski(frm.IResult(0).TALID)
                 End If
             Catch ex As Exception
                 Msg.Hata(ex)
@@ -250,10 +250,10 @@ Partial Public Class FrmDepoTalep
                     CariGetir(Carkod)
                 Else
                     If Baglan.State = ConnectionState.Open Then Baglan.Close()
-                    Dim dt2 As ObredexCariForms.FrmListCarKart = New ObredexCariForms.FrmListCarKart(True)
-                    dt2.txtAra.Text = DirectCast(txtCarKod, TextEdit).Text.Trim
-                    If dt2.ShowDialog = Windows.Forms.DialogResult.OK Then
-                        CariGetir(dt2.Result(0).CarKod)
+                    Dim frm2 As ObredexCariForms.FrmListCarKart = New ObredexCariForms.FrmListCarKart(True)
+                    frm2.txtAra.Text = DirectCast(txtCarKod, TextEdit).Text.Trim
+                    If frm2.ShowDialog = Windows.Forms.DialogResult.OK Then
+                        CariGetir(frm2.Result(0).CarKod)
                     End If
                 End If
             End If
@@ -327,19 +327,19 @@ Partial Public Class FrmDepoTalep
                             dr2.Close()
                             ' This branch is reached only when the count was 1 but the row was
                             ' gone by the second query.
-                            Dim dt2 = New FrmListStk(True)
-                            dt2.txtAra.Text = e.Value.ToString.Trim
-                            If dt2.ShowDialog = Windows.Forms.DialogResult.OK Then
-                                Dim S1 As String = dt2.Result(0).StkKod.Trim
+                            Dim frm2 = New FrmListStk(True)
+                            frm2.txtAra.Text = e.Value.ToString.Trim
+                            If frm2.ShowDialog = Windows.Forms.DialogResult.OK Then
+                                Dim S1 As String = frm2.Result(0).StkKod.Trim
                                 Saha = "-"
                                 UrunGetir(S1, GridViewDepoTalep)
                             End If
                         End If
                     Else
-                        Dim dt = New FrmListStk(True)
-                        dt.txtAra.Text = e.Value.ToString.Trim
-                        If dt.ShowDialog = Windows.Forms.DialogResult.OK Then
-                            Dim S1 As String = dt.Result(0).StkKod.Trim
+                        Dim frm = New FrmListStk(True)
+                        frm.txtAra.Text = e.Value.ToString.Trim
+                        If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
+                            Dim S1 As String = frm.Result(0).StkKod.Trim
                             Saha = "-"
                             UrunGetir(S1, GridViewDepoTalep)
                         End If
@@ -360,12 +360,12 @@ Partial Public Class FrmDepoTalep
     Private Sub secStkKod_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles secStkKod.ButtonClick
         Try
             Try
-                Using dt As New FrmListStk(True)
-                If dt.ShowDialog = Windows.Forms.DialogResult.OK Then
+                Using frm As New FrmListStk(True)
+                If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
                     Saha = "-"
                     ' UrunGetir writes the chosen code without starting a search, then fills
                     ' kind and unit.
-                    UrunGetir(dt.Result(0).StkKod.ToString.Trim, GridViewDepoTalep)
+                    UrunGetir(frm.Result(0).StkKod.ToString.Trim, GridViewDepoTalep)
                 End If
                 End Using
             Catch ex As Exception

@@ -242,14 +242,14 @@ Partial Public Class FrmDetayStk
             ' For sources outside 1, 3, 6 and 7 REFNO is NULL. Converting its empty text to
             ' Integer throws, and the Catch below shows the error.
             Dim refno As Integer = GridViewDetayStk.GetFocusedRowCellValue("REFNO").ToString.Trim
-            Dim FrmStkKart As FrmStkFis
+            Dim FrmFis As FrmStkFis
             Select Case kaynak
                 ' For source 1, REFNO is already the stock slip number, so the slip opens
                 ' directly.
                 Case 1
-                    FrmStkKart = New FrmStkFis()
-                    FrmStkKart.EskiStkFis(refno)
-                    FrmStkKart.ShowDialog()
+                    FrmFis = New FrmStkFis()
+                    FrmFis.EskiStkFis(refno)
+                    FrmFis.ShowDialog()
                 Case 3
                     If Baglanti.State = ConnectionState.Open Then Baglanti.Close()
                     Baglanti.Open()
@@ -281,11 +281,11 @@ Partial Public Class FrmDetayStk
         Try
             ' Only grids that sit directly on the selected page are exported, one export dialog
             ' for each.
-            For Each oo In TabPane1.SelectedPage.Controls
-                If oo.GetType Is GetType(DevExpress.XtraGrid.GridControl) Then
+            For Each kontrol In TabPane1.SelectedPage.Controls
+                If kontrol.GetType Is GetType(DevExpress.XtraGrid.GridControl) Then
                     Dim baslik As String = ""
                     ' Any grid other than GridControl1 receives the outgoing-movement title.
-                    If CType(oo, DevExpress.XtraGrid.GridControl).Name = "GridControl1" Then
+                    If CType(kontrol, DevExpress.XtraGrid.GridControl).Name = "GridControl1" Then
                         baslik = "Stok Giriş Hareket Listesi"
                     Else
                         baslik = "Stok Çıkış Hareket Listesi"
@@ -294,7 +294,7 @@ Partial Public Class FrmDetayStk
                     Dim ss As String = e.Item.Name.ToString.Trim
                     Select Case ss
                         Case "btnExport"
-                            Dim FrmExport = New ObredexForms.FrmExport(CType(CType(oo, DevExpress.XtraGrid.GridControl).MainView, DevExpress.XtraGrid.Views.Grid.GridView), baslik)
+                            Dim FrmExport = New ObredexForms.FrmExport(CType(CType(kontrol, DevExpress.XtraGrid.GridControl).MainView, DevExpress.XtraGrid.Views.Grid.GridView), baslik)
                             FrmExport.ShowDialog()
                     End Select
                 End If
@@ -329,17 +329,17 @@ Partial Public Class FrmDetayStk
 
     Private Sub btnDisaVer_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnDisaVer.ItemClick
         Try
-            For Each oo In TabPane1.SelectedPage.Controls
-                If oo.GetType Is GetType(DevExpress.XtraGrid.GridControl) Then
+            For Each kontrol In TabPane1.SelectedPage.Controls
+                If kontrol.GetType Is GetType(DevExpress.XtraGrid.GridControl) Then
                     Dim baslik As String = ""
                     ' Grids other than the incoming and outgoing lists are exported with an empty
                     ' title.
-                    If CType(oo, DevExpress.XtraGrid.GridControl).Name = GridControl1.Name Then
+                    If CType(kontrol, DevExpress.XtraGrid.GridControl).Name = GridControl1.Name Then
                         baslik = "Stok Giriş Hareket Listesi"
-                    ElseIf CType(oo, DevExpress.XtraGrid.GridControl).Name = GridControl2.Name Then
+                    ElseIf CType(kontrol, DevExpress.XtraGrid.GridControl).Name = GridControl2.Name Then
                         baslik = "Stok Çıkış Hareket Listesi"
                     End If
-                    Dim FrmExport = New ObredexForms.FrmExport(CType(CType(oo, DevExpress.XtraGrid.GridControl).MainView, DevExpress.XtraGrid.Views.Grid.GridView), baslik)
+                    Dim FrmExport = New ObredexForms.FrmExport(CType(CType(kontrol, DevExpress.XtraGrid.GridControl).MainView, DevExpress.XtraGrid.Views.Grid.GridView), baslik)
                     FrmExport.ShowDialog()
                 End If
             Next

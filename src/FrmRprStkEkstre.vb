@@ -140,24 +140,24 @@ Partial Public Class FrmRprStkEkstre
                         Baglan.Close()
                     End If
                     Baglan.Open()
-                    Dim CmdTEST_ As New SqlCommand
-                    CmdTEST_.Connection = Baglan
-                    CmdTEST_.CommandText = "SELECT STKKOD,STKCINSI FROM " & Islemler.SirketName & "..STKKART WITH(NOLOCK) WHERE STKKOD=@STKKOD"
-                    CmdTEST_.Parameters.AddWithValue("@STKKOD", If(sender Is txtStkKod2, txtStkKod2.Text, txtStkKod.Text))
-                    Dim Rdr52 As SqlDataReader
+                    Dim StokKomutu As New SqlCommand
+                    StokKomutu.Connection = Baglan
+                    StokKomutu.CommandText = "SELECT STKKOD,STKCINSI FROM " & Islemler.SirketName & "..STKKART WITH(NOLOCK) WHERE STKKOD=@STKKOD"
+                    StokKomutu.Parameters.AddWithValue("@STKKOD", If(sender Is txtStkKod2, txtStkKod2.Text, txtStkKod.Text))
+                    Dim StokOkuyucu As SqlDataReader
 
-                    Rdr52 = CmdTEST_.ExecuteReader
-                    If Rdr52.Read Then
+                    StokOkuyucu = StokKomutu.ExecuteReader
+                    If StokOkuyucu.Read Then
                         If sender Is txtStkKod2 Then
-                            txtStkKod2.Text = Rdr52("STKKOD")
-                            txtStkCins2.Text = Rdr52("STKCINSI")
+                            txtStkKod2.Text = StokOkuyucu("STKKOD")
+                            txtStkCins2.Text = StokOkuyucu("STKCINSI")
                         Else
-                            txtStkKod.Text = Rdr52("STKKOD")
-                            txtStkCins.Text = Rdr52("STKCINSI")
+                            txtStkKod.Text = StokOkuyucu("STKKOD")
+                            txtStkCins.Text = StokOkuyucu("STKCINSI")
                         End If
-                        Rdr52.Close()
+                        StokOkuyucu.Close()
                     Else
-                        Rdr52.Close()
+                        StokOkuyucu.Close()
                     End If
                 Catch ex As Exception
                     Msg.Hata(ex)
@@ -177,23 +177,23 @@ Partial Public Class FrmRprStkEkstre
                 Baglan.Close()
             End If
             Baglan.Open()
-            Dim CmdTEST_ As New SqlCommand
-            CmdTEST_.Connection = Baglan
-            CmdTEST_.CommandText = "SELECT TOP 1 STKKOD,STKCINSI FROM " & Islemler.SirketName & "..STKKART WITH(NOLOCK) WHERE STKKOD=@STKKOD"
+            Dim StokKomutu As New SqlCommand
+            StokKomutu.Connection = Baglan
+            StokKomutu.CommandText = "SELECT TOP 1 STKKOD,STKCINSI FROM " & Islemler.SirketName & "..STKKART WITH(NOLOCK) WHERE STKKOD=@STKKOD"
             ' A null code is sent as DBNull. STKKOD = NULL matches no row, so the fields stay
             ' unchanged.
-            CmdTEST_.Parameters.AddWithValue("@STKKOD", If(StokKodu, CObj(DBNull.Value)))
-            Dim Rdr52 As SqlDataReader
+            StokKomutu.Parameters.AddWithValue("@STKKOD", If(StokKodu, CObj(DBNull.Value)))
+            Dim StokOkuyucu As SqlDataReader
 
-            Rdr52 = CmdTEST_.ExecuteReader
-            If Rdr52.Read Then
-                txtStkKod.Text = Rdr52("STKKOD")
-                txtStkCins.Text = Rdr52("STKCINSI")
-                txtStkKod2.Text = Rdr52("STKKOD")
-                txtStkCins2.Text = Rdr52("STKCINSI")
-                Rdr52.Close()
+            StokOkuyucu = StokKomutu.ExecuteReader
+            If StokOkuyucu.Read Then
+                txtStkKod.Text = StokOkuyucu("STKKOD")
+                txtStkCins.Text = StokOkuyucu("STKCINSI")
+                txtStkKod2.Text = StokOkuyucu("STKKOD")
+                txtStkCins2.Text = StokOkuyucu("STKCINSI")
+                StokOkuyucu.Close()
             Else
-                Rdr52.Close()
+                StokOkuyucu.Close()
             End If
             ' Bekle is cleared only when the lookup finishes without an exception.
             Bekle = False

@@ -288,7 +288,7 @@ Partial Public Class FrmStkFis
         End Try
     End Sub
 
-    Private Sub GridView1_RowDelet8ed(sender As Object, e As DevExpress.Data.RowDeletedEventArgs) Handles GridViewsStokFisKalem.RowDeleted
+    Private Sub GridView1_RowDeleted(sender As Object, e As DevExpress.Data.RowDeletedEventArgs) Handles GridViewsStokFisKalem.RowDeleted
         Try
             GridDegisim = True
             ' Getir("") clears the balance panel, because focus may have moved to another row. The

@@ -394,9 +394,9 @@ Public Class FrmTopluStokKarti
             GridViewTopluStokKarti.SetFocusedRowCellValue("STKSTATE", "")
             YanBekle = False
             Dim sayac As Integer = 0
-            Dim ssss As Object() = GridViewTopluStokKarti.GetDataRow(GridViewTopluStokKarti.FocusedRowHandle).ItemArray
+            Dim satirDegerleri As Object() = GridViewTopluStokKarti.GetDataRow(GridViewTopluStokKarti.FocusedRowHandle).ItemArray
             For Each col As DataColumn In DtStok.Columns
-                Dim item As Object = ssss(col.Ordinal)
+                Dim item As Object = satirDegerleri(col.Ordinal)
                 If item Is Nothing OrElse col.ColumnName = "FLAG" Then Continue For
                 If Not item.ToString.Trim = "" Then
                     sayac = 1
@@ -636,8 +636,8 @@ Public Class FrmTopluStokKarti
             trn = Baglan.BeginTransaction()
             cmd.Transaction = trn
             Try
-                Dim xx As New YObredex.Data.Eta.Manage.ManageStok(cmd, MasterName, KulKod)
-                xx.CreateStok(ListStk)
+                Dim Manage As New YObredex.Data.Eta.Manage.ManageStok(cmd, MasterName, KulKod)
+                Manage.CreateStok(ListStk)
                 trn.Commit()
                 Msg.Mesaj("Kartlar Başarıyla Oluşturuldu ...", False)
             Catch ex As Exception
