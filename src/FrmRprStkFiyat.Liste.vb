@@ -33,7 +33,7 @@ Partial Public Class FrmRprStkFiyat
         Try
             ' State 1 is ConnectionState.Open. Closing first keeps Open from throwing when an
             ' earlier call left the shared connection open.
-            If Baglan.State = 1 Then
+            If Baglan.State = ConnectionState.Open Then
                 Baglan.Close()
             End If
             Baglan.Open()
@@ -53,7 +53,7 @@ Partial Public Class FrmRprStkFiyat
             Else
                 Sdr.Close()
             End If
-            If Baglan.State = 1 Then
+            If Baglan.State = ConnectionState.Open Then
                 Baglan.Close()
             End If
         Catch ex As Exception
@@ -69,7 +69,7 @@ Partial Public Class FrmRprStkFiyat
     Sub FiyatTipiGetir()
         Try
             Dim sql As String
-            If Baglan.State = 1 Then
+            If Baglan.State = ConnectionState.Open Then
                 Baglan.Close()
             End If
             Baglan.Open()
@@ -83,7 +83,7 @@ Partial Public Class FrmRprStkFiyat
             For i As Integer = 0 To dt.Rows.Count - 1
                 Me.CheckedListBoxFiyTip.Items.Add(dt(i).Item("STKFTFIYNO"), dt(i).Item("STKFTFIYADI"), CheckState.Checked, True)
             Next
-            If Baglan.State = 1 Then
+            If Baglan.State = ConnectionState.Open Then
                 Baglan.Close()
             End If
         Catch ex As Exception
@@ -465,7 +465,7 @@ from STKKART
             ' Enter looks up the exact code and rewrites the box with the stored code and its
             ' name. With no match the text is left as typed. Errors here are ignored silently.
             If e.KeyCode = Keys.Enter Then
-                If Baglan.State = 1 Then
+                If Baglan.State = ConnectionState.Open Then
                     Baglan.Close()
                 End If
                 Baglan.Open()
@@ -482,7 +482,7 @@ from STKKART
                     Sdr.Close()
                 End If
 
-                If Baglan.State = 1 Then
+                If Baglan.State = ConnectionState.Open Then
                     Baglan.Close()
                 End If
             End If

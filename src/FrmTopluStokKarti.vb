@@ -42,7 +42,7 @@ Public Class FrmTopluStokKarti
     Public StokInfo As List(Of StokKartInfo)
 #Region "Baglanti Ayarlari"
     ''' <summary>
-    ''' One connection is shared by all methods. Each method closes it if State = 1 (Open) and then
+    ''' One connection is shared by all methods. Each method closes it if it is open and then
     ''' reopens it.
     ''' </summary>
     Dim Baglan As New SqlConnection(ObredexCommon.Islemler.Command.Connection.ConnectionString)
@@ -75,7 +75,7 @@ Public Class FrmTopluStokKarti
         Try
             StokInfo = _StokInfo
             ' BirimleriGetir
-            If Baglan.State = 1 Then Baglan.Close()
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Baglan.Open()
             komut.Connection = Baglan
             komut.CommandText = "select STKBIRIMKOD FROM " & SirketName & "..STKBIRIM WITH(NOLOCK) ORDER BY STKBIRIMKOD"
@@ -164,7 +164,7 @@ Public Class FrmTopluStokKarti
             '****************************************************
             '        GRID OZEL KOD VE ACIKLAMA BASLIK AYARLARI
             '****************************************************
-            If Baglan.State = 1 Then Baglan.Close()
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Baglan.Open()
             Dim komut As New SqlCommand
             komut.Connection = Baglan
@@ -217,7 +217,7 @@ Public Class FrmTopluStokKarti
             Next
             ' The connection is closed before the layout is restored, since the restore code does
             ' not use it.
-            If Baglan.State = 1 Then Baglan.Close()
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Dim mm As New SaveRestore(LayoutPath, KulKod)
             mm.EventObject(Me.GridViewTopluStokKarti, Me.Name)
             Dim GM As New Grid(Me.GridViewTopluStokKarti)
@@ -231,7 +231,7 @@ Public Class FrmTopluStokKarti
     ''' </summary>
     Sub KaliteGetir()
         Try
-            If Baglan.State = 1 Then Baglan.Close()
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Baglan.Open()
 
             Dim komut As New SqlCommand
@@ -245,7 +245,7 @@ Public Class FrmTopluStokKarti
             secKalKont.ValueMember = "GRPID"
             secKalKont.DisplayMember = "GRUPACIK"
 
-            If Baglan.State = 1 Then Baglan.Close()
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch Ex As Exception
             Msg.Hata(Ex)
         End Try
@@ -255,7 +255,7 @@ Public Class FrmTopluStokKarti
     ''' </summary>
     Sub DepoGetir()
         Try
-            If Baglan.State = 1 Then Baglan.Close()
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Baglan.Open()
 
             Dim komut As New SqlCommand
@@ -269,7 +269,7 @@ Public Class FrmTopluStokKarti
             secDepKod.ValueMember = "DEPKOD"
             secDepKod.DisplayMember = "DEPADI"
 
-            If Baglan.State = 1 Then Baglan.Close()
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch Ex As Exception
             Msg.Hata(Ex)
         End Try
@@ -327,7 +327,7 @@ Public Class FrmTopluStokKarti
                     '****************************************************************************
                     ' Seçilen Stok Kodu Varsa Öneli Sorar Evet Denirse Kod Bilgilerini Yükler
                     '****************************************************************************
-                    If Baglan.State = 1 Then Baglan.Close()
+                    If Baglan.State = ConnectionState.Open Then Baglan.Close()
                     Baglan.Open()
                     Dim CmdKontrol As New SqlCommand
                     CmdKontrol.Connection = Baglan
@@ -357,7 +357,7 @@ Public Class FrmTopluStokKarti
                 '****************************************************
                 Dim GrupKod As String = e.Value.ToString.Trim
                 If GrupKod <> "" Then
-                    If Baglan.State = 1 Then Baglan.Close()
+                    If Baglan.State = ConnectionState.Open Then Baglan.Close()
                     Baglan.Open()
                     Dim komutKategori As New SqlCommand
                     komutKategori.Connection = Baglan
@@ -432,7 +432,7 @@ Public Class FrmTopluStokKarti
     ''' </summary>
     Public Sub Getir(ByVal Kod As String)
         Try
-            If Baglan.State = 1 Then Baglan.Close()
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Baglan.Open()
             Dim komut As New SqlCommand
             komut.Connection = Baglan
@@ -461,7 +461,7 @@ Public Class FrmTopluStokKarti
             Else
                 Okuyucu.Close()
             End If
-            If Baglan.State = 1 Then Baglan.Close()
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch Ex As Exception
             YanBekle = False
             Msg.Hata(Ex)
@@ -510,7 +510,7 @@ Public Class FrmTopluStokKarti
             Else
                 Exit Sub
             End If
-            If Baglan.State = 1 Then Baglan.Close()
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Baglan.Open()
             Dim cmd As New SqlCommand
             cmd.Connection = Baglan
@@ -625,7 +625,7 @@ Public Class FrmTopluStokKarti
 
             ' The connection is reopened so the transaction starts cleanly. The parameters are
             ' cleared because the checks above left @StkKod on cmd.
-            If Baglan.State = 1 Then Baglan.Close()
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Baglan.Open()
             cmd.Connection = Baglan
             cmd.Parameters.Clear()
@@ -654,7 +654,7 @@ Public Class FrmTopluStokKarti
     ''' </summary>
     Private Sub btnKontrolEt_ItemClick(ByVal sender As Object, ByVal e As ItemClickEventArgs) Handles btnKontrolEt.ItemClick
         Try
-            If Baglan.State = 1 Then Baglan.Close()
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Baglan.Open()
             Dim komut As New SqlCommand
             komut.Connection = Baglan
@@ -723,7 +723,7 @@ Public Class FrmTopluStokKarti
                 '****************************************************
                 '                   TUM STOKLARI GETIR
                 '****************************************************
-                If Baglan.State = 1 Then Baglan.Close()
+                If Baglan.State = ConnectionState.Open Then Baglan.Close()
                 Baglan.Open()
                 Dim komut As New SqlCommand
                 komut.Connection = Baglan
@@ -733,7 +733,7 @@ Public Class FrmTopluStokKarti
                 ' schema. No blank rows are added after the load.
                 DtStok.Clear()
                 Adp.Fill(DtStok)
-                If Baglan.State = 1 Then Baglan.Close()
+                If Baglan.State = ConnectionState.Open Then Baglan.Close()
                 SplashScreenManager.CloseForm()
             End If
         Catch ex As Exception
