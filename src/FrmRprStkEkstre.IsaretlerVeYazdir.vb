@@ -65,7 +65,6 @@ STKFTNO from " & Islemler.SirketName & "..STKFISTIP WHERE 1=1 AND STKFTMODUL='" 
                 For i As Integer = 0 To FisTipTable.Rows.Count - 1
                     FisTipiKodu = FisTipTable(i)("STKFTKOD2")
                     For x As Integer = 0 To CheckedListBoxFisTipleri.Items.Count - 1
-                        Dim sa As String = CheckedListBoxFisTipleri.Items(x).Description
                         If CheckedListBoxFisTipleri.Items(x).Description.ToString.Trim = FisTipTable(i)("STKFTKOD2").ToString.Trim Then
                             CheckedListBoxFisTipleri.SetItemChecked(x, True)
                         End If
