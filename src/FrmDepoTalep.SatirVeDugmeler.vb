@@ -307,7 +307,7 @@ Partial Public Class FrmDepoTalep
                     StokKart.CommandText = "SELECT COUNT(*) FROM " & Islemler.SirketName & "..STKKART WITH(NOLOCK) WHERE STKKOD + ' '  + ISNULL(STKCINSI,'') LIKE '%' +  @StkAra  + '%'"
                     ' "*" typed by the user works as the SQL wildcard. The text is matched
                     ' anywhere in the code plus a space plus the kind.
-                    StokKart.Parameters.AddWithValue("@StkAra", CStr(e.Value.ToString.Replace("*", "%")))
+                    StokKart.Parameters.AddWithValue("@StkAra", e.Value.ToString.Replace("*", "%"))
                     Dim Say As Integer
                     Say = StokKart.ExecuteScalar
                     ' Exactly one match is filled in directly. With no match or several, the list

@@ -88,7 +88,7 @@ Partial Public Class FrmDepoTalep
 
     Private Sub txtId_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtId.TextChanged
         Try
-            If txtId.Text.ToString.Trim = "" Or txtId.Text.ToString = "0" Or txtId.Text Is Nothing Then
+            If txtId.Text.Trim = "" Or txtId.Text = "0" Or txtId.Text Is Nothing Then
                 btnSil.Enabled = False
                 btnYazdir.Enabled = False
                 btnKayitBilgisi.Enabled = False

@@ -309,7 +309,7 @@ Public Class FrmImports
         Try
             ' The whole mapping table, including each Field choice, is written as XML under the
             ' module prefix so SablonGetir lists it for this module.
-            Dt.WriteXml(TemplatePath & "\" & Modul & "_" & txtSablon.Text.ToString.Trim & ".tmp")
+            Dt.WriteXml(TemplatePath & "\" & Modul & "_" & txtSablon.Text.Trim & ".tmp")
             SablonGetir()
         Catch ex As Exception
             Msg.Hata(ex)

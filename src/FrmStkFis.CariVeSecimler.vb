@@ -11,13 +11,13 @@ Partial Public Class FrmStkFis
     Private Sub Txtstkfismasmer_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles txtstkfismasmer.ButtonClick
         Try
 
-            Dim fknewx As FrmListMasMer
+            Dim frm As FrmListMasMer
             With Me
-                fknewx = New FrmListMasMer
-                If fknewx.ShowDialog = Windows.Forms.DialogResult.OK Then
+                frm = New FrmListMasMer
+                If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
                     ' Result(0) is the first selected row, and its code is trimmed before it is
                     ' stored.
-                    txtstkfismasmer.Text = fknewx.Result(0).MasMerKod.Trim
+                    txtstkfismasmer.Text = frm.Result(0).MasMerKod.Trim
                 End If
             End With
 
@@ -32,13 +32,13 @@ Partial Public Class FrmStkFis
 
         Try
 
-            Dim fknewx As FrmListDovizKod
+            Dim frm As FrmListDovizKod
             ' Button 0 opens the currency code list, and button 1 hands the editor to Degistir.
             If e.Button.Index = 0 Then
                 With Me
-                    fknewx = New FrmListDovizKod
-                    If fknewx.ShowDialog = Windows.Forms.DialogResult.OK Then
-                        txtstkfisdovkod.Text = fknewx.Result(0).DovKod.Trim
+                    frm = New FrmListDovizKod
+                    If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
+                        txtstkfisdovkod.Text = frm.Result(0).DovKod.Trim
                     End If
                 End With
 
@@ -61,14 +61,14 @@ Partial Public Class FrmStkFis
         Try
 
 
-            Dim fknewx As FrmListDovizTur
+            Dim frm As FrmListDovizTur
 
             If e.Button.Index = 0 Then
 
                 With Me
-                    fknewx = New FrmListDovizTur
-                    If fknewx.ShowDialog = Windows.Forms.DialogResult.OK Then
-                        txtstkfisdovtur.Text = fknewx.Result(0).DovTurKod
+                    frm = New FrmListDovizTur
+                    If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
+                        txtstkfisdovtur.Text = frm.Result(0).DovTurKod
                     End If
                 End With
 
@@ -153,10 +153,10 @@ Partial Public Class FrmStkFis
                         ' with the typed text.
                         If Baglan.State = ConnectionState.Open Then Baglan.Close()
                         With Me
-                            Dim fknewx As New FrmListCarKart(True)
-                            fknewx.txtAra.Text = txtstkfiscarkod.Text.ToString
-                            If fknewx.ShowDialog = Windows.Forms.DialogResult.OK Then
-                                CariGetir(fknewx.Result(0).CarKod)
+                            Dim frm As New FrmListCarKart(True)
+                            frm.txtAra.Text = txtstkfiscarkod.Text
+                            If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
+                                CariGetir(frm.Result(0).CarKod)
                             End If
                         End With
                     End If

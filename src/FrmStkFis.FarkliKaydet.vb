@@ -71,7 +71,7 @@ Partial Public Class FrmStkFis
             ' Any edit of the customer code marks the voucher as changed, so Save As asks for
             ' confirmation first.
             bekle = True
-            Dim carkod As String = txtstkfiscarkod.Text.ToString.Trim()
+            Dim carkod As String = txtstkfiscarkod.Text.Trim()
             ' An emptied code also clears the title so no stale customer name remains.
             If carkod = "" Then
                 txtstkfiscarunvan.Text = ""
@@ -86,10 +86,10 @@ Partial Public Class FrmStkFis
             Dim refno As Integer
             ' An empty box or "0" means the voucher has no source document; any other non-numeric
             ' text makes CInt throw and is reported through Msg.Hata.
-            If txtstkfisrefno2.Text.ToString.Trim = "0" Or txtstkfisrefno2.Text.ToString.Trim = "" Then
+            If txtstkfisrefno2.Text.Trim = "0" Or txtstkfisrefno2.Text.Trim = "" Then
                 refno = 0
             Else
-                refno = CInt(txtstkfisrefno2.Text.ToString.Trim)
+                refno = CInt(txtstkfisrefno2.Text.Trim)
             End If
 
             ' Button 0 opens the source document, button 1 lists print designs for it.
