@@ -80,12 +80,6 @@ Namespace DevExpress.Spreadsheet
                 Return New Cell(Sheet, TopRowIndex + rowOffset, LeftColumnIndex + columnOffset)
             End Get
         End Property
-        ' The used block of the sheet.
-        Public ReadOnly Property CurrentRegion As CellRange
-            Get
-                Return Sheet.Cells
-            End Get
-        End Property
     End Class
 
     Public Class Cell
