@@ -361,12 +361,12 @@ Partial Public Class FrmDepoTalep
         Try
             Try
                 Using frm As New FrmListStk(True)
-                If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
-                    Saha = "-"
-                    ' UrunGetir writes the chosen code without starting a search, then fills
-                    ' kind and unit.
-                    UrunGetir(frm.Result(0).StkKod.ToString.Trim, GridViewDepoTalep)
-                End If
+                    If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
+                        Saha = "-"
+                        ' UrunGetir writes the chosen code without starting a search, then fills
+                        ' kind and unit.
+                        UrunGetir(frm.Result(0).StkKod.ToString.Trim, GridViewDepoTalep)
+                    End If
                 End Using
             Catch ex As Exception
                 Msg.Hata(ex)

@@ -56,16 +56,16 @@ Partial Public Class FrmDepoTalep
     Private Sub SecDepoButton_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles SecDepoButton.ButtonClick
         Try
             Using frm As New FrmListDepo(True)
-            If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                Dim Column As DevExpress.XtraGrid.Columns.GridColumn = GridViewDepoTalep.FocusedColumn
-                ' Only the focused column decides which warehouse field gets the pick. In any
-                ' other column the selection is discarded.
-                If Column Is GridViewDepoTalep.Columns("TALHARDEPO") Then
-                    GridViewDepoTalep.SetFocusedRowCellValue("TALHARDEPO", frm.Result(0).DepKod)
-                ElseIf Column Is GridViewDepoTalep.Columns("TALHARONDEPO") Then
-                    GridViewDepoTalep.SetFocusedRowCellValue("TALHARONDEPO", frm.Result(0).DepKod)
+                If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                    Dim Column As DevExpress.XtraGrid.Columns.GridColumn = GridViewDepoTalep.FocusedColumn
+                    ' Only the focused column decides which warehouse field gets the pick. In any
+                    ' other column the selection is discarded.
+                    If Column Is GridViewDepoTalep.Columns("TALHARDEPO") Then
+                        GridViewDepoTalep.SetFocusedRowCellValue("TALHARDEPO", frm.Result(0).DepKod)
+                    ElseIf Column Is GridViewDepoTalep.Columns("TALHARONDEPO") Then
+                        GridViewDepoTalep.SetFocusedRowCellValue("TALHARONDEPO", frm.Result(0).DepKod)
+                    End If
                 End If
-            End If
             End Using
         Catch ex As Exception
             Msg.Hata(ex)

@@ -109,23 +109,23 @@ Partial Public Class FrmDepoTalep
             ' The image is read on its own connection, so Baglan is not closed while a caller may
             ' still be using it.
             Using baglan1 As New SqlClient.SqlConnection(Baglan.ConnectionString)
-            If baglan1.State = ConnectionState.Open Then baglan1.Close()
-            baglan1.Open()
+                If baglan1.State = ConnectionState.Open Then baglan1.Close()
+                baglan1.Open()
 
-            Dim SqlComm As New SqlClient.SqlCommand
-            SqlComm.Connection = baglan1
-            SqlComm.CommandText = "select TOP 1 RESIMDETAY from " & Islemler.SirketName & "..RESIMLER WITH(NOLOCK)" & vbCrLf &
-                                  "WHERE RESIMKOD=@RESIMKOD AND RESIMMODUL='" & Enums.Moduller.MODUL_CARI & "' AND RESIMITEMNO=1"
-            SqlComm.Parameters.AddWithValue("@RESIMKOD", CarKod)
+                Dim SqlComm As New SqlClient.SqlCommand
+                SqlComm.Connection = baglan1
+                SqlComm.CommandText = "select TOP 1 RESIMDETAY from " & Islemler.SirketName & "..RESIMLER WITH(NOLOCK)" & vbCrLf &
+                                      "WHERE RESIMKOD=@RESIMKOD AND RESIMMODUL='" & Enums.Moduller.MODUL_CARI & "' AND RESIMITEMNO=1"
+                SqlComm.Parameters.AddWithValue("@RESIMKOD", CarKod)
 
-            ' When no image row exists, ExecuteScalar returns Nothing and the MemoryStream
-            ' constructor throws, so the Catch shows the ResimYok image together with an error.
-            Dim resim = CType(SqlComm.ExecuteScalar, Byte())
-            Using ms As New IO.MemoryStream(resim)
-                Using img = Image.FromStream(ms)
-                    picture.Image = New Bitmap(img)
+                ' When no image row exists, ExecuteScalar returns Nothing and the MemoryStream
+                ' constructor throws, so the Catch shows the ResimYok image together with an error.
+                Dim resim = CType(SqlComm.ExecuteScalar, Byte())
+                Using ms As New IO.MemoryStream(resim)
+                    Using img = Image.FromStream(ms)
+                        picture.Image = New Bitmap(img)
+                    End Using
                 End Using
-            End Using
             End Using
 
         Catch ex As Exception

@@ -50,12 +50,12 @@ Partial Class FrmRprStkBulundurma
         Try
 
             Using frm As New FrmListStk(True)
-            frm.txtAra.Text = txtStkKod.Text.Trim
-            If frm.ShowDialog = DialogResult.OK Then
-                ' Only the first returned item is used, even if the list returns several.
-                txtStkKod.Text = frm.Result(0).StkKod
-                txtStkCins.Text = frm.Result(0).StkCinsi1
-            End If
+                frm.txtAra.Text = txtStkKod.Text.Trim
+                If frm.ShowDialog = DialogResult.OK Then
+                    ' Only the first returned item is used, even if the list returns several.
+                    txtStkKod.Text = frm.Result(0).StkKod
+                    txtStkCins.Text = frm.Result(0).StkCinsi1
+                End If
             End Using
         Catch ex As Exception
             Msg.Hata(ex)

@@ -45,21 +45,21 @@ Public Class FrmSonKayit
 
 
             Using DR As SqlDataReader = CmdBul.ExecuteReader
-            If DR.Read Then
-                txtKod.Text = DR("SIRLOGKYTKODU").ToString.Trim
-                txtCins.Text = DR("CINS").ToString.Trim
-                ' A null date reads as an empty string, which CDate rejects, sending control to
-                ' the Catch.
-                txtTarih.EditValue = CDate(DR("SIRLOGILKTAR").ToString.Trim)
-                txtKullanici.Text = DR("SIRLOGILKKULKOD").ToString.Trim
-                DR.Close()
-            Else
-                txtKod.Text = ""
-                txtCins.Text = ""
-                txtTarih.EditValue = Nothing
-                txtKullanici.Text = ""
-                DR.Close()
-            End If
+                If DR.Read Then
+                    txtKod.Text = DR("SIRLOGKYTKODU").ToString.Trim
+                    txtCins.Text = DR("CINS").ToString.Trim
+                    ' A null date reads as an empty string, which CDate rejects, sending control to
+                    ' the Catch.
+                    txtTarih.EditValue = CDate(DR("SIRLOGILKTAR").ToString.Trim)
+                    txtKullanici.Text = DR("SIRLOGILKKULKOD").ToString.Trim
+                    DR.Close()
+                Else
+                    txtKod.Text = ""
+                    txtCins.Text = ""
+                    txtTarih.EditValue = Nothing
+                    txtKullanici.Text = ""
+                    DR.Close()
+                End If
             End Using
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
 

@@ -135,40 +135,40 @@ Partial Public Class FrmStkFis
                     komut.CommandText = "select top 1 STKFIYTUTAR,STKFIYKDVFLAG,STKFIYKDVNO from " & ObredexCommon.Islemler.SirketName & "..STKFIYAT WHERE STKFIYSTKKOD=@stkkod AND STKFIYNO=@fiyno"
                     Dim dr As SqlClient.SqlDataReader = komut.ExecuteReader
                     Try
-                    If dr.Read Then
-                        Dim fiyat As Decimal = 0
-                        Dim kdv As Decimal
-                        If dr("STKFIYKDVFLAG").ToString.Trim = "1" Then
-                            kdv = CInt(dr("STKFIYKDVNO").ToString.Trim)
-                            kolonbekle = True
-                            GridViewsStokFisKalem.SetFocusedRowCellValue("STKHARKDVYUZ", kdv)
-                            kolonbekle = False
-                            fiyat = dr("STKFIYTUTAR").ToString.Trim
-                            ' When STKFIYKDVFLAG is "1" the stored price includes VAT, so it is
-                            ' divided back to a net price. Example: 118 with a rate of 18 gives
-                            ' 118 / 1.18 = 100. The rate itself is copied into STKHARKDVYUZ first.
-                            fiyat = fiyat / ((kdv / 100) + 1)
-                        Else
-                            fiyat = dr("STKFIYTUTAR").ToString.Trim
-                        End If
+                        If dr.Read Then
+                            Dim fiyat As Decimal = 0
+                            Dim kdv As Decimal
+                            If dr("STKFIYKDVFLAG").ToString.Trim = "1" Then
+                                kdv = CInt(dr("STKFIYKDVNO").ToString.Trim)
+                                kolonbekle = True
+                                GridViewsStokFisKalem.SetFocusedRowCellValue("STKHARKDVYUZ", kdv)
+                                kolonbekle = False
+                                fiyat = dr("STKFIYTUTAR").ToString.Trim
+                                ' When STKFIYKDVFLAG is "1" the stored price includes VAT, so it is
+                                ' divided back to a net price. Example: 118 with a rate of 18 gives
+                                ' 118 / 1.18 = 100. The rate itself is copied into STKHARKDVYUZ first.
+                                fiyat = fiyat / ((kdv / 100) + 1)
+                            Else
+                                fiyat = dr("STKFIYTUTAR").ToString.Trim
+                            End If
 
-                        Dim miktar As Decimal = If(GridViewsStokFisKalem.GetFocusedRowCellValue("STKHARMIKTAR").ToString.Trim = "", 0, CDec(GridViewsStokFisKalem.GetFocusedRowCellValue("STKHARMIKTAR")))
-                        ' A zero quantity is set to 1 so the chosen price yields a nonzero line
-                        ' total.
-                        If miktar = 0 Then
-                            GridViewsStokFisKalem.SetFocusedRowCellValue("STKHARMIKTAR", 1)
-                            miktar = 1
+                            Dim miktar As Decimal = If(GridViewsStokFisKalem.GetFocusedRowCellValue("STKHARMIKTAR").ToString.Trim = "", 0, CDec(GridViewsStokFisKalem.GetFocusedRowCellValue("STKHARMIKTAR")))
+                            ' A zero quantity is set to 1 so the chosen price yields a nonzero line
+                            ' total.
+                            If miktar = 0 Then
+                                GridViewsStokFisKalem.SetFocusedRowCellValue("STKHARMIKTAR", 1)
+                                miktar = 1
+                            End If
+                            kolonbekle = False
+                            GridViewsStokFisKalem.SetFocusedRowCellValue("STKHARFIYAT", fiyat)
+                            dr.Close()
+                        Else
+                            dr.Close()
+                            Msg.Hata(cell.ToString & " Nolu Fiyat Bulunamadı ...")
+                            ' A missing price number leaves the row unchanged and leaves the method
+                            ' here, so AltToplam at the end is not run on this path.
+                            Exit Sub
                         End If
-                        kolonbekle = False
-                        GridViewsStokFisKalem.SetFocusedRowCellValue("STKHARFIYAT", fiyat)
-                        dr.Close()
-                    Else
-                        dr.Close()
-                        Msg.Hata(cell.ToString & " Nolu Fiyat Bulunamadı ...")
-                        ' A missing price number leaves the row unchanged and leaves the method
-                        ' here, so AltToplam at the end is not run on this path.
-                        Exit Sub
-                    End If
                     Finally
                         dr.Close()
                     End Try
