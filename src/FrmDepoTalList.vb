@@ -70,7 +70,6 @@ Public Class FrmDepoTalList
             Dim dtTedarik As New DataTable
             daTedarik.Fill(dtTedarik)
             GridControl1.DataSource = dtTedarik
-            If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
             Msg.Hata(ex)
         Finally

@@ -199,7 +199,6 @@ Public Class FrmListPartiBakiye
                 Command.CommandText = "SELECT COUNT(*) FROM " & ObredexCommon.Islemler.SirketName & "..PARTI WITH(NOLOCK) WHERE PARTIKOD=@PARTIKOD"
                 Command.Parameters.AddWithValue("@PARTIKOD", Row("PARTIKOD").ToString.Trim)
                 Dim Sonuc As Integer = Command.ExecuteScalar
-                Baglan.Close()
                 If Sonuc > 0 Then
                     Dim Frm As New FrmPartiKarti
                     Frm.eski(Row("PARTIKOD").ToString)

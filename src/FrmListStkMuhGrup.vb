@@ -52,7 +52,6 @@ Public Class FrmListStkMuhGrup
             dta.Fill(dt)
             GridControl1.DataSource = dt
 
-            If Baglan.State = ConnectionState.Open Then Baglan.Close()
         Catch ex As Exception
             Msg.Hata(ex)
         Finally

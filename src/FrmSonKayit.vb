@@ -61,7 +61,6 @@ Public Class FrmSonKayit
                     DR.Close()
                 End If
             End Using
-            If Baglan.State = ConnectionState.Open Then Baglan.Close()
 
         Catch ex As Exception
             Msg.Hata(ex)
