@@ -103,7 +103,6 @@ Public Class ManageStok
                     End If
                 End If
 
-                StkKart.STKKOD = StkKart.STKKOD.Replace("'", "")
                 StkKart.STKCINSI = StkKart.STKCINSI.Replace("'", "")
                 StkKart.STKCINSI2 = StkKart.STKCINSI2.Replace("'", "")
                 StkKart.STKCINSI3 = StkKart.STKCINSI3.Replace("'", "")
@@ -119,7 +118,6 @@ Public Class ManageStok
                 StkKart.STKACIK5 = StkKart.STKACIK5.Replace("'", "")
 
 
-                If StkKart.STKKOD.Length > 40 Then StkKart.STKKOD = StkKart.STKKOD.Substring(0, 40)
                 If StkKart.STKCINSI.Length > 80 Then StkKart.STKCINSI = StkKart.STKCINSI.Substring(0, 80)
                 If StkKart.STKCINSI2.Length > 80 Then StkKart.STKCINSI2 = StkKart.STKCINSI2.Substring(0, 80)
                 If StkKart.STKCINSI3.Length > 80 Then StkKart.STKCINSI3 = StkKart.STKCINSI3.Substring(0, 80)
