@@ -143,18 +143,15 @@ Partial Public Class FrmRprStkEkstre
                     Dim StokKomutu As New SqlCommand
                     StokKomutu.Connection = Baglan
                     StokKomutu.CommandText = "SELECT STKKOD,STKCINSI FROM " & Islemler.SirketName & "..STKKART WITH(NOLOCK) WHERE STKKOD=@STKKOD"
-                    StokKomutu.Parameters.AddWithValue("@STKKOD", If(sender Is txtStkKod2, txtStkKod2.Text, txtStkKod.Text))
+                    Dim kodKutusu = If(sender Is txtStkKod2, txtStkKod2, txtStkKod)
+                    Dim cinsKutusu = If(sender Is txtStkKod2, txtStkCins2, txtStkCins)
+                    StokKomutu.Parameters.AddWithValue("@STKKOD", kodKutusu.Text)
                     Dim StokOkuyucu As SqlDataReader
 
                     StokOkuyucu = StokKomutu.ExecuteReader
                     If StokOkuyucu.Read Then
-                        If sender Is txtStkKod2 Then
-                            txtStkKod2.Text = StokOkuyucu("STKKOD")
-                            txtStkCins2.Text = StokOkuyucu("STKCINSI")
-                        Else
-                            txtStkKod.Text = StokOkuyucu("STKKOD")
-                            txtStkCins.Text = StokOkuyucu("STKCINSI")
-                        End If
+                        kodKutusu.Text = StokOkuyucu("STKKOD")
+                        cinsKutusu.Text = StokOkuyucu("STKCINSI")
                         StokOkuyucu.Close()
                     Else
                         StokOkuyucu.Close()
