@@ -70,6 +70,7 @@ Public Class FrmBarkodGramajTanim
     End Sub
 
     Private Sub BarButtonItem7_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItem7.ItemClick
+        Dim Tran As SqlTransaction = Nothing
         Try
             If Msg.Sor(Msg.AskSave, False) = DialogResult.OK Then
 
@@ -85,8 +86,10 @@ Public Class FrmBarkodGramajTanim
                 Baglan.Open()
                 Dim Liste As New SqlCommand
                 Liste.Connection = Baglan
-                ' Saving replaces the whole table with the grid contents, and the deletes and
-                ' inserts are not wrapped in a transaction.
+                ' Saving replaces the whole table with the grid contents. The delete and the
+                ' inserts share one transaction, so a failing row leaves the old table in place.
+                Tran = Baglan.BeginTransaction
+                Liste.Transaction = Tran
                 Liste.CommandText = "Delete from " & SirketName & "..BARKODBOY"
                 Liste.ExecuteNonQuery()
                 Dim Kayit As Integer = 0
@@ -121,12 +124,14 @@ Public Class FrmBarkodGramajTanim
                     End If
 
                 Next
+                Tran.Commit()
                 Msg.Mesaj(Msg.Saved, False)
                 Baglan.Close()
             Else
                 Exit Sub
             End If
         Catch ex As Exception
+            If Tran IsNot Nothing AndAlso Tran.Connection IsNot Nothing Then Tran.Rollback()
             Msg.Hata(ex)
         End Try
     End Sub
