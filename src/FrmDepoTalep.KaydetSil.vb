@@ -242,9 +242,13 @@ VALUES (@TAR,@EVRNO,@CARKOD,@CARUNVAN,
                     Komut.Parameters.AddWithValue("@NOT", txtNot.Text.Trim)
                     RID = Komut.ExecuteScalar
 
-                    Komut.Parameters.Clear()
-                    Komut.CommandText = "UPDATE EVRAKNO SET EVRNO='" & SERVFL & "' WHERE EVRNOMODUL=1 "
-                    Komut.ExecuteNonQuery()
+                    ' Writing SERVFL while it is still 0 would reset the stock slips' number counters
+                    ' (EVRNOMODUL 1), so the update runs only for a number that was set.
+                    If SERVFL <> 0 Then
+                        Komut.Parameters.Clear()
+                        Komut.CommandText = "UPDATE EVRAKNO SET EVRNO='" & SERVFL & "' WHERE EVRNOMODUL=1 "
+                        Komut.ExecuteNonQuery()
+                    End If
                 Else
                     Komut.Parameters.Clear()
                     Komut.CommandText = "UPDATE " + SirketName + "..TDEPTALFIS SET TALFISTAR=@TAR,TALFISEVRNO=@EVRNO,

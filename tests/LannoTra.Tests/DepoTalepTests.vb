@@ -122,8 +122,12 @@ Public Class DepoTalepTests
                      gv.SetRowCellValue(0, "TALHARDEPO", "D12A1")
                      Assert.Equal("Ürün T12A", gv.GetRowCellValue(0, "TALHARSTKCINS").ToString())
                      Assert.Equal("D12A2", gv.GetRowCellValue(0, "TALHARONDEPO").ToString())
+                     ' Saving a request leaves the stock slips' number counters alone.
+                     Ortam.Sorgu("DELETE FROM EVRAKNO WHERE EVRNOMODUL=1 AND EVRNOTIP=912")
+                     Ortam.Sorgu("INSERT INTO EVRAKNO (EVRNOMODUL, EVRNOTIP, EVRNO) VALUES (1, 912, '000007')")
                      f.btnKaydet.PerformClick()
                      Assert.Equal(New ObredexCommon.Obredex.Editors.Messages().Saved, SonMesaj())
+                     Assert.Equal("000007", Ortam.Sorgu("SELECT EVRNO FROM EVRAKNO WHERE EVRNOMODUL=1 AND EVRNOTIP=912").Rows(0)(0).ToString())
                      Dim har = Satirlar("EV12A")
                      Assert.Equal(1, har.Rows.Count)
                      Assert.Equal(5D, CDec(har.Rows(0)!TALHARSTKMIKTAR))
