@@ -256,7 +256,8 @@ Partial Public Class FrmDetayStk
                     Dim command As New SqlClient.SqlCommand
                     Dim reader As SqlClient.SqlDataReader
                     command.Connection = Baglanti
-                    command.CommandText = "select top 1 FATFISREFNO from FATFIS WITH(NOLOCK) WHERE FATFISSTKREFNO='" & refno & "'"
+                    ' For source 3, REFNO is already the invoice number (FATFISREFNO).
+                    command.CommandText = "select top 1 FATFISREFNO from FATFIS WITH(NOLOCK) WHERE FATFISREFNO='" & refno & "'"
                     reader = command.ExecuteReader
                     If reader.Read = True Then
                         refno = reader("FATFISREFNO").ToString.Trim
@@ -267,6 +268,11 @@ Partial Public Class FrmDetayStk
                         If Baglanti.State = ConnectionState.Open Then Baglanti.Close()
                         Msg.Mesaj("Fatura Tabloda Bulunamadı ...", True)
                         Exit Sub
+                    End If
+                    If Islemler.Config(0).MdlFatura Then
+                        Dim FrmFatura As New ObredexFaturaForms.FrmFatura
+                        FrmFatura.EskiFatura(refno)
+                        FrmFatura.ShowDialog()
                     End If
             End Select
 

@@ -293,6 +293,22 @@ Public Class StokFisTests
                      Assert.NotNull(disa)
                      Assert.Empty(Ortam.Mesajlar)
                      detay.Close()
+                     ' an incoming movement made from an invoice opens that invoice
+                     Ortam.Sorgu("UPDATE STKFIS SET STKFISKAYNAK=3 WHERE STKFISREFNO=@p0", giris)
+                     Ortam.Sorgu("INSERT INTO FATFIS (FATFISREFNO, FATFISSTKREFNO) VALUES (@p0, @p1)", giris + 900000, giris)
+                     detay = New FrmDetayStk("S10-6")
+                     detay.Show()
+                     gir = CType(Uye(detay, "GridViewDetayStk"), DevExpress.XtraGrid.Views.Grid.GridView)
+                     Dim fatura As String = Nothing
+                     Ortam.Acilinca(Of ObredexFaturaForms.FrmFatura)(Sub(f)
+                                                                         fatura = f.Controls.Find("txtFATFISREFNO", True)(0).Text
+                                                                         f.BeginInvoke(New Action(AddressOf f.Close))
+                                                                     End Sub)
+                     gir.FocusedRowHandle = 0
+                     CiftTikla(gir)
+                     Ortam.Bekle()
+                     Assert.Equal((giris + 900000).ToString(), fatura)
+                     detay.Close()
                  End Sub)
     End Sub
 
