@@ -333,28 +333,28 @@ Public Class FrmListKategori
                     ' Only nodes without children can be picked; a parent node shows a message and
                     ' nothing is returned.
                     If node IsNot Nothing AndAlso node.HasChildren = False Then
-                        Result.Add(New IResult With {.GrpKod = node.Item("STKGRPKOD"),
-                                                      .GrpAdı = node.Item("STKGRPADI"),
-                                                      .GrpAdı2 = node.Item("STKGRPADI2"),
-                                                      .GrpAdı3 = node.Item("STKGRPADI3"),
-                                                      .GrpOzkod = node.Item("STKGRPOZKOD1"),
-                                                      .GrpOzkod2 = node.Item("STKGRPOZKOD2"),
-                                                      .GrpOzkod3 = node.Item("STKGRPOZKOD3"),
-                                                      .GrpOzkod4 = node.Item("STKGRPOZKOD4"),
-                                                      .GrpOzkod5 = node.Item("STKGRPOZKOD5"),
-                                                      .GrpAcikla = node.Item("STKGRPACIK1"),
-                                                      .GrpAcikla2 = node.Item("STKGRPACIK2"),
-                                                      .GrpAcikla3 = node.Item("STKGRPACIK3"),
-                                                      .GrpAcikla4 = node.Item("STKGRPACIK4"),
-                                                      .GrpAcikla5 = node.Item("STKGRPACIK5"),
-                                                      .GrpUstKod = node.Item("STKGRPUSTKOD"),
-                                                      .GrpFlag = node.Item("STKGRPCALFLAG2"),
-                                                      .GrpBirim = node.Item("STKGRPBIRIM"),
-                                                      .StkGrpKaliteKontrol = node.Item("STKGRPKALKONT"),
-                                                      .StkGrpMinTedarikMiktar = node.Item("STKGRPMINTEDMIKTAR"),
-                                                      .StkGrpSatinAlmaMaliyet = node.Item("STKGRPSATINALMALIMIT"),
-                                                      .StkGrpTedarikSure = node.Item("STKGRPTEDARIKSURE"),
-                                                      .GrpMuhKod = node.Item("STKGRPMUHKOD")
+                        Result.Add(New IResult With {.GrpKod = node.Item("STKGRPKOD").ToString,
+                                                      .GrpAdı = node.Item("STKGRPADI").ToString,
+                                                      .GrpAdı2 = node.Item("STKGRPADI2").ToString,
+                                                      .GrpAdı3 = node.Item("STKGRPADI3").ToString,
+                                                      .GrpOzkod = node.Item("STKGRPOZKOD1").ToString,
+                                                      .GrpOzkod2 = node.Item("STKGRPOZKOD2").ToString,
+                                                      .GrpOzkod3 = node.Item("STKGRPOZKOD3").ToString,
+                                                      .GrpOzkod4 = node.Item("STKGRPOZKOD4").ToString,
+                                                      .GrpOzkod5 = node.Item("STKGRPOZKOD5").ToString,
+                                                      .GrpAcikla = node.Item("STKGRPACIK1").ToString,
+                                                      .GrpAcikla2 = node.Item("STKGRPACIK2").ToString,
+                                                      .GrpAcikla3 = node.Item("STKGRPACIK3").ToString,
+                                                      .GrpAcikla4 = node.Item("STKGRPACIK4").ToString,
+                                                      .GrpAcikla5 = node.Item("STKGRPACIK5").ToString,
+                                                      .GrpUstKod = node.Item("STKGRPUSTKOD").ToString,
+                                                      .GrpFlag = If(IsDBNull(node.Item("STKGRPCALFLAG2")), 0, node.Item("STKGRPCALFLAG2")),
+                                                      .GrpBirim = node.Item("STKGRPBIRIM").ToString,
+                                                      .StkGrpKaliteKontrol = If(IsDBNull(node.Item("STKGRPKALKONT")), 0, node.Item("STKGRPKALKONT")),
+                                                      .StkGrpMinTedarikMiktar = If(IsDBNull(node.Item("STKGRPMINTEDMIKTAR")), 0, node.Item("STKGRPMINTEDMIKTAR")),
+                                                      .StkGrpSatinAlmaMaliyet = If(IsDBNull(node.Item("STKGRPSATINALMALIMIT")), 0, node.Item("STKGRPSATINALMALIMIT")),
+                                                      .StkGrpTedarikSure = If(IsDBNull(node.Item("STKGRPTEDARIKSURE")), 0, node.Item("STKGRPTEDARIKSURE")),
+                                                      .GrpMuhKod = node.Item("STKGRPMUHKOD").ToString
                                     })
                         ' Setting DialogResult closes the form when it was opened with ShowDialog.
                         Me.DialogResult = DialogResult.OK
@@ -389,9 +389,9 @@ Public Class FrmListKategori
                     Ekle.txtSatinalmaLimit.Text = TreeListKategori.FocusedNode.GetValue("STKGRPSATINALMALIMIT").ToString
                     Ekle.txtMuhKod.Text = TreeListKategori.FocusedNode.GetValue("STKGRPMUHKOD").ToString
 
-                    ' The BIT column reads back as "True" or "False", which CBool turns into the
-                    ' check state.
-                    Ekle.chkAktif.Checked = CBool(TreeListKategori.FocusedNode.GetValue("STKGRPCALFLAG2").ToString)
+                    ' The BIT column reads back as "True" or "False"; an empty (NULL) flag leaves
+                    ' the box unchecked.
+                    Ekle.chkAktif.Checked = TreeListKategori.FocusedNode.GetValue("STKGRPCALFLAG2").ToString = "True"
                     Ekle.bekle = False
 
                     ' 1. Açık olan node'ların Key değerlerini kaydet

@@ -166,6 +166,8 @@ Public Class ListelerTests
     Public Sub Kategori_CiftTiklamaIleAcilipDuzenlenir()
         Dim kod = Anahtar("K")
         KategoriYaz(kod, "", "Eski Ad")
+        ' A category with an empty (NULL) active flag still opens for editing.
+        Yaz("UPDATE TSTKGRUP SET STKGRPCALFLAG=NULL WHERE STKGRPKOD=@p0", kod)
         Calistir(Sub()
                      Ortam.Temizle()
                      Dim frm = CType(Ortam.MenudenAc(Grup, "Kategoriler"), FrmListKategori)
@@ -292,7 +294,8 @@ Public Class ListelerTests
     Public Sub Kategori_SecimModuYalnizEnAltKategoriyiVeVarsayilanlariniDondurur()
         Dim ust = Anahtar("K"), alt = Anahtar("K")
         KategoriYaz(ust, "") : KategoriYaz(alt, ust, "Yaprak")
-        Yaz("UPDATE TSTKGRUP SET STKGRPBIRIM='KOLI', STKGRPMUHKOD='153' WHERE STKGRPKOD=@p0", alt)
+        ' Empty (NULL) optional columns do not stop the pick.
+        Yaz("UPDATE TSTKGRUP SET STKGRPBIRIM='KOLI', STKGRPMUHKOD='153', STKGRPADI2=NULL, STKGRPTEDARIKSURE=NULL WHERE STKGRPKOD=@p0", alt)
         Calistir(Sub()
                      Ortam.Temizle()
                      ' The bulk stock card screen opens the category tree as a picker for its group column.
@@ -333,6 +336,8 @@ Public Class ListelerTests
     Public Sub StkGrup_EnAltGruplarListelenirAranirSecilir()
         Dim ust = Anahtar("G"), alt1 = Anahtar("G"), alt2 = Anahtar("G")
         KategoriYaz(ust, "", "Ana") : KategoriYaz(alt1, ust, "Elma") : KategoriYaz(alt2, ust, "Armut")
+        ' Empty (NULL) optional columns do not stop the pick.
+        Yaz("UPDATE TSTKGRUP SET STKGRPADI2=NULL, STKGRPOZKOD1=NULL, STKGRPKALKONT=NULL WHERE STKGRPKOD=@p0", alt2)
         Calistir(Sub()
                      Dim frm = CType(Ortam.MenudenAc(Grup, "Stok Grupları"), FrmListStkGrup)
                      Dim kodlar = Satirlar(frm.GridView1, "STKGRPKOD")
