@@ -431,11 +431,12 @@ Partial Public Class FrmStkFis
                 Msg.Mesaj(Msg.Saved, False)
                 bekle = False
             Catch ex As Exception
-                ' Shows the error first, then rolls back. A failing rollback is reported as a
+                ' Shows the error first, then rolls back unless the commit has already run (a
+                ' committed transaction has no connection). A failing rollback is reported as a
                 ' separate message and not raised again.
                 Msg.Hata(ex)
                 Try
-                    Transaction.Rollback()
+                    If Transaction.Connection IsNot Nothing Then Transaction.Rollback()
                 Catch ex1 As Exception
                     Msg.Hata(ex1)
                 End Try
