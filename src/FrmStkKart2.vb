@@ -394,9 +394,10 @@ Public Class FrmStkKart2
                 dr.Close()
             End If
 
-            If txtDurum.Text = "Eski" Then
+            If txtDurum.Text = "Eski" OrElse txtBarkod.Text <> "" Then
 
-                ' This check runs only for an existing card and ignores that card's own barcode.
+                ' This check runs for an existing card and for a new card with a barcode, and
+                ' ignores that card's own barcode.
                 kmt.CommandText = "select TOP 1  STKBARKOD from " & Islemler.SirketName & "..STKBARKOD WITH(NOLOCK) WHERE STKBARSTKKOD<>@StkKod AND STKBARKOD=@Barkod"
                 dr = kmt.ExecuteReader
                 If dr.Read Then
@@ -481,7 +482,7 @@ VALUES(@StkKod,2,@ItemNo,@Tutar,@KdvNo,1)"
                     kmt.ExecuteNonQuery()
                     kmt.CommandText = "INSERT INTO " & Islemler.SirketName & "..STKBARKOD(STKBARKOD,
             STKBARSTKKOD,STKBARKATSAYI,STKBARBOYUT1,STKBARBOYUT2,STKBARFIYTIP,STKBARITEMNO) VALUES(@Barkod,@StkKod,
-            '0','0','0','0','" & Obredex.Enums.StkBarFiyTip.Aciklama & "')"
+            '1','0','0','" & Obredex.Enums.StkBarFiyTip.Aciklama & "','0')"
                     kmt.ExecuteNonQuery()
 
                 End If
@@ -561,11 +562,13 @@ VALUES(@StkKod,2,@ItemNo,@Tutar,@KdvNo,1)"
                 Exit Sub
             Else
                 dr.Close()
-                ' Only the STKKART and STKFIYAT rows are removed, each as its own statement
+                ' The STKKART, STKFIYAT and STKBARKOD rows are removed, each as its own statement
                 ' outside a transaction.
                 kmt.CommandText = "DELETE FROM " & Islemler.SirketName & "..STKKART WHERE STKKOD=@StkKod"
                 kmt.ExecuteNonQuery()
                 kmt.CommandText = "DELETE FROM " & Islemler.SirketName & "..STKFIYAT WHERE STKFIYSTKKOD=@StkKod"
+                kmt.ExecuteNonQuery()
+                kmt.CommandText = "DELETE FROM " & Islemler.SirketName & "..STKBARKOD WHERE STKBARSTKKOD=@StkKod"
                 kmt.ExecuteNonQuery()
                 If Baglan.State = ConnectionState.Open Then Baglan.Close()
                 Yeni()

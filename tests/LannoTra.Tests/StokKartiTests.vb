@@ -132,6 +132,7 @@ Public Class StokKartiTests
                      f.txtbirim1.SelectedItem = "ADET"
                      f.stkkdvno.EditValue = 20D
                      f.txtSatis.EditValue = 12.5D
+                     f.txtBarkod.Text = "B" & kod
                      f.btnKaydet.PerformClick()
                      Assert.Equal(1, Ortam.Mesajlar.Count)
                      f.Close()
@@ -143,6 +144,9 @@ Public Class StokKartiTests
         Assert.Equal(1, CInt(kart!STKGENKDVNO))
         Assert.Equal(12.5D, CDec(Sql("SELECT STKFIYTUTAR FROM STKFIYAT WHERE STKFIYSTKKOD=@p0 AND STKFIYNO=2", kod).Rows(0)(0)))
         Assert.Equal(1, Sql("SELECT * FROM SIRKETLOG WHERE SIRLOGKYTKODU=@p0", kod).Rows.Count)
+        ' The barcode is stored with multiplier 1, its price type, and item number 0.
+        Dim barkod = Sql("SELECT STKBARKATSAYI, STKBARFIYTIP, STKBARITEMNO FROM STKBARKOD WHERE STKBARSTKKOD=@p0", kod).Rows(0)
+        Assert.Equal({1D, 1D, 0D}, {CDec(barkod(0)), CDec(barkod(1)), CDec(barkod(2))})
     End Sub
 
     <Fact>
@@ -209,6 +213,7 @@ Public Class StokKartiTests
         Dim bos = YeniKod(), hareketli = YeniKod()
         KartEkle(bos, "Silinecek") : KartEkle(hareketli, "Hareketli")
         Sql("INSERT INTO STKFIYAT(STKFIYSTKKOD, STKFIYNO, STKFIYITEMNO, STKFIYTUTAR) VALUES(@p0, 2, 0, 1)", bos)
+        Sql("INSERT INTO STKBARKOD(STKBARKOD, STKBARSTKKOD) VALUES(@p0, @p1)", "B" & bos, bos)
         Sql("INSERT INTO STKHAR(STKHARSTKKOD, STKHARGCFLAG, STKHARMIKTAR) VALUES(@p0, 1, 5)", hareketli)
         Ortam.UI(Sub()
                      Ortam.Temizle()
@@ -227,13 +232,15 @@ Public Class StokKartiTests
                  End Sub)
         Assert.Equal(0, Sql("SELECT * FROM STKKART WHERE STKKOD=@p0", bos).Rows.Count)
         Assert.Equal(0, Sql("SELECT * FROM STKFIYAT WHERE STKFIYSTKKOD=@p0", bos).Rows.Count)
+        Assert.Equal(0, Sql("SELECT * FROM STKBARKOD WHERE STKBARSTKKOD=@p0", bos).Rows.Count)
         Assert.Equal(1, Sql("SELECT * FROM STKKART WHERE STKKOD=@p0", hareketli).Rows.Count)
     End Sub
 
     <Fact>
     Public Sub Kart_KodsuzVeAyniKodluKayitReddedilir()
-        Dim kod = YeniKod()
+        Dim kod = YeniKod(), yeni = YeniKod()
         KartEkle(kod, "Var Olan")
+        Sql("INSERT INTO STKBARKOD(STKBARKOD, STKBARSTKKOD) VALUES(@p0, @p1)", "B" & kod, kod)
         Ortam.UI(Sub()
                      Ortam.Temizle()
                      Dim f = KartAc()
@@ -244,6 +251,12 @@ Public Class StokKartiTests
                      f.txtstkkod.Text = kod
                      f.btnKaydet.PerformClick()
                      Assert.Contains("Belirtmiş Olduğunuz Stok Kodu Sistemde Daha Önce Tanımlanmıştır ...", Ortam.Mesajlar)
+                     ' A new card may not take another card's barcode.
+                     f.txtstkkod.Text = yeni
+                     f.txtBarkod.Text = "B" & kod
+                     f.btnKaydet.PerformClick()
+                     Assert.Contains("Belirtmiş Olduğunuz Barkod Daha Önce Tanımlanmış ...", Ortam.Mesajlar)
+                     Assert.Equal(0, Sql("SELECT * FROM STKKART WHERE STKKOD=@p0", yeni).Rows.Count)
                      f.Yeni()
                      f.Close()
                  End Sub)
