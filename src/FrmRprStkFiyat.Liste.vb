@@ -365,6 +365,11 @@ from STKKART
             txtOzelKod23.Text = ""
             txtOzelKod24.Text = ""
             txtOzelKod25.Text = ""
+            txtAciklama1.Text = ""
+            txtAciklama2.Text = ""
+            txtAciklama3.Text = ""
+            txtAciklama4.Text = ""
+            txtAciklama5.Text = ""
             chkCalisanKartlar.Checked = True
             chkCalismayanKartlar.Checked = True
             chkEksiBakiye.Checked = True

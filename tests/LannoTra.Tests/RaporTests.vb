@@ -411,9 +411,11 @@ Public Class RaporTests
                      f.btnListe.PerformClick()
                      Assert.Contains("Lütfen Fiyat Tipi Seçiniz ...", Ortam.Mesajlar)
                      Assert.Same(f.tabKriterler, f.XtraTabControl1.SelectedTabPage)
+                     f.txtAciklama1.Text = "Eski süzgeç"
                      f.btnTemizle.PerformClick()                ' clears criteria and checks every type again
                      Assert.Equal(f.CheckedListBoxFiyTip.ItemCount, Isaretli(f).Count)
                      Assert.Equal("", f.txtStkKod.Text)
+                     Assert.Equal("", f.txtAciklama1.Text)
                      f.Close()
                  End Sub)
     End Sub
